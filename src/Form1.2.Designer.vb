@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents P1 As PictureBox
+    Public WithEvents Text4 As TextBox
+    Public WithEvents Text5 As TextBox
+    Public WithEvents Text6 As TextBox
+    Public WithEvents Picture1 As PictureBox
+    Public WithEvents Check1 As CheckBox
+    Public WithEvents Check3 As CheckBox
+    Public WithEvents Frame5 As GroupBox
+    Public WithEvents Check2 As CheckBox
+    Public WithEvents Combo2 As ComboBox
+    Public WithEvents Line54 As Label
+    Public WithEvents Label5 As Label
+    Public WithEvents Command16 As Button
+    Public WithEvents Frame4 As GroupBox
+    Friend WithEvents ToolStrip2 As ToolStrip
+    Friend WithEvents tsb1 As ToolStripButton
+    Friend WithEvents tsb2 As ToolStripButton
+    Friend WithEvents tsb3 As ToolStripButton
+    Friend WithEvents tsb4 As ToolStripButton
+    Friend WithEvents tsb5 As ToolStripButton
+    Friend WithEvents tsb6 As ToolStripButton
+    Friend WithEvents tsb7 As ToolStripButton
+    Friend WithEvents tsb8 As ToolStripButton
+    Friend WithEvents tsb9 As ToolStripButton
+    Friend WithEvents tsb10 As ToolStripButton
+    Friend WithEvents tsb11 As ToolStripButton
+    Friend WithEvents tsb12 As ToolStripButton
+    Friend WithEvents tsb13 As ToolStripButton
+    Public WithEvents List3 As ListBox
+    Friend WithEvents DBGrid2 As DataGridView
+    Friend WithEvents DBGrid1 As DataGridView
+    Friend WithEvents Command1 As Button
+    Friend WithEvents Command2 As Button
+    Friend WithEvents Command3 As Button
+    Friend WithEvents Command4 As Button
+    Friend WithEvents Command5 As Button
+    Friend WithEvents Command6 As Button
+    Friend WithEvents Command7 As Button
+    Friend WithEvents Command8 As Button
+    Friend WithEvents Command9 As Button
+    Friend WithEvents Command12 As Button
+    Friend WithEvents Command10 As Button
+    Friend WithEvents Command15 As Button
+    Friend WithEvents ToolStripButton73 As ToolStripButton
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents bolt As ToolStripMenuItem
+    Friend WithEvents shp As ToolStripMenuItem
+    Friend WithEvents ga As ToolStripMenuItem
+    Friend WithEvents sha As ToolStripMenuItem
+End Class
