@@ -242,7 +242,7 @@ x4:
             ' Only the day of the month is compared: with today the 15th and the file last written
             ' on the 14th, and .sp0 holding an older timestamp, .sp0 is replaced by the current
             ' file; otherwise the rotating backup below is used.
-            If Not (Math.Abs(Day(Today) - Day(sd1)) >= 1 And sd1 <> File.GetLastWriteTime(VB.Left(sf, Len(sf) - 4) + ".sp0")) Then GoTo m1
+            If Not (Math.Abs(DateAndTime.Day(Today) - DateAndTime.Day(sd1)) >= 1 And sd1 <> File.GetLastWriteTime(VB.Left(sf, Len(sf) - 4) + ".sp0")) Then GoTo m1
         End If
         On Error GoTo x1
         ' Errors here, such as deleting a missing .sp0, are skipped by x1 so the copy still runs.
