@@ -60,7 +60,7 @@ Partial Friend Class Form1
 
     ''' <summary>
     ''' Sheet steel, Case 2 + 20 ("лист гладкий": thickness, MAX width, MAX length, standard number)
-    ''' and 2 + 21 ("лист рифленный": thickness, pattern, mass of 1 m2). Rows 0 to 24 of the smooth
+    ''' and 2 + 21 ("лист рифленный": thickness, mass of 1 m2). Rows 0 to 24 of the smooth
     ''' table are strip to ГОСТ 103-2006 (the document button opens that standard for them): the
     ''' width is asked and the strip goes through the profile flow. Sheet is ordered in m2 (Yes) or
     ''' in pieces of a given width and length (No); smooth sheet weighs 7.85 kg per m2 and mm.
@@ -79,14 +79,13 @@ Partial Friend Class Form1
         End If
         ed = MsgBox("Заказ в м2 (Да) или в шт. (Нет) ?", 35, "Заполнение спецификации")
         If ed = 2 Then Exit Sub
+        razm = "б=" & DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value
         If ibut = 2 + 21 Then
             gost = "ГОСТ 8568-77"
-            razm = "б=" & DBGrid2.Item(0, DBGrid2_row).Value & " " & DBGrid2.Item(1, DBGrid2_row).Value
-            kg = Val(DBGrid2.Item(2, DBGrid2_row).Value)
+            kg = Val(DBGrid2.Item(1, DBGrid2_row).Value)
         Else
             gost = "ГОСТ " & DBGrid2.Item(3, DBGrid2_row).Value
-            razm = "б=" & DBGrid2.Item(0, DBGrid2_row).Value
-            kg = Val(DBGrid2.Item(0, DBGrid2_row).Value) * 7.85
+            kg = Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) * 7.85
         End If
         For i As Short = 0 To 5
             DBGrid1_Col = i
@@ -126,29 +125,12 @@ Partial Friend Class Form1
 
     ''' <summary>
     ''' Self-tapping screws, Case 2 + 31 (ГОСТ 10618-80) and 2 + 32 (ГОСТ 10619-80), one table for
-    ''' both ("винты самонарезающие": d, l, mass of 1000 pieces for each of the two heads).
+    ''' both ("винты самонарезающие": d, l, mass of 1000 pieces).
     ''' </summary>
     Private Sub vint()
-        Dim s10 As String
-        For i As Short = 0 To 5
-            DBGrid1_Col = i
-            Select Case i
-                Case 0
-                Case 1
-                    If ibut = 2 + 31 Then Text1(1).Text = "ГОСТ 10618-80" Else Text1(1).Text = "ГОСТ 10619-80"
-                Case 2
-                    Text1(2).Text = "Винт " & DBGrid2.Item(0, DBGrid2_row).Value & "x" & DBGrid2.Item(1, DBGrid2_row).Value
-                Case 3
-                    s10 = InputBox("Введите количество винтов, шт :", "Заполнение спецификации")
-                    If s10 = "" Then Exit Sub
-                    Text1(3).Text = s10
-                Case 4
-                    If ibut = 2 + 31 Then DBGrid2_Col = 2 Else DBGrid2_Col = 3
-                    Text1(4).Text = Format(Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) / 1000, "0.0000")
-                Case 5
-                    Text1(5).Text = Format(Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) / 1000 * Val(s10), "0.000")
-            End Select
-        Next i
+        Dim gost As String = "ГОСТ 10619-80"
+        If ibut = 2 + 31 Then gost = "ГОСТ 10618-80"
+        krep(gost, "Винт " & DBGrid2.Item(0, DBGrid2_row).Value & "x" & DBGrid2.Item(1, DBGrid2_row).Value, "Введите количество винтов, шт :", 2)
     End Sub
 
     ''' <summary>
@@ -159,7 +141,6 @@ Partial Friend Class Form1
     ''' </summary>
     Private Sub ocin1()
         Dim s10, kod As String
-        Dim k As Short
         For i As Short = 0 To 5
             DBGrid1_Col = i
             Select Case i
@@ -174,14 +155,15 @@ Partial Friend Class Form1
                         Application.DoEvents()
                     Loop
                     kod = ""
-                    For k = 0 To 3
-                        If ocin.Option1(k).Checked Then kod = Choose(k + 1, "ХШ", "ХП", "ПК", "ОН")
-                    Next k
+                    If ocin.Option1(0).Checked Then kod = "ХШ"
+                    If ocin.Option1(1).Checked Then kod = "ХП"
+                    If ocin.Option1(2).Checked Then kod = "ПК"
+                    If ocin.Option1(3).Checked Then kod = "ОН"
                     If ocin.Option2(0).Checked Then kod = kod & "-КР"
                     If ocin.Option2(1).Checked Then kod = kod & "-НР"
-                    For k = 0 To 2
-                        If ocin.Option3(k).Checked Then kod = kod & "-" & Choose(k + 1, "П", "1", "2")
-                    Next k
+                    If ocin.Option3(0).Checked Then kod = kod & "-П"
+                    If ocin.Option3(1).Checked Then kod = kod & "-1"
+                    If ocin.Option3(2).Checked Then kod = kod & "-2"
                     ' Thickness 0.8, ХП, НР and class 1 give "ОЦ (б=0.8 ГОСТ 19904-90/ХП-НР-1 ГОСТ
                     ' 14918-2020), м2".
                     Text1(2).Text = "ОЦ (б=" & DBGrid2.Item(0, DBGrid2_row).Value & " ГОСТ 19904-90/" & kod & " ГОСТ 14918-2020), м2"
@@ -203,29 +185,21 @@ Partial Friend Class Form1
     ''' note). The document column names the standard or series that holds the element.
     ''' </summary>
     Private Sub butin1()
-        sht_t("Введите количество элементов, шт :", 6, 4)
-    End Sub
-
-    ''' <summary>
-    ''' Shared flow of the precast items ordered in pieces with the mass in tonnes: standard from
-    ''' column st (or fixed text in gost), name from column 0, unit mass in kg without decimals.
-    ''' </summary>
-    Private Sub sht_t(ByVal vopros As String, ByVal st As Short, ByVal mas As Short, Optional ByVal gost As String = "")
         Dim s10 As String
         For i As Short = 0 To 5
             DBGrid1_Col = i
             Select Case i
                 Case 0
                 Case 1
-                    If gost = "" Then Text1(1).Text = DBGrid2.Item(st, DBGrid2_row).Value Else Text1(1).Text = gost
+                    Text1(1).Text = DBGrid2.Item(6, DBGrid2_row).Value
                 Case 2
                     DBGrid2_Col = 0
                     Text1(2).Text = DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value
                 Case 3
-                    s10 = InputBox(vopros, "Заполнение спецификации")
+                    s10 = InputBox("Введите количество элементов, шт :", "Заполнение спецификации")
                     If s10 = "" Then Exit Sub
                     Text1(3).Text = s10
-                    DBGrid2_Col = mas
+                    DBGrid2_Col = 4
                 Case 4
                     ' 0.105 t gives 105 kg, and 4 pieces 420.
                     Text1(4).Text = Format(Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) * 1000, "0")
@@ -236,10 +210,10 @@ Partial Friend Class Form1
     End Sub
 
     ''' <summary>
-    ''' Precast steps, Case 2 + 63 (Ступени: марка, l, b, h, mass in t).
+    ''' Precast steps, Case 2 + 63 (Ступени: марка, l, b, h, mass in kg).
     ''' </summary>
     Private Sub stupeni()
-        sht_t("Введите количество ступеней, шт :", 0, 4, "ГОСТ 8717-2016")
+        sht_kg("ГОСТ 8717-2016", "", "Введите количество ступеней, шт :", 4)
     End Sub
 
     ''' <summary>
@@ -345,14 +319,14 @@ Partial Friend Class Form1
     End Sub
 
     ''' <summary>
-    ''' Reinforcing wire, Case 2 + 74 (Проволока: diameter, mass of 1 m): the rebar flow of
+    ''' Reinforcing wire, Case 2 + 74 (Проволока: diameter, section, mass of 1 m): the rebar flow of
     ''' DBGrid2_MouseDoubleClick, metres (Yes) or bars of a given length (No), with the mass
     ''' decimals of m_kolz and m_kolz1.
     ''' </summary>
     Private Sub bt1()
         Dim ed As Short = MsgBox("Единицы измерения -м.п.(Да) или шт.(Нет) ?", 35, "Заполнение спецификации")
         If ed = 2 Then Exit Sub
-        Dim s10, dlin As String
+        Dim s10, dlin, tsv As String
         For i As Short = 0 To 5
             DBGrid1_Col = i
             Select Case i
@@ -373,20 +347,22 @@ Partial Friend Class Form1
                     s10 = InputBox("Введите количество стержней, шт(м.п.) :", "Заполнение спецификации")
                     If s10 = "" Then Exit Sub
                     If ed = 7 Then Text1(3).Text = s10 Else Text1(3).Text = Format(Val(s10), "0.0")
-                    DBGrid2_Col = 1
-                    ' The metre mode counts one metre per unit.
-                    If ed = 6 Then dlin = "1000"
+                    DBGrid2_Col = 2
                 Case 4
-                    Text1(4).Text = Format(Val(dlin) / 1000 * Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value), "0." & New String("0", Val(m_kolz.Text)))
+                    tsv = "0." & New String("0", Val(m_kolz.Text))
+                    If ed = 7 Then Text1(4).Text = Format(Val(dlin) / 1000 * Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value), tsv)
+                    If ed = 6 Then Text1(4).Text = Format(Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value), tsv)
                 Case 5
-                    Text1(5).Text = Format(Val(s10) * Val(dlin) / 1000 * Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value), "0." & New String("0", Val(m_kolz1.Text)))
+                    tsv = "0." & New String("0", Val(m_kolz1.Text))
+                    If ed = 7 Then Text1(5).Text = Format(Val(s10) * Val(dlin) / 1000 * Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value), tsv)
+                    If ed = 6 Then Text1(5).Text = Format(Val(s10) * Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value), tsv)
             End Select
         Next i
     End Sub
 
     ''' <summary>
-    ''' Woven wire mesh, Case 2 + 77 ("Сетка плетеная": mesh number, wire diameter, open area, mass
-    ''' of 1 m2, width, standard). Column 5 holds the whole standard ("ГОСТ 5336-80" or "ГОСТ
+    ''' Woven wire mesh, Case 2 + 77 ("Сетка плетеная": mesh number, wire diameter, mesh opening,
+    ''' width, mass of 1 m2, standard). Column 5 holds the whole standard ("ГОСТ 5336-80" or "ГОСТ
     ''' 3826-82"), as the document button reads it.
     ''' </summary>
     Private Sub setkaplet()
@@ -404,7 +380,7 @@ Partial Friend Class Form1
                     s10 = InputBox("Введите количество сетки, м2 :", "Заполнение спецификации")
                     If s10 = "" Then Exit Sub
                     Text1(3).Text = s10
-                    DBGrid2_Col = 3
+                    DBGrid2_Col = 4
                 Case 4
                     Text1(4).Text = Format(Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value), "0.00")
                 Case 5
@@ -442,17 +418,17 @@ Partial Friend Class Form1
     End Sub
 
     ''' <summary>
-    ''' Hatches for cable wells, Case 2 + 78 (Люки: type Т or Л, outer diameter, mass in kg).
+    ''' Hatches for cable wells, Case 2 + 78 (Люки: марка, Т heavy or Л light, mass in kg).
     ''' </summary>
     Private Sub luku()
-        sht_kg("ГОСТ 8591-76", "Люк ", "Введите количество люков, шт :", 2)
+        sht_kg("ГОСТ 8591-76", "Люк ", "Введите количество люков, шт :", 1)
     End Sub
 
     ''' <summary>
-    ''' Manhole hatches, Case 2 + 79 (Люки1: марка, load in kN, mass in kg).
+    ''' Manhole hatches, Case 2 + 79 (Люки1: марка, mass in kg).
     ''' </summary>
     Private Sub butin2()
-        sht_kg("ГОСТ 3634-99", "Люк ", "Введите количество люков, шт :", 2)
+        sht_kg("ГОСТ 3634-99", "Люк ", "Введите количество люков, шт :", 1)
     End Sub
 
     ''' <summary>
@@ -495,24 +471,25 @@ Partial Friend Class Form1
     End Sub
 
     ''' <summary>
-    ''' Fine-thread hexagon bolts, Case 2 + 82 with the "болт" table (d with pitch, l, mass of 1000).
+    ''' Fine-thread hexagon bolts, Case 2 + 82 with the "болт" table (thread as written, such as
+    ''' "M16x1.5", l, mass of 1000).
     ''' </summary>
     Private Sub blt1()
-        krep("ГОСТ Р ИСО 8765-2013", "Болт M" & DBGrid2.Item(0, DBGrid2_row).Value & "x" & DBGrid2.Item(1, DBGrid2_row).Value, "Введите количество болтов, шт :", 2)
+        krep("ГОСТ Р ИСО 8765-2013", "Болт " & DBGrid2.Item(0, DBGrid2_row).Value & "x" & DBGrid2.Item(1, DBGrid2_row).Value, "Введите количество болтов, шт :", 2)
     End Sub
 
     ''' <summary>
-    ''' Hexagon head screws, Case 2 + 82 with the "4017_2013" table (d, l, mass of 1000).
+    ''' Hexagon head screws, Case 2 + 82 with the "4017_2013" table (thread, l, mass of 1000).
     ''' </summary>
     Private Sub blt2()
-        krep("ГОСТ Р ИСО 4017-2013", "Винт M" & DBGrid2.Item(0, DBGrid2_row).Value & "x" & DBGrid2.Item(1, DBGrid2_row).Value, "Введите количество винтов, шт :", 2)
+        krep("ГОСТ Р ИСО 4017-2013", "Винт " & DBGrid2.Item(0, DBGrid2_row).Value & "x" & DBGrid2.Item(1, DBGrid2_row).Value, "Введите количество винтов, шт :", 2)
     End Sub
 
     ''' <summary>
-    ''' Hexagon nuts, Case 2 + 83 ("Гайки В": d, s, m, mass of 1000).
+    ''' Hexagon nuts, Case 2 + 83 ("Гайки В": thread, s, m, mass of 1000).
     ''' </summary>
     Private Sub guika()
-        krep("ГОСТ ISO 4032-2014", "Гайка M" & DBGrid2.Item(0, DBGrid2_row).Value, "Введите количество гаек, шт :", 3)
+        krep("ГОСТ ISO 4032-2014", "Гайка " & DBGrid2.Item(0, DBGrid2_row).Value, "Введите количество гаек, шт :", 3)
     End Sub
 
     ''' <summary>
@@ -523,18 +500,19 @@ Partial Friend Class Form1
     End Sub
 
     ''' <summary>
-    ''' Aluminium windows of a profile system, Case 2 + 86 (марка, system, description): the
-    ''' system column is the standard, and the opening size is asked.
+    ''' Aluminium windows of a profile system, Case 2 + 86 (марка, description). The system's name
+    ''' is the last seven characters of the Frame2 caption, as the series of the gland branch is;
+    ''' the opening size is asked.
     ''' </summary>
     Private Sub tp_ok()
-        sht(DBGrid2.Item(1, DBGrid2_row).Value, "Введите количество окон, шт :", True)
+        sht("Система " & Microsoft.VisualBasic.Right(Frame2.Text, 7), "Введите количество окон, шт :", True)
     End Sub
 
     ''' <summary>
     ''' Aluminium doors of a profile system, Case 2 + 87, laid out as tp_ok.
     ''' </summary>
     Private Sub tp_dv()
-        sht(DBGrid2.Item(1, DBGrid2_row).Value, "Введите количество дверей, шт :", True)
+        sht("Система " & Microsoft.VisualBasic.Right(Frame2.Text, 7), "Введите количество дверей, шт :", True)
     End Sub
 
     ''' <summary>
