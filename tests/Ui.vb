@@ -1,0 +1,85 @@
+Imports System.Collections.Generic
+Imports System.Linq
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test code on one long-lived UI thread (the program's default form instances belong to the
+''' thread that made them) and answers the program's message and input boxes as a user would.
+''' </summary>
+Public Module Ui
+    Private host As Control
+    ''' <summary>Texts of the message and input boxes shown so far: title, then prompt.</summary>
+    Public ReadOnly Seen As New List(Of String)
+    Private ReadOnly answers As New Queue(Of String)
+
+    ''' <summary>Queues answers for the next boxes: a button's text ("Yes", "No", "OK", "Cancel")
+    ''' for a message box, the text to type for an input box (Nothing presses Cancel).</summary>
+    Public Sub Answer(ParamArray texts As String())
+        For Each t In texts
+            answers.Enqueue(t)
+        Next
+    End Sub
+
+    Public Sub Run(ByVal action As Action)
+        If host Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim th As New Thread(Sub()
+                                     host = New Control()
+                                     host.CreateControl()
+                                     Dim poll As New System.Windows.Forms.Timer With {.Interval = 50}
+                                     AddHandler poll.Tick, AddressOf Reply
+                                     poll.Start()
+                                     ready.Set()
+                                     Application.Run()
+                                 End Sub)
+            th.SetApartmentState(ApartmentState.STA)
+            th.IsBackground = True
+            th.Start()
+            ready.WaitOne()
+        End If
+        Dim failure As Exception = Nothing
+        host.Invoke(Sub()
+                        Try
+                            action()
+                        Catch ex As Exception
+                            failure = ex
+                        End Try
+                    End Sub)
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>Lets the UI thread handle its pending messages and timers for a while.</summary>
+    Public Sub Wait(ByVal ms As Integer)
+        Dim until = DateTime.Now.AddMilliseconds(ms)
+        Do While DateTime.Now < until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+    End Sub
+
+    Private Sub Reply(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            Dim isBox = f.GetType().Name = "MessageBoxForm" OrElse (f.GetType() Is GetType(Form) AndAlso f.Modal)
+            If Not isBox Then Continue For
+            Dim buttons = f.Controls.OfType(Of Button)().ToList()
+            Dim box = f.Controls.OfType(Of TextBox)().FirstOrDefault()
+            Seen.Add(f.Text & ": " & String.Join(" ", f.Controls.OfType(Of Label)().Select(Function(l) l.Text)) & If(f.GetType().Name = "MessageBoxForm", MessageText(f), ""))
+            Dim a As String = If(answers.Count > 0, answers.Dequeue(), Nothing)
+            Dim press = buttons.First()
+            If box IsNot Nothing Then
+                If a IsNot Nothing Then box.Text = a
+                press = buttons.First(Function(b) b.Text = If(a Is Nothing, "Cancel", "OK"))
+            ElseIf a IsNot Nothing Then
+                press = buttons.First(Function(b) b.Text = a)
+            End If
+            press.PerformClick()
+        Next
+    End Sub
+
+    Private Function MessageText(ByVal f As Form) As String
+        Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(fi Is Nothing, "", CStr(fi.GetValue(f)))
+    End Function
+End Module
