@@ -192,7 +192,7 @@ Partial Friend Class Form1
         sf = ""
         s_sf = ""
     End Sub
-    Private Sub m_save_r8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub m_save_r8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_save_r8.Click
         Dim otvet As Short, p As String
         p = VB.Right(m_save_r8.Text, Len(m_save_r8.Text) - InStr(m_save_r8.Text, "] ") - 1)
         otvet = MsgBox("Загрузить резервную копию " & p & "?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Резервное копирование")
@@ -202,7 +202,7 @@ Partial Friend Class Form1
         sf = ""
         s_sf = ""
     End Sub
-    Private Sub m_save_r9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub m_save_r9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_save_r9.Click
         Dim otvet As Short, p As String
         p = VB.Right(m_save_r9.Text, Len(m_save_r9.Text) - InStr(m_save_r9.Text, "] ") - 1)
         otvet = MsgBox("Загрузить резервную копию " & p & "?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Резервное копирование")
@@ -212,7 +212,7 @@ Partial Friend Class Form1
         sf = ""
         s_sf = ""
     End Sub
-    Private Sub rezrv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rezrv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rezrv.Click
         Dim din As String
 
         din = InputBox("Задайте количество резервных копирований (не менее 1). Перед сохранением текущего файла он будет копироваться в файл с расширениями от sp1 до sp9. В файле с расширением sv0 всегда хранится копия результатов работы за прошедший период.", "Резервное копирование", "")

@@ -54,9 +54,9 @@ Partial Friend Class Form1
     ''' objects owns them and must dispose them. Replacing one without disposing the old one leaves
     ''' its handle open until finalisation.
     ''' </summary>
-    Dim Pen1 As System.Drawing.Pen
-    Dim Pen2 As System.Drawing.Pen
-    Dim drawFont1 As Font
+    Dim Pen1 As New System.Drawing.Pen(Color.White)
+    Dim Pen2 As New System.Drawing.Pen(Color.Black)
+    Dim drawFont1 As New Font("Arial", 8)
     Dim drawFont2 As Font
     Dim s_frame2 As String
     Dim b_so1b As Boolean

@@ -22,8 +22,14 @@ Public Module Ui
         Next
     End Sub
 
+    ''' <summary>The program's working folder (stempdir_), emptied before the program starts.</summary>
+    Public ReadOnly WorkDir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "ZENMETRO", "SP_1.8")
+
+    ''' <summary>Runs the action on the program's UI thread; the first call starts the program as a
+    ''' user does (its own start: keyhttp, then Form1) and waits for Form1.</summary>
     Public Sub Run(ByVal action As Action)
         If host Is Nothing Then
+            If IO.Directory.Exists(WorkDir) Then IO.Directory.Delete(WorkDir, True)
             Dim ready As New ManualResetEvent(False)
             Dim th As New Thread(Sub()
                                      host = New Control()
@@ -32,12 +38,18 @@ Public Module Ui
                                      AddHandler poll.Tick, AddressOf Reply
                                      poll.Start()
                                      ready.Set()
-                                     Application.Run()
+                                     Spec.My.MyProject.Application.Run(New String() {})
                                  End Sub)
             th.SetApartmentState(ApartmentState.STA)
             th.IsBackground = True
             th.Start()
             ready.WaitOne()
+            Dim up = False
+            For i = 1 To 600
+                host.Invoke(Sub() up = Application.OpenForms.OfType(Of Spec.Form1)().Any(Function(f) f.Visible))
+                If up Then Exit For
+                Thread.Sleep(100)
+            Next
         End If
         Dim failure As Exception = Nothing
         host.Invoke(Sub()
