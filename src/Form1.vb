@@ -490,8 +490,8 @@ Partial Friend Class Form1
 	''' is already Open, and the connection should be closed or disposed once the reader or table is
 	''' done with it.
 	''' </summary>
-	Dim DT1 As DataTable
-	Dim data2 As OleDb.OleDbConnection
+	Dim DT1 As New DataTable
+	Dim data2 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & My.Application.Info.DirectoryPath & "\data.mdb")
 	Dim SqlCom2 As OleDb.OleDbCommand
 #End Region
 
