@@ -12,11 +12,6 @@ Public Class CatalogueDataTests
         Dim t As DataTable = Nothing
         Ui.Run(Sub()
                    Dim f1 = Spec.My.MyProject.Forms.Form1
-                   ' Form1's catalogue connection: the same data.mdb that Form3 and Form5 open.
-                   Dim data2 = GetType(Spec.Form1).GetField("data2", Hidden)
-                   If data2.GetValue(f1) Is Nothing Then
-                       data2.SetValue(f1, Activator.CreateInstance(data2.FieldType, "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & IO.Path.GetDirectoryName(GetType(Spec.Form1).Assembly.Location) & "\data.mdb"))
-                   End If
                    GetType(Spec.Form1).GetMethod("ToolStrip1_ItemClicked", Hidden).Invoke(f1, {f1.ToolStrip1, New ToolStripItemClickedEventArgs(f1.ToolStrip1.Items("ToolStripButton29"))})
                    t = CType(f1.DBGrid2.DataSource, DataTable)
                End Sub)
