@@ -71,7 +71,7 @@ Partial Friend Class Form1
         ' Files that fail this header check are read as a Jet database; their two values for
         ' m_kolz and m_kolz1 come from a side file named after the source with an underscore
         ' appended, and if that file is missing x3 resumes at m2 with the menu texts unchanged.
-        If VB.Left(s2, 11) <> "ZENMETRO_spec_" Then
+        If VB.Left(s2, 14) <> "ZENMETRO_spec_" Then
             On Error GoTo x3
             FileOpen(1, (sf & "_"), OpenMode.Input)
             Input(1, s2)

@@ -34,18 +34,18 @@ Partial Friend Class Form1
     Dim b_det As Boolean
     Dim i_setfocus As Short
     ''' <summary>
-    ''' The spar_ arrays are declared without bounds, so each is Nothing until code does ReDim or
-    ''' assigns it. Reading an element or its Length before that throws a NullReferenceException.
-    ''' Each array shares its suffix (upg, upv, ukr, ukm, ukp, upg_p, upv_p) with an m_ and an
-    ''' m_gsu_ menu item further down.
+    ''' The spar_ arrays hold the values the user gave to the node parameters m_p1 to m_p20
+    ''' (elements 1 to 20) of one node type; the .spc file keeps all of them but spar_ukp. Each
+    ''' array shares its suffix (upg, upv, ukr, ukm, ukp, upg_p, upv_p) with an m_ and an m_gsu_
+    ''' menu item further down.
     ''' </summary>
-    Dim spar_upg() As String
-    Dim spar_upv() As String
-    Dim spar_ukr() As String
-    Dim spar_ukm() As String
-    Dim spar_ukp() As String
-    Dim spar_upg_p() As String
-    Dim spar_upv_p() As String
+    Dim spar_upg(20) As String
+    Dim spar_upv(20) As String
+    Dim spar_ukr(20) As String
+    Dim spar_ukm(20) As String
+    Dim spar_ukp(20) As String
+    Dim spar_upg_p(20) As String
+    Dim spar_upv_p(20) As String
     Dim imsg As Short
     Dim sdisksize As String
     Dim sdisknam As String
