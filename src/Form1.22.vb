@@ -13,8 +13,7 @@ Partial Friend Class Form1
     ''' it sets DBGrid2_row, so the grid's current cell is read here.
     ''' </summary>
     Private Sub prim()
-        If DBGrid2.CurrentCell Is Nothing Then Exit Sub
-        MsgBox(DBGrid2.CurrentCell.Value.ToString, MsgBoxStyle.Information, Frame2.Text)
+        MsgBox(DBGrid2.CurrentCell.Value & "", MsgBoxStyle.Information, Frame2.Text)
     End Sub
 
     ''' <summary>Sack paper (ibut 91): column 0 mark, column 1 mass of 1 m2 in grams.</summary>
@@ -75,7 +74,7 @@ Partial Friend Class Form1
     ''' orders running metres, No whole pipes of the catalogue length, Cancel writes nothing new.
     ''' </summary>
     Private Sub truasb()
-        Dim s10 As String
+        Dim s10, dlina As String
         Dim Napr As Short = MsgBox("Единицы измерения -м.п.(Да) или шт.(Нет) ?", 35, "Заполнение спецификации")
         If Napr = 2 Then Exit Sub
         For i As Short = 0 To 5
@@ -88,7 +87,8 @@ Partial Friend Class Form1
                     DBGrid2_Col = 0
                     Text1(2).Text = "Труба БНТ-" & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
                     DBGrid2_Col = 1
-                    If Napr = 7 Then Text1(2).Text = Text1(2).Text & "  l=" & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
+                    dlina = DBGrid2(DBGrid2_Col, DBGrid2_row).Value & ""
+                    If Napr = 7 Then Text1(2).Text = Text1(2).Text & "  l=" & dlina
                     If Napr = 6 Then Text1(2).Text = Text1(2).Text & ", м"
                 Case 3
                     s10 = InputBox("Введите количество труб, шт(м.п.) :", "Заполнение спецификации")
@@ -96,13 +96,14 @@ Partial Friend Class Form1
                     If Napr = 7 Then Text1(3).Text = s10
                     If Napr = 6 Then Text1(3).Text = Format(Val(s10), "0.0")
                 Case 4
-                    ' A pipe weighs its length in metres times the mass of 1 m: 3950 mm at 6.0 kg
-                    ' gives 23.70.
-                    If Napr = 7 Then Text1(4).Text = Format(Val(DBGrid2(1, DBGrid2_row).Value) / 1000 * Val(DBGrid2(2, DBGrid2_row).Value), "0.00")
-                    If Napr = 6 Then Text1(4).Text = Format(Val(DBGrid2(2, DBGrid2_row).Value), "0.00")
+                    ' A pipe weighs its catalogue length in metres times the mass of 1 m: 3950 mm
+                    ' at 6.0 kg gives 23.70.
+                    DBGrid2_Col = 2
+                    If Napr = 7 Then Text1(4).Text = Format(Val(dlina) / 1000 * Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value), "0.00")
+                    If Napr = 6 Then Text1(4).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value), "0.00")
                 Case 5
-                    If Napr = 7 Then Text1(5).Text = Format(Val(s10) * Val(DBGrid2(1, DBGrid2_row).Value) / 1000 * Val(DBGrid2(2, DBGrid2_row).Value), "0.0")
-                    If Napr = 6 Then Text1(5).Text = Format(Val(s10) * Val(DBGrid2(2, DBGrid2_row).Value), "0.0")
+                    If Napr = 7 Then Text1(5).Text = Format(Val(s10) * Val(dlina) / 1000 * Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value), "0.0")
+                    If Napr = 6 Then Text1(5).Text = Format(Val(s10) * Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value), "0.0")
             End Select
         Next i
     End Sub
