@@ -465,40 +465,39 @@ Partial Friend Class Form1
     End Sub
 
     ''' <summary>
-    ''' Three-layer panels (ibut 126): column 0 mark, 1 thickness, 2 mass of 1 m2. The order dialog
-    ''' sendvich gives the facing colours (its Text1(1) outer, Text1(2) inner) and sets b_zakaz on
-    ''' ordering; without an order nothing is staged and the dispatcher writes nothing. The name
-    ''' carries the colours after the first "/", which the dispatcher moves to the next row.
+    ''' Three-layer panels (ibut 126): column 0 mark, 1 thickness, 2 mass of 1 m2. The order is the
+    ''' length, the RAL colours of the outer and inner facing and the area; b_zakaz turns True only
+    ''' when all of them are given, so a cancel anywhere leaves the dispatcher writing nothing. The
+    ''' colours follow the first "/" of the name, which the dispatcher moves to the next row.
     ''' </summary>
     Private Sub sendv()
-        Dim s10, dlina As String
+        Dim s10, dlina, ral1, ral2 As String
+        b_zakaz = False
         For i As Short = 0 To 5
             DBGrid1_Col = i
             Select Case i
                 Case 0
                 Case 1
-                    b_zakaz = False
-                    sendvich.Show()
-                    Me.Enabled = False
-                    Do While (Not Me.Enabled)
-                        Application.DoEvents()
-                    Loop
-                    If b_zakaz = False Then Exit Sub
                     Text1(1).Text = "ГОСТ 32603-2021"
                 Case 2
                     dlina = InputBox("Введите длину панели, мм :", "Заполнение спецификации")
                     If dlina = "" Then Exit Sub
+                    ral1 = InputBox("Введите цвет наружной облицовки по RAL :", "Заполнение спецификации")
+                    If ral1 = "" Then Exit Sub
+                    ral2 = InputBox("Введите цвет внутренней облицовки по RAL :", "Заполнение спецификации")
+                    If ral2 = "" Then Exit Sub
                     ' Mark "ПТС МВ", 150 mm, 6000 mm and colours 9003 and 7004 give "Панель ПТС
                     ' МВ-150 l=6000, м2/RAL 9003/RAL 7004".
                     DBGrid2_Col = 0
                     Text1(2).Text = "Панель " & DBGrid2(DBGrid2_Col, DBGrid2_row).Value & "-"
                     DBGrid2_Col = 1
                     Text1(2).Text = Text1(2).Text & DBGrid2(DBGrid2_Col, DBGrid2_row).Value & " l=" & dlina & ", м2"
-                    Text1(2).Text = Text1(2).Text & "/RAL " & sendvich.Text1(1).Text & "/RAL " & sendvich.Text1(2).Text
+                    Text1(2).Text = Text1(2).Text & "/RAL " & ral1 & "/RAL " & ral2
                 Case 3
                     s10 = InputBox("Введите площадь панелей, м2 :", "Заполнение спецификации")
                     If s10 = "" Then Exit Sub
                     Text1(3).Text = s10
+                    b_zakaz = True
                 Case 4
                     DBGrid2_Col = 2
                     Text1(4).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value), "0.00")

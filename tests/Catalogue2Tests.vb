@@ -131,6 +131,18 @@ Public Class Catalogue2Tests
     End Sub
 
     <Fact>
+    Public Sub PanelColoursFollowTheFirstSlashAndTheOrderIsReported()
+        Assert.Equal({"ГОСТ 32603-2021", "Панель ПТС МВ-150 l=6000, м2/RAL 9003/RAL 7004", "30", "24.50", "735.0"}, Fill("sendv", "", "Марка;Толщина, мм:R;Масса 1м2, кг:R", {"ПТС МВ", 150, 24.5}, "6000", "9003", "7004", "30"))
+        Assert.True(Spec.Module2.b_zakaz)
+    End Sub
+
+    <Fact>
+    Public Sub CancelledPanelOrderIsNotReported()
+        Fill("sendv", "", "Марка;Толщина, мм:R;Масса 1м2, кг:R", {"ПТС МВ", 150, 24.5}, "6000", Nothing)
+        Assert.False(Spec.Module2.b_zakaz)
+    End Sub
+
+    <Fact>
     Public Sub TubularSheetPilesInPieces()
         Assert.Equal({"ГОСТ Р 52664-2010", "Шпунт трубчатый 530x8  l=12000", "3", "1236.00", "3708.0"}, Fill("trubospunt", "", "Наружный диаметр, мм:R;Стенка, мм:R;Масса 1м, кг:R", {530, 8, 103}, "No", "12000", "3"))
     End Sub
