@@ -34,18 +34,18 @@ Partial Friend Class Form1
     Dim b_det As Boolean
     Dim i_setfocus As Short
     ''' <summary>
-    ''' The spar_ arrays are declared without bounds, so each is Nothing until code does ReDim or
-    ''' assigns it. Reading an element or its Length before that throws a NullReferenceException.
-    ''' Each array shares its suffix (upg, upv, ukr, ukm, ukp, upg_p, upv_p) with an m_ and an
-    ''' m_gsu_ menu item further down.
+    ''' The spar_ arrays hold the values the user gave to the node parameters m_p1 to m_p20
+    ''' (elements 1 to 20) of one node type; the .spc file keeps all of them but spar_ukp. Each
+    ''' array shares its suffix (upg, upv, ukr, ukm, ukp, upg_p, upv_p) with an m_ and an m_gsu_
+    ''' menu item further down.
     ''' </summary>
-    Dim spar_upg() As String
-    Dim spar_upv() As String
-    Dim spar_ukr() As String
-    Dim spar_ukm() As String
-    Dim spar_ukp() As String
-    Dim spar_upg_p() As String
-    Dim spar_upv_p() As String
+    Dim spar_upg(20) As String
+    Dim spar_upv(20) As String
+    Dim spar_ukr(20) As String
+    Dim spar_ukm(20) As String
+    Dim spar_ukp(20) As String
+    Dim spar_upg_p(20) As String
+    Dim spar_upv_p(20) As String
     Dim imsg As Short
     Dim sdisksize As String
     Dim sdisknam As String
@@ -490,8 +490,8 @@ Partial Friend Class Form1
 	''' is already Open, and the connection should be closed or disposed once the reader or table is
 	''' done with it.
 	''' </summary>
-	Dim DT1 As DataTable
-	Dim data2 As OleDb.OleDbConnection
+	Dim DT1 As New DataTable
+	Dim data2 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & My.Application.Info.DirectoryPath & "\data.mdb")
 	Dim SqlCom2 As OleDb.OleDbCommand
 #End Region
 
