@@ -376,7 +376,7 @@ Partial Friend Class Form1
                 Case 1
                     Text1(1).Text = "ГОСТ 3282-74"
                 Case 2
-
+                    DBGrid2_Col = 0
                     ' Wire diameters below 0.2 or above 6 disable Option2(1) and hide Frame4 on
                     ' Form8 before it is shown.
                     If Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) < 0.2 Or Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) > 6 Then
