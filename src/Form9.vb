@@ -27,9 +27,21 @@ Friend Class Form9
         ' only the newly checked button is handled; eventSender is late-bound here.
         If Not eventSender.Checked Then Return
         Dim Index As Short = Option1.GetIndex(eventSender)
+        ' Option5 spans frames: 0/1 are profile X/Y, 2/3/6 straightness C/B/A. Category 0 allows
+        ' only Y and C.
         Select Case Index
             Case 0
+                Option5(0).Enabled = False
+                Option5(1).Checked = True
+                Option5(3).Enabled = False
+                Option5(2).Checked = True
+                Option5(6).Enabled = False
             Case Else
+                Option5(0).Enabled = True
+                Option5(1).Checked = True
+                Option5(3).Enabled = True
+                Option5(2).Checked = True
+                Option5(6).Enabled = True
         End Select
     End Sub
     Private Sub Option3_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Option3.CheckedChanged

@@ -858,7 +858,7 @@
         Me.Text2.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Text2.Size = New System.Drawing.Size(28, 20)
         Me.Text2.TabIndex = 26
-        Me.Text2.Text = "2.0"
+        Me.Text2.Text = "2.4"
         Me.Text2.Visible = False
         '
         '_Option2_4
