@@ -27,13 +27,14 @@ Partial Friend Class Form1
     End Function
 
     ''' <summary>
-    ''' The code a caption gives in brackets: "Наружный (ДАН)" gives "ДАН" and "Правая однопольная
-    ''' (Оп, Пр)" gives "Оп Пр". A caption without brackets ("Нешлифованные") gives "".
+    ''' The code a caption gives in its last brackets: "Наружный (ДАН)" gives "ДАН", "Правая
+    ''' однопольная (Оп, Пр)" gives "Оп Пр" and "9-17м3/(ч*м2) ... (2 класс)" gives "2 класс". A
+    ''' caption without brackets ("Нешлифованные") gives "".
     ''' </summary>
     Private Function opt_kod(ByVal s As String) As String
-        Dim a As Integer = InStr(s, "(")
+        Dim a As Integer = InStrRev(s, "(")
         If a = 0 Then Return ""
-        Return Replace(Mid(s, a + 1, InStr(s, ")") - a - 1), ",", "")
+        Return Replace(Mid(s, a + 1, InStrRev(s, ")") - a - 1), ",", "")
     End Function
 
     ''' <summary>
