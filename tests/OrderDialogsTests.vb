@@ -38,7 +38,8 @@ Public Class OrderDialogsTests
         tm.Start()
     End Sub
 
-    ''' <summary>Runs a Form1 routine (the test answers the quantity box at the dialog's last step) and gives the staged row as "standard|name|quantity|unit|total".</summary>
+    ''' <summary>Runs a Form1 routine and gives the staged row as "standard|name|quantity|unit|total";
+    ''' the quantity box comes up after the dialog, so each test queues its answer at the last step.</summary>
     Private Shared Function Routine(ByVal name As String) As String
         Dim f1 = Spec.My.MyProject.Forms.Form1
         GetType(Spec.Form1).GetMethod(name, Hidden).Invoke(f1, Nothing)
