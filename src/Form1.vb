@@ -4,8 +4,8 @@ Partial Friend Class Form1
 #Region "Variables deklaration"
 
     ''' <summary>
-    ''' Standard Windows Forms holder for components that are not controls. It is declared here
-    ''' without being created, so it stays Nothing until something assigns it.
+    ''' Standard Windows Forms holder for components that are not controls. InitializeComponent
+    ''' (Form1.Designer.vb) creates it, and Dispose disposes it with the form.
     ''' </summary>
     Private components As System.ComponentModel.IContainer
     ''' <summary>
