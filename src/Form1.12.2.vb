@@ -1489,6 +1489,7 @@ Partial Friend Class Form1
                     Case Else
                         ' Only the ibut values listed above have a scheme; any other ibut shows
                         ' nothing.
+                        Me.Enabled = True
                         GoTo 735
                 End Select
 6:

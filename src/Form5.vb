@@ -75,7 +75,7 @@ Friend Class Form5
         ' at least the span plus a margin (200 here; 280, 240 and 100 in the next tables) and half
         ' the overhang is within the bearing limit. For span 6 and limit 150 in the next table:
         ' 6280 >= 6000 + 280, and (6280 - 6000) / 2 = 140 <= 150, so it passes.
-        For i = 2 To nRows
+        For i = 1 To nRows
 			If Val(Form1.DBGrid2.Item(1, i - 1).Value) >= Val(otvetl) * 1000 + 200 And (Val(Form1.DBGrid2.Item(1, i - 1).Value) - Val(otvetl) * 1000) / 2 <= Val(otveta) Then
 				List1.Items.Add("Плита " & Form1.DBGrid2.Item(0, i - 1).Value & " ( l,мм = " & Form1.DBGrid2.Item(1, i - 1).Value & "    h/b,мм = " & Form1.DBGrid2.Item(2, i - 1).Value & " )")
 				' Grows sdata by one column for the entry just added, so its last index equals
@@ -98,7 +98,7 @@ Friend Class Form5
         Form1.DBGrid2.DataSource = dataTbl2
         data2.Close()
         Dim nRows1 As Int16 = Form1.DBGrid2.RowCount()
-        For i = 2 To nRows1
+        For i = 1 To nRows1
 			If Val(Form1.DBGrid2.Item(1, i - 1).Value) >= Val(otvetl) * 1000 + 280 And (Val(Form1.DBGrid2.Item(1, i - 1).Value) - Val(otvetl) * 1000) / 2 <= Val(otveta) Then
 				List1.Items.Add("Плита " & Form1.DBGrid2.Item(0, i - 1).Value & " ( l,мм = " & Form1.DBGrid2.Item(1, i - 1).Value & "    b,мм = " & Form1.DBGrid2.Item(2, i - 1).Value & " )")
 				ReDim Preserve sdata(1, List1.Items.Count - 1)
@@ -117,7 +117,7 @@ Friend Class Form5
         Form1.DBGrid2.DataSource = dataTbl3
         data2.Close()
         Dim nRows2 As Int16 = Form1.DBGrid2.RowCount()
-        For i = 2 To nRows2
+        For i = 1 To nRows2
 			If Val(Form1.DBGrid2.Item(1, i - 1).Value) >= Val(otvetl) * 1000 + 240 And (Val(Form1.DBGrid2.Item(1, i - 1).Value) - Val(otvetl) * 1000) / 2 <= Val(otveta) Then
 				' In this table the list text takes the width from column 3, not column 2.
 				List1.Items.Add("Плита " & Form1.DBGrid2.Item(0, i - 1).Value & " ( l,мм = " & Form1.DBGrid2.Item(1, i - 1).Value & "    b,мм = " & Form1.DBGrid2.Item(3, i - 1).Value & " )")
@@ -137,7 +137,7 @@ Friend Class Form5
         Form1.DBGrid2.DataSource = dataTbl4
         data2.Close()
         Dim nrows3 As Int16 = Form1.DBGrid2.RowCount()
-        For i = 2 To nrows3
+        For i = 1 To nrows3
 			If Val(Form1.DBGrid2.Item(1, i - 1).Value) >= Val(otvetl) * 1000 + 100 And (Val(Form1.DBGrid2.Item(1, i - 1).Value) - Val(otvetl) * 1000) / 2 <= Val(otveta) Then
 				List1.Items.Add("Плита " & Form1.DBGrid2.Item(0, i - 1).Value & " ( l,мм = " & Form1.DBGrid2.Item(1, i - 1).Value & "    b,мм = " & Form1.DBGrid2.Item(2, i - 1).Value & " )")
 				ReDim Preserve sdata(1, List1.Items.Count - 1)
