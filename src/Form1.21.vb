@@ -135,9 +135,9 @@ Partial Friend Class Form1
 
     ''' <summary>
     ''' Hot-dip galvanized sheet, Case 2 + 36 ("оцинкованная сталь": thickness, mass of 1 m2),
-    ''' ordered in m2. The ocin dialog gives the order codes: purpose (Option1: ХШ, ХП, ПК, ОН),
-    ''' pattern (Option2: КР, НР) and coating class (Option3: П, 1, 2). The name is the fraction
-    ''' "ОЦ (размер/коды), м2" that the AutoLISP output splits, so the standard stays in it.
+    ''' ordered in m2. The order codes are asked with a default: purpose (ХШ, ХП, ПК, ОН), pattern
+    ''' (КР, НР) and coating class (П, 1, 2). The name is the fraction "ОЦ (размер/коды), м2" that
+    ''' the AutoLISP output splits, so the standard stays in it.
     ''' </summary>
     Private Sub ocin1()
         Dim s10, kod As String
@@ -147,24 +147,9 @@ Partial Friend Class Form1
                 Case 0
                 Case 1
                 Case 2
-                    ' Shown like the other order dialogs: this form waits, disabled, until the
-                    ' dialog's OK enables it again.
-                    ocin.Show()
-                    Me.Enabled = False
-                    Do While Not Me.Enabled
-                        Application.DoEvents()
-                    Loop
-                    kod = ""
-                    If ocin.Option1(0).Checked Then kod = "ХШ"
-                    If ocin.Option1(1).Checked Then kod = "ХП"
-                    If ocin.Option1(2).Checked Then kod = "ПК"
-                    If ocin.Option1(3).Checked Then kod = "ОН"
-                    If ocin.Option2(0).Checked Then kod = kod & "-КР"
-                    If ocin.Option2(1).Checked Then kod = kod & "-НР"
-                    If ocin.Option3(0).Checked Then kod = kod & "-П"
-                    If ocin.Option3(1).Checked Then kod = kod & "-1"
-                    If ocin.Option3(2).Checked Then kod = kod & "-2"
-                    ' Thickness 0.8, ХП, НР and class 1 give "ОЦ (б=0.8 ГОСТ 19904-90/ХП-НР-1 ГОСТ
+                    kod = InputBox("Назначение-узор-класс покрытия (ХШ, ХП, ПК или ОН - КР или НР - П, 1 или 2) :", "Заполнение спецификации", "ОН-НР-1")
+                    If kod = "" Then Exit Sub
+                    ' Thickness 0.8 and ХП-НР-1 give "ОЦ (б=0.8 ГОСТ 19904-90/ХП-НР-1 ГОСТ
                     ' 14918-2020), м2".
                     Text1(2).Text = "ОЦ (б=" & DBGrid2.Item(0, DBGrid2_row).Value & " ГОСТ 19904-90/" & kod & " ГОСТ 14918-2020), м2"
                 Case 3

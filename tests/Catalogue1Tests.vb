@@ -103,6 +103,12 @@ Public Class Catalogue1Tests
     End Sub
 
     <Fact>
+    Public Sub GalvanizedSheetTakesTheOrderCodesIntoTheFraction()
+        Open(38)
+        Assert.Equal({"", "ОЦ (б=1 ГОСТ 19904-90/ХП-НР-1 ГОСТ 14918-2020), м2", "100", "8.10", "810.0"}, One("ocin1", {1, 8.1}, "ХП-НР-1", "100"))
+    End Sub
+
+    <Fact>
     Public Sub WellElementsTakeTheDocumentAndTheMassInTonnes()
         Open(63)
         Assert.Equal({"ГОСТ 8020-2016", "КЦ10-9", "2", "600", "1200"}, One("butin1", {"КЦ10-9", 1000, 1160, 890, 0.6, "", "ГОСТ 8020-2016", ""}, "2"))
