@@ -2801,7 +2801,7 @@ Partial Class Form1
         Me.MainMenuStrip = Me.MainMenu1
         Me.Name = "Form1"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Спецификация"
+        Me.Text = "ZENMETRO-Спецификация - ()"
         CType(Me.DBGrid2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dgv_upg, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.P1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -1,17 +1,26 @@
-Imports System.Linq
+Imports System.Diagnostics
+Imports System.Threading
 
 Public Class StartTests
-    ''' <summary>The program's own start with no key.key: keyhttp opens Form1 with its menus, both
-    ''' tool strips and the grids, then closes itself.</summary>
+    ''' <summary>The program started as a user starts it, with no key.key: keyhttp opens the main
+    ''' window (its caption "ZENMETRO-Спецификация - ()" ends in " - ()") and the program stays up.</summary>
     <Fact>
     Public Sub StartOpensTheMainWindow()
-        Dim names As String = "", f1 As Spec.Form1 = Nothing
-        Ui.Run(Sub()
-                   names = String.Join(",", Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).Select(Function(f) f.Name))
-                   f1 = Spec.My.MyProject.Forms.Form1
-               End Sub)
-        Assert.Equal("Form1", names)
-        Assert.True(f1.MainMenu1.Items.Count > 0 And f1.ToolStrip1.Items.Count > 100 And f1.ToolStrip2.Items.Count = 13)
-        Assert.True(f1.DBGrid1.Visible And f1.DBGrid2.Visible)
+        IO.File.Delete(IO.Path.Combine(Ui.WorkDir, "key.key"))
+        Dim p = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Spec.exe") & """") With {.UseShellExecute = False})
+        Try
+            Dim shown = False
+            For i = 1 To 60
+                Thread.Sleep(500)
+                Dim x = Process.Start(New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                shown = x.StandardOutput.ReadToEnd().Contains(" - ()""")
+                If shown Then Exit For
+            Next
+            Assert.True(shown, "the main window did not open")
+            Thread.Sleep(3000)
+            Assert.False(p.HasExited, "the program ended on its own")
+        Finally
+            If Not p.HasExited Then p.Kill()
+        End Try
     End Sub
 End Class

@@ -25,8 +25,8 @@ Public Module Ui
     ''' <summary>The program's working folder (stempdir_), emptied before the program starts.</summary>
     Public ReadOnly WorkDir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "ZENMETRO", "SP_1.8")
 
-    ''' <summary>Runs the action on the program's UI thread; the first call starts the program as a
-    ''' user does (its own start: keyhttp, then Form1) and waits for Form1.</summary>
+    ''' <summary>Runs the action on the program's UI thread; the first call starts the program's
+    ''' first form keyhttp and its main window Form1.</summary>
     Public Sub Run(ByVal action As Action)
         If host Is Nothing Then
             If IO.Directory.Exists(WorkDir) Then IO.Directory.Delete(WorkDir, True)
@@ -38,18 +38,19 @@ Public Module Ui
                                      AddHandler poll.Tick, AddressOf Reply
                                      poll.Start()
                                      ready.Set()
-                                     Spec.My.MyProject.Application.Run(New String() {})
+                                     Application.Run()
                                  End Sub)
             th.SetApartmentState(ApartmentState.STA)
             th.IsBackground = True
             th.Start()
             ready.WaitOne()
-            Dim up = False
-            For i = 1 To 600
-                host.Invoke(Sub() up = Application.OpenForms.OfType(Of Spec.Form1)().Any(Function(f) f.Visible))
-                If up Then Exit For
-                Thread.Sleep(100)
-            Next
+            ' The program's first form sets the working folders; with the test runner's arguments on
+            ' the command line it closes itself at once instead of showing Form1, so Form1 is shown
+            ' here as keyhttp shows it when there are none.
+            host.Invoke(Sub()
+                            Spec.My.MyProject.Forms.keyhttp.Show()
+                            If Not Spec.My.MyProject.Forms.Form1.Visible Then Spec.My.MyProject.Forms.Form1.Show()
+                        End Sub)
         End If
         Dim failure As Exception = Nothing
         host.Invoke(Sub()
