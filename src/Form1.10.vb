@@ -23,6 +23,7 @@ Partial Friend Class Form1
         Dim i, j, jjj As Short
         Dim skod1, skod2 As String
         Dim s1_, sMotherboard, sProcessor, sValue As String
+        On Error GoTo 1
 
         Dim SubKeys As String = _
         "HARDWARE\DESCRIPTION\System\CentralProcessor"
@@ -271,6 +272,7 @@ Partial Friend Class Form1
         Dim i, j, jjj As Short
         Dim skod1, skod2 As String
         Dim s1_, sMotherboard, sProcessor, sValue As String
+        On Error GoTo 1
 
         Dim SubKeys As String = _
         "HARDWARE\DESCRIPTION\System\CentralProcessor"

@@ -197,7 +197,7 @@ Partial Friend Class Form1
 	''' <summary>
 	''' Shows the licenz form without blocking this one.
 	''' </summary>
-	Private Sub m_info_lic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub m_info_lic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_info_lic.Click
 		Call licenz.Show()
 	End Sub
 	Private Sub m_p7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_p7.Click

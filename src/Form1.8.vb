@@ -231,6 +231,7 @@ l1:
     Private Sub Form1_Activated(eventSender As Object, eventArgs As EventArgs) Handles Me.Activated
         If kaktiv = 1 Then Exit Sub
         Dim s As String = "SP_1.10.0"
+        On Error Resume Next
         mutexvalue = CreateMutex(0, 1, s)  ' Mutex created.
         If (Err.LastDllError = 183) Then
             MsgBox("Программа Zenmetro-Спецификация уже запущена!", MsgBoxStyle.Exclamation, "Сообщение")
@@ -240,6 +241,7 @@ l1:
             Me.Height = Frame1.Location.Y + Frame1.Height + 48
         End If
         kaktiv = 1
+        FileOpen(1, stempdir_ + "sbase", OpenMode.Input) : Input(1, sbase) : FileClose(1)
 
         Dim LSt As String
         Dim got As Boolean
@@ -307,6 +309,7 @@ l1:
         Dim numCount As Integer
         Dim registryValue As Object
         regKey = "HARDWARE\DESCRIPTION\System\CentralProcessor"
+        On Error Resume Next
         numCount = My.Computer.Registry.LocalMachine.OpenSubKey(regKey, False).SubKeyCount
         registryValue = My.Computer.Registry.LocalMachine.OpenSubKey("HARDWARE\\DESCRIPTION\\SYSTEM\\CentralProcessor\\0", False)
         Dim gt As String
@@ -322,7 +325,7 @@ l1:
         Else
             us = "A"
         End If
-        On Error GoTo 0
+        On Error Resume Next
 ec:
         kl.Enabled = False
         Randomize()
