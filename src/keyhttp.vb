@@ -325,7 +325,7 @@ Friend Class keyhttp
         stempdir = stempdir & "ZENMETRO\" & s1
         MkDir(stempdir)
         stempdir_ = stempdir & "\"
-        sdir_ = My.Application.Info.DirectoryPath & "\"
+        sdir_ = My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar
 
         stempdir_common = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
         If Microsoft.VisualBasic.Right(stempdir_common, 1) <> "\" Then stempdir_common = stempdir_common & "\"

@@ -223,15 +223,20 @@ Public Class ToolbarTests
 
     <Fact>
     Public Sub StandardButtonShowsTheWindowsNoteInForm4()
-        Ui.Run(Sub()
-                   Click(43)
-                   Click(14)
-                   Dim f4 = Spec.My.MyProject.Forms.Form4
-                   Assert.True(f4.Visible)
-                   Assert.False(F1().Enabled)
-                   f4.Close()
-                   Assert.True(F1().Enabled)
-               End Sub)
+        Sql("insert into [окна металлические] (Марка) values ('ОМ1')")
+        Try
+            Ui.Run(Sub()
+                       Click(43)
+                       Click(14)
+                       Dim f4 = Spec.My.MyProject.Forms.Form4
+                       Assert.True(f4.Visible)
+                       Assert.False(F1().Enabled)
+                       f4.Close()
+                       Assert.True(F1().Enabled)
+                   End Sub)
+        Finally
+            Sql("delete from [окна металлические]")
+        End Try
     End Sub
 
     <Fact>
