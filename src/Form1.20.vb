@@ -21,9 +21,11 @@ Partial Friend Class Form1
     ''' <summary>
     ''' Loads the foundation bolt catalogue (toolbar button 26) with the order that itbt picks: 0
     ''' bolts, 1 studs, 2 nuts. The menu items bolt, shp and ga carry the choice, as when it is
-    ''' changed from the grid's context menu.
+    ''' changed from the grid's context menu. Nothing happens while button 26 is disabled (no valid
+    ''' key), as for a click on it.
     ''' </summary>
     Private Sub tbbb()
+        If Not ToolStripButton26.Enabled Then Exit Sub
         bolt.Checked = (itbt = 0)
         shp.Checked = (itbt = 1)
         ga.Checked = (itbt = 2)

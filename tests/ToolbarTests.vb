@@ -144,11 +144,29 @@ Public Class ToolbarTests
     <Fact>
     Public Sub StudButtonLoadsTheFoundationBoltsForAStudOrder()
         Ui.Run(Sub()
+                   Dim was = F1().ToolStripButton26.Enabled
+                   ' Button 26 is enabled by a passed key check.
+                   F1().ToolStripButton26.Enabled = True
                    Handler(F1(), "Command13_Click")
+                   F1().ToolStripButton26.Enabled = was
                    Assert.Equal({False, True, False, False}, {F1().bolt.Checked, F1().shp.Checked, F1().ga.Checked, F1().sha.Checked})
                    Assert.Equal(26, CInt(Spec.Module1.ibut))
                    Assert.Contains("( Заказ шпилек )", F1().Frame2.Text)
                    Assert.Equal("Масса шпильки, кг", CType(F1().DBGrid2.DataSource, DataTable).Columns(5).ColumnName)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BoltButtonsLoadNothingWithoutAKey()
+        Ui.Run(Sub()
+                   Spec.Module2.data2_RecordSource = "форматы"
+                   Dim was = F1().ToolStripButton26.Enabled
+                   F1().ToolStripButton26.Enabled = False
+                   F1().ga.Checked = False
+                   Handler(F1(), "Command14_Click")
+                   F1().ToolStripButton26.Enabled = was
+                   Assert.Equal("форматы", Spec.Module2.data2_RecordSource)
+                   Assert.False(F1().ga.Checked)
                End Sub)
     End Sub
 
