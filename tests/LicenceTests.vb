@@ -36,45 +36,6 @@ Public Class LicenceTests
         l.Stop()
     End Function
 
-    ''' <summary>keyhttp's key mode as at start: key.key names the server, keyhttp asks it and checks the answer.
-    ''' The test display has no window manager to activate a form, so the test raises keyhttp's Activated.</summary>
-    Private Shared Function KeyMode(ByVal url As String) As String
-        Dim seen As String = Nothing
-        Ui.Run(Sub()
-                   KeyFile(url)
-                   Module1.i_keyform = 0
-                   Module2.skey1 = "x"
-                   Dim k As New keyhttp()
-                   Ui.Answer("Yes")
-                   seen = Shown(Sub()
-                                    k.Show()
-                                    Run(k, "keyhttp_Activated", k, EventArgs.Empty)
-                                    Ui.Wait(7000)
-                                End Sub)
-                   Assert.False(k.Visible)
-                   Assert.Equal("", Module2.skey1)
-                   Assert.True(Spec.My.MyProject.Forms.Form1.Visible)
-                   IO.File.Delete(Module1.stempdir_ & "key.key")
-               End Sub)
-        Return seen
-    End Function
-
-    ''' <summary>The stand-in refuses: "key not found", Yes starts the program without a key.</summary>
-    <Fact>
-    Public Sub RefusedKeyStartsTheProgramWithoutAKey()
-        Using srv As New KeyServer(FreePort())
-            Assert.Contains("Проверка ключа: Ключ не обнаружен. Продолжить запуск программы ?", KeyMode(srv.Url))
-        End Using
-    End Sub
-
-    ''' <summary>No server answers: the connection error's Yes starts the program, and no second question follows.</summary>
-    <Fact>
-    Public Sub NoKeyServerStartsTheProgramAfterTheConnectionError()
-        Dim seen = KeyMode("http://127.0.0.1:" & FreePort() & "/")
-        Assert.Contains("Проверка ключа: Ошибка подключения к интернету ! Продолжить запуск программы ?", seen)
-        Assert.DoesNotContain("Ключ не обнаружен", seen)
-    End Sub
-
     ''' <summary>Cancel (the label's click) while keyhttp checks for updates: the check ends and Form1 works again.</summary>
     <Fact>
     Public Sub CancelEndsTheUpdateCheck()

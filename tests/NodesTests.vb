@@ -13,7 +13,7 @@ Public Class NodesTests
 
     Public Sub New()
         IO.Directory.CreateDirectory(dir)
-        Spec.Module1.stempdir_ = dir
+        Ui.Run(Sub() Spec.Module1.stempdir_ = dir)
         Ui.Seen.Clear()
     End Sub
 

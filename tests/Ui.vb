@@ -43,6 +43,8 @@ Public Module Ui
             th.SetApartmentState(ApartmentState.STA)
             th.IsBackground = True
             th.Start()
+            ' Ends the program's message loop before the test domain goes, so the runner can finish.
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() host.Invoke(Sub() Application.ExitThread())
             ready.WaitOne()
             ' The program's first form sets the working folders; with the test runner's arguments on
             ' the command line it closes itself at once instead of showing Form1, so Form1 is shown
@@ -60,6 +62,7 @@ Public Module Ui
                             failure = ex
                         End Try
                     End Sub)
+        answers.Clear()
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
