@@ -1,0 +1,39 @@
+Imports System.Linq
+Imports System.Reflection
+
+''' <summary>The spec sheet: the program's own .spc text format through save and open.</summary>
+Public Class SpecSheetTests
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+
+    Private Shared Sub Handler(ByVal f As Object, ByVal name As String)
+        f.GetType().GetMethod(name, Hidden).Invoke(f, {f, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Three rows saved as a.spc come back when a.spc is opened on a new sheet, and a.spc heads the recent files.</summary>
+    <Fact>
+    Public Sub SavedRowsComeBackWhenTheFileIsOpened()
+        Dim spc = IO.Path.Combine(IO.Path.GetTempPath(), "spec_sheet_" & Guid.NewGuid().ToString("N") & ".spc")
+        Dim rows As String() = Nothing
+        Dim recent As String = ""
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   f.DBGrid1.RowCount = 4
+                   For r = 0 To 2
+                       f.DBGrid1(0, r).Value = "П" & r
+                       f.DBGrid1(2, r).Value = "Уголок 50x5"
+                       f.DBGrid1(3, r).Value = CStr(r + 1)
+                   Next
+                   GetType(Spec.Form1).GetField("sf", Hidden).SetValue(f, spc)
+                   Handler(f, "ToolStripButton5_Click")
+                   recent = f.f1.Text
+                   f.DBGrid1.RowCount = 1
+                   Dim g = f
+                   GetType(Spec.Form1).GetField("s_sf", Hidden).SetValue(g, spc)
+                   Ui.Answer("No")
+                   Handler(g, "of1_Click")
+                   rows = Enumerable.Range(0, 3).Select(Function(r) CStr(g.DBGrid1(0, r).Value & "|" & g.DBGrid1(2, r).Value & "|" & g.DBGrid1(3, r).Value)).ToArray()
+               End Sub)
+        Assert.Equal({"П0|Уголок 50x5|1", "П1|Уголок 50x5|2", "П2|Уголок 50x5|3"}, rows)
+        Assert.Equal(spc, recent)
+    End Sub
+End Class
