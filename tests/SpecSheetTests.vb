@@ -36,4 +36,19 @@ Public Class SpecSheetTests
         Assert.Equal({"П0|Уголок 50x5|1", "П1|Уголок 50x5|2", "П2|Уголок 50x5|3"}, rows)
         Assert.Equal(spc, recent)
     End Sub
+    ''' <summary>"?" typed into column 5 of the row entered gives quantity × unit mass ("0,5" read with a comma).</summary>
+    <Fact>
+    Public Sub QuestionMarkInTheTotalGivesQuantityTimesUnitMass()
+        Dim total As String = ""
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   f.DBGrid1.RowCount = 2
+                   f.DBGrid1(3, 0).Value = "3"
+                   f.DBGrid1(4, 0).Value = "0,5"
+                   f.DBGrid1.CurrentCell = f.DBGrid1(5, 0)
+                   f.DBGrid1(5, 0).Value = "?"
+                   total = CStr(f.DBGrid1(5, 0).Value)
+               End Sub)
+        Assert.Equal("1.5", total.Replace(",", "."))
+    End Sub
 End Class
