@@ -51,4 +51,25 @@ Public Class SpecSheetTests
                End Sub)
         Assert.Equal("1.5", total.Replace(",", "."))
     End Sub
+    ''' <summary>A row range set with Command4/Command5 whose start is past its end is refused by the rebar total.</summary>
+    <Fact>
+    Public Sub RangeStartingPastItsEndIsRefused()
+        Dim seen As String = ""
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   f.DBGrid1.RowCount = 4
+                   For r = 0 To 2
+                       f.DBGrid1(2, r).Value = "Ø12 A400 l=3000"
+                   Next
+                   f.DBGrid1.CurrentCell = f.DBGrid1(2, 2)
+                   Handler(f, "Command4_Click")
+                   f.DBGrid1.CurrentCell = f.DBGrid1(2, 0)
+                   Handler(f, "Command5_Click")
+                   Dim n = Ui.Seen.Count
+                   Handler(f, "Command6_Click")
+                   seen = String.Join("|", Ui.Seen.Skip(n)) & "|" & f.Command4.Text & f.Command5.Text
+               End Sub)
+        Assert.Contains("Правильно задайте строки !", seen)
+        Assert.EndsWith("| 3.... 1", seen)
+    End Sub
 End Class
