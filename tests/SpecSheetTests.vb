@@ -72,4 +72,23 @@ Public Class SpecSheetTests
         Assert.Contains("Правильно задайте строки !", seen)
         Assert.EndsWith("| 3.... 1", seen)
     End Sub
+    ''' <summary>Toolbar 8 deletes the current spec row, toolbar 9 inserts a blank row above it.</summary>
+    <Fact>
+    Public Sub ToolbarDeletesAndInsertsRows()
+        Dim after As String = ""
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   f.DBGrid1.RowCount = 4
+                   For r = 0 To 2
+                       f.DBGrid1(0, r).Value = "П" & r
+                   Next
+                   Handler(f, "DBGrid1_GotFocus")
+                   For Each b In {"ToolStripButton8", "ToolStripButton9"}
+                       f.DBGrid1.CurrentCell = f.DBGrid1(0, 1)
+                       GetType(Spec.Form1).GetMethod("ToolStrip1_ItemClicked", Hidden).Invoke(f, {f.ToolStrip1, New ToolStripItemClickedEventArgs(f.ToolStrip1.Items(b))})
+                       after &= String.Join(",", Enumerable.Range(0, f.DBGrid1.RowCount - 1).Select(Function(r) CStr(f.DBGrid1(0, r).Value & ""))) & ";"
+                   Next
+               End Sub)
+        Assert.Equal("П0,П2;П0,,П2;", after)
+    End Sub
 End Class
