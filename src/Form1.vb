@@ -270,9 +270,9 @@ Partial Friend Class Form1
 	Dim sf, sk As String
 
 	''' <summary>
-	''' Unbounded String array, Nothing until assigned or ReDim is run.
+	''' The row buffer of Command1/2/3: 0 to 9 the copied row, 10 to 19 the row a paste replaced.
 	''' </summary>
-	Dim ssodstr() As String
+	Dim ssodstr(19) As String
 
 	Dim inomerrad As Short
 

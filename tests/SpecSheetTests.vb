@@ -91,4 +91,23 @@ Public Class SpecSheetTests
                End Sub)
         Assert.Equal("П0,П2;П0,,П2;", after)
     End Sub
+    ''' <summary>Command1 copies a row, Command2 pastes it over another, Command3 gives that row back.</summary>
+    <Fact>
+    Public Sub CopyPasteAndUndoARow()
+        Dim states As String = ""
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   f.DBGrid1.RowCount = 3
+                   f.DBGrid1(0, 0).Value = "П1"
+                   f.DBGrid1(0, 1).Value = "П2"
+                   f.DBGrid1.CurrentCell = f.DBGrid1(0, 0)
+                   Handler(f, "Command1_Click")
+                   f.DBGrid1.CurrentCell = f.DBGrid1(0, 1)
+                   For Each c In {"Command2_Click", "Command3_Click"}
+                       Handler(f, c)
+                       states &= f.DBGrid1(0, 1).Value & ";"
+                   Next
+               End Sub)
+        Assert.Equal("П1;П2;", states)
+    End Sub
 End Class
