@@ -110,4 +110,25 @@ Public Class SpecSheetTests
                End Sub)
         Assert.Equal("П1;П2;", states)
     End Sub
+    ''' <summary>Saving an existing file first keeps it as .sp0; the reserve menu lists the copy and opens it.</summary>
+    <Fact>
+    Public Sub SecondSaveKeepsAReserveCopyThatTheMenuOpens()
+        Dim spc = IO.Path.Combine(IO.Path.GetTempPath(), "spec_sheet_" & Guid.NewGuid().ToString("N") & ".spc")
+        Dim opened As String = ""
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   f.DBGrid1.RowCount = 2
+                   f.DBGrid1(0, 0).Value = "П1"
+                   GetType(Spec.Form1).GetField("sf", Hidden).SetValue(f, spc)
+                   Handler(f, "ToolStripButton5_Click")
+                   f.DBGrid1(0, 0).Value = "П2"
+                   Handler(f, "ToolStripButton5_Click")
+                   Handler(f, "m_save_rezerv_DropDownOpening")
+                   Ui.Answer("Yes", "No")
+                   Handler(f, "m_save_r0_Click")
+                   opened = f.DBGrid1(0, 0).Value & ""
+               End Sub)
+        Assert.True(IO.File.Exists(IO.Path.ChangeExtension(spc, ".sp0")))
+        Assert.Equal("П1", opened)
+    End Sub
 End Class
