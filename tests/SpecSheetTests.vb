@@ -131,4 +131,26 @@ Public Class SpecSheetTests
         Assert.True(IO.File.Exists(IO.Path.ChangeExtension(spc, ".sp0")))
         Assert.Equal("П1", opened)
     End Sub
+    ''' <summary>An older Jet-format spec file (here the SQLite file of src/spec.sql) opens into the grid in "por" order.</summary>
+    <Fact>
+    Public Sub OlderFormatFileOpens()
+        Dim old = IO.Path.Combine(IO.Path.GetTempPath(), "spec_old_" & Guid.NewGuid().ToString("N") & ".spc")
+        Dim sql = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../src/spec.sql")) &
+                  "INSERT INTO спецификация VALUES ('П2','ГОСТ 8509-93','Уголок 50x5','2','3.77','','','','','',2);" &
+                  "INSERT INTO спецификация VALUES ('П1','ГОСТ 8509-93','Уголок 63x5','1','4.81','','','','','',1);"
+        Dim make = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("sqlite3", """" & old & """") With {.UseShellExecute = False, .RedirectStandardInput = True})
+        make.StandardInput.Write(sql)
+        make.StandardInput.Close()
+        make.WaitForExit()
+        Dim rows As String = ""
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   GetType(Spec.Form1).GetField("s_sf", Hidden).SetValue(f, old)
+                   Ui.Answer("No")
+                   Handler(f, "of1_Click")
+                   GetType(Spec.Form1).GetField("s_sf", Hidden).SetValue(f, "")
+                   rows = f.DBGrid1(0, 0).Value & "," & f.DBGrid1(2, 0).Value & ";" & f.DBGrid1(0, 1).Value & "," & f.DBGrid1(4, 1).Value
+               End Sub)
+        Assert.Equal("П1,Уголок 63x5;П2,3.77", rows)
+    End Sub
 End Class
