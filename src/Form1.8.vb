@@ -242,6 +242,16 @@ l1:
         End If
         kaktiv = 1
         FileOpen(1, stempdir_ + "sbase", OpenMode.Input) : Input(1, sbase) : FileClose(1)
+        ' The recent files that Form1_FormClosing keeps in spec.mnu.
+        If IO.File.Exists(stempdir_ + "spec.mnu") Then
+            FileOpen(1, stempdir_ + "spec.mnu", OpenMode.Input)
+            Input(1, s) : f1.Text = s
+            Input(1, s) : f2.Text = s
+            Input(1, s) : f3.Text = s
+            Input(1, s) : f4.Text = s
+            Input(1, s) : f5.Text = s
+            FileClose(1)
+        End If
 
         Dim LSt As String
         Dim got As Boolean

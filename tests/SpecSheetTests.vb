@@ -153,4 +153,18 @@ Public Class SpecSheetTests
                End Sub)
         Assert.Equal("П1,Уголок 63x5;П2,3.77", rows)
     End Sub
+    ''' <summary>The recent files written to spec.mnu at closing come back into f1–f5 at the next start.</summary>
+    <Fact>
+    Public Sub RecentFilesComeBackAtStart()
+        Dim recent As String = ""
+        Ui.Run(Sub()
+                   Dim f As New Spec.Form1()
+                   FileOpen(1, Spec.Module1.stempdir_ & "spec.mnu", OpenMode.Output)
+                   WriteLine(1, "/w/a.spc", "/w/b.spc", "", "", "")
+                   FileClose(1)
+                   f.GetType().GetMethod("Form1_Activated", Hidden).Invoke(f, {f, EventArgs.Empty})
+                   recent = f.f1.Text & "," & f.f2.Text
+               End Sub)
+        Assert.Equal("/w/a.spc,/w/b.spc", recent)
+    End Sub
 End Class
