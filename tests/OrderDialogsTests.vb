@@ -112,6 +112,28 @@ Public Class OrderDialogsTests
         Assert.Equal("ГОСТ 10632-2007|Плита П-Б, II, Ш, В, Е1, 2750х1830х16|4||", row)
     End Sub
 
+    ''' <summary>Form77 refuses an order without the frame size; the aluminium window then takes its
+    ''' profile, glazing and size codes after the row's prefix.</summary>
+    <Fact>
+    Public Sub AluminiumWindowNeedsItsSizeAndTakesForm77Codes()
+        Dim row = ""
+        Ui.Run(Sub()
+                   Catalogue(0, "ОА")
+                   Dim d = Spec.My.MyProject.Forms.Form77
+                   Order(d, Sub()
+                                d.Text1.Text = ""
+                                d.Command1.PerformClick()
+                                d.Text1.Text = "1200"
+                                d.Text2.Text = "1500"
+                                Ui.Answer("2")
+                                d.Command1.PerformClick()
+                            End Sub)
+                   row = Routine("okn_al")
+               End Sub)
+        Assert.Contains("Размеры: Задайте размер оконного блока (коробки).", Ui.Seen)
+        Assert.Equal("ГОСТ 21519-2022|ОА КП С 1200-1500 ДБ|2||", row)
+    End Sub
+
     <Fact>
     Public Sub FireDoorTakesResistanceAndOpening()
         Dim row = ""
