@@ -508,7 +508,7 @@ Partial Friend Class Form1
 	''' </summary>
 	Dim DBGrid1_Col, DBGrid2_Col As Short
 	Dim DBGrid1_row, DBGrid2_row As Short
-	Dim data1_RecordSource As String
+	Dim data1_RecordSource As String = "select марка, обозначение, наименование, количество, [масса ед, кг], примечание, A, B, C, Тип from спецификация order by por"
 	''' <summary>
 	''' Command object for the first connection path. Its Connection must be set and opened before
 	''' it runs, as with SqlCom2.
