@@ -88,12 +88,12 @@ Partial Friend Class Form1
             Case 5 'Копировать
             Case 6 'Вставить
             Case 7 'новый лист
-                irowtext = 1
                 If DBGrid1.RowCount > 0 Then
                     i3 = VB.MsgBox("Если вы не сохранили текущие данные, они будут потеряны. Продолжить ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Создание новой спецификации")
                     ' Only Yes clears the sheet.
                     If i3 = 7 Or i3 = 2 Then Exit Sub
                 End If
+                irowtext = 1
                 sf = ""
                 Me.Text = "ZENMETRO-Спецификация" + " - (" + ")"
                 DBGrid1.RowCount = 1
