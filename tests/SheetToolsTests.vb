@@ -9,6 +9,10 @@ Public Class SheetToolsTests
         f.GetType().GetMethod(name, Hidden).Invoke(f, {f, EventArgs.Empty})
     End Sub
 
+    Private Shared Sub Toolbar(ByVal f As Spec.Form1, ByVal n As Integer)
+        GetType(Spec.Form1).GetMethod("ToolStrip1_ItemClicked", Hidden).Invoke(f, {f.ToolStrip1, New ToolStripItemClickedEventArgs(f.ToolStrip1.Items("ToolStripButton" & n))})
+    End Sub
+
     ''' <summary>Fills rows 1.. with columns 0–5 (text "a|b|c|d|e|f"), sets the range first..last
     ''' (1-based) with Command4/Command5 and leaves the current cell on row cur.</summary>
     Private Shared Function Sheet(ByVal first As Integer, ByVal last As Integer, ByVal cur As Integer, ByVal ParamArray rows As String()) As Spec.Form1
@@ -78,5 +82,118 @@ Public Class SheetToolsTests
                    t.Stop()
                End Sub)
         Assert.Equal({"П2|ГОСТ 8509-93|Уголок 63x5|2|4,81|9,62", "П3||Лист 10|1||"}, IO.File.ReadAllLines(txt))
+    End Sub
+
+    ''' <summary>Button1 puts the catalogue's current diameter into the range's rows of the current row's diameter, with new masses.</summary>
+    <Fact>
+    Public Sub DiameterIsReplacedOverTheRange()
+        Dim rows As String = ""
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 3, 1, "1|ГОСТ 5781-82|12-A-III   l=2350|2|2,09|4,2", "2|ГОСТ 5781-82|14-A-III   l=500|1|0,6|0,6", "3|ГОСТ 5781-82|12-A-III , м|1|0,89|0,9", "4|ГОСТ 5781-82|12-A-III   l=900|1|0,8|0,8")
+                   Dim dt As New DataTable
+                   dt.Columns.Add("d") : dt.Columns.Add("s") : dt.Columns.Add("m", GetType(Double))
+                   dt.Rows.Add("16", "2,01", 1.58)
+                   f.DBGrid2.DataSource = dt
+                   f.DBGrid2.CurrentCell = f.DBGrid2(0, 0)
+                   f.Frame2.Text = "Арматура ГОСТ 5781-82"
+                   Ui.Answer("Yes")
+                   Handler(f, "Button1_Click")
+                   rows = String.Join(";", Enumerable.Range(0, 4).Select(Function(r) f.DBGrid1(2, r).Value & "|" & f.DBGrid1(4, r).Value & "|" & f.DBGrid1(5, r).Value))
+               End Sub)
+        Assert.Equal("16-A-III   l=2350|3.71|7.4;14-A-III   l=500|0,6|0,6;16-A-III , м|1.58|1.6;12-A-III   l=900|0,8|0,8", rows)
+    End Sub
+
+    ''' <summary>Command15 lists the offcuts per diameter for stock bars of 11700 mm; 13000 is refused and asked again.</summary>
+    <Fact>
+    Public Sub OffcutsOfStockBars()
+        Dim list As String = "", asked As Integer
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 3, 1, "1|ГОСТ 5781-82|12-A-III   l=2350|3", "2|ГОСТ 5781-82|12-A-III   l=5000|1", "3|ГОСТ 5781-82|14-A-III   l=11000|1", "4|ГОСТ 5781-82|12-A-III   l=3000|5")
+                   Dim n = Ui.Seen.Count
+                   Ui.Answer("Yes", "13000", "11700")
+                   Handler(f, "Command15_Click")
+                   asked = Ui.Seen.Skip(n).Count(Function(s) s.Contains("Укажите начальную длину прутков (не более 12000мм)"))
+                   list = String.Join(";", f.List3.Items.Cast(Of Object)())
+               End Sub)
+        Assert.Equal(2, asked)
+        Assert.Equal("l=4650мм - 1шт. - 12-A-III;l=6700мм - 1шт. - 12-A-III;Длина обрезков L=11.35м - 12-A-III;В м.п. заказано L=0.0м.п. - 12-A-III; ;" &
+                     "l=700мм - 1шт. - 14-A-III;Длина обрезков L=0.7м - 14-A-III;В м.п. заказано L=0.0м.п. - 14-A-III; ", list)
+    End Sub
+
+    ''' <summary>Toolbar 10, answered "parts list", writes spec.lsp with a cell, mark and sketch for each "*" row of a type, and copies it.</summary>
+    <Fact>
+    Public Sub PartsListScriptForMarkedRows()
+        Dim lsp As String = ""
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 1, 1, "1*||Короб", "2||Лист", "3*||Короб")
+                   For Each c In {6, 7, 9}
+                       f.DBGrid1(c, 0).Value = {"500", "250", "", "1"}(c - 6)
+                       f.DBGrid1(c, 1).Value = f.DBGrid1(c, 0).Value
+                   Next
+                   f.DBGrid1.CurrentCell = f.DBGrid1(0, 0)
+                   Ui.Answer("0", "No")
+                   Toolbar(f, 10)
+                   lsp = IO.File.ReadAllText(Spec.Module1.stempdir_ & "spec.lsp")
+                   Assert.Equal(lsp, IO.File.ReadAllText(Spec.Module1.sdir_ & "spec.lsp"))
+                   Assert.Equal(lsp, IO.File.ReadAllText(Spec.Module1.stempdir_common & "spec.lsp"))
+               End Sub)
+        Assert.Contains("(command ""_text"" (list x2 y2) ""3.5"" ""0"" "" 1 "" )", lsp)
+        Assert.Contains("(command ""_line"" xy2 ""@0,-20"" ""@20,0"" _c)", lsp)
+        Assert.Contains(""" 500 """, lsp)
+        Assert.Equal(1, lsp.Split({"(- y1 32)"}, StringSplitOptions.None).Length - 1)
+    End Sub
+
+    ''' <summary>Entering a row with A, B and Тип draws its sketch in Picture1 and names the row in the caption.</summary>
+    <Fact>
+    Public Sub RowSketchAndCaption()
+        Dim caption As String = "", white As Integer
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 1, 1, "1||Короб", "2||Воздуховод")
+                   f.DBGrid1(6, 1).Value = "500" : f.DBGrid1(7, 1).Value = "250" : f.DBGrid1(9, 1).Value = "1"
+                   f.Picture1.Image = Nothing
+                   f.DBGrid1.CurrentCell = f.DBGrid1(2, 1)
+                   caption = f.Frame1.Text
+                   Dim b = CType(f.Picture1.Image, Drawing.Bitmap)
+                   For x = 0 To b.Width - 1
+                       For y = 0 To b.Height - 1
+                           If b.GetPixel(x, y).ToArgb() = Drawing.Color.White.ToArgb() Then white += 1
+                       Next
+                   Next
+               End Sub)
+        Assert.Equal("Спецификация - строка  2 из  2 ... Воздуховод", caption)
+        Assert.True(white > 50)
+    End Sub
+
+    ''' <summary>A right click on the quantity of a rebar row (Check1 ticked) adds the bars of a span at a step and recounts the total.</summary>
+    <Fact>
+    Public Sub RightClickAddsBarsForASpan()
+        Dim row As String = ""
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 1, 1, "1|ГОСТ 5781-82|12-A-III   l=2350|2|2,09|4,2")
+                   f.Check1.Checked = True
+                   f.DBGrid1.CurrentCell = f.DBGrid1(3, 0)
+                   Ui.Answer("Yes", "1050", "200")
+                   GetType(Spec.Form1).GetMethod("DBGrid1_MouseDown", Hidden).Invoke(f, {f.DBGrid1, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)})
+                   f.Check1.Checked = False
+                   row = f.DBGrid1(3, 0).Value & "|" & f.DBGrid1(5, 0).Value
+               End Sub)
+        Assert.Equal(" 8|16.7", row)
+    End Sub
+
+    ''' <summary>Toolbar 7 asks before clearing a filled sheet: No keeps the rows (and the row caption follows the cursor), Yes leaves one empty row.</summary>
+    <Fact>
+    Public Sub NewSheetAsksFirst()
+        Dim counts As String = ""
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 1, 1, "1||Уголок", "2||Лист")
+                   Ui.Answer("No")
+                   Toolbar(f, 7)
+                   f.DBGrid1.CurrentCell = f.DBGrid1(2, 1)
+                   counts = f.DBGrid1.RowCount & " " & f.Frame1.Text
+                   Ui.Answer("Yes")
+                   Toolbar(f, 7)
+                   counts &= ";" & f.DBGrid1.RowCount
+               End Sub)
+        Assert.Equal("3 Спецификация - строка  2 из  2 ... Лист;1", counts)
     End Sub
 End Class
