@@ -196,4 +196,20 @@ Public Class SheetToolsTests
                End Sub)
         Assert.Equal("3 Спецификация - строка  2 из  2 ... Лист;1", counts)
     End Sub
+    ''' <summary>Toolbar 13 turns the current row into the sheet break, 16 puts the material list's heading
+    ''' with its marker into the next row; the cursor moves on each time.</summary>
+    <Fact>
+    Public Sub SheetBreakAndHeadingRows()
+        Dim rows As String = ""
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   f.DBGrid1.RowCount = 1
+                   f.DBGrid1.CurrentCell = f.DBGrid1(2, 0)
+                   Toolbar(f, 13)
+                   f.combo1.Text = "Детали"
+                   Toolbar(f, 16)
+                   rows = String.Join(";", Enumerable.Range(0, 2).Select(Function(r) f.DBGrid1(0, r).Value & "|" & f.DBGrid1(2, r).Value)) & ";" & f.DBGrid1.CurrentCell.RowIndex
+               End Sub)
+        Assert.Equal("-----|ДРУГОЙ ЛИСТ;^|Детали;2", rows)
+    End Sub
 End Class
