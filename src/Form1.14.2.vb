@@ -340,14 +340,23 @@ errorcd:
     'директория с ключами
     Private Sub m_kl_dir_Click(sender As Object, e As EventArgs) Handles m_kl_dir.Click
 
-        ' The quotes keep paths with spaces as one argument.
-        Shell("explorer.exe """ + stempdir_ + """", vbMaximizedFocus)
+        ' The quotes keep paths with spaces as one argument. Under Linux the folder goes to xdg-open,
+        ' as documents do in zap.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" + stempdir_.Replace("\", "/") + """")
+        Else
+            Shell("explorer.exe """ + stempdir_ + """", vbMaximizedFocus)
+        End If
 
     End Sub
 
     'папка для запуска программы
     Private Sub m_papka_Click(sender As Object, e As EventArgs) Handles m_papka.Click
-        Shell("explorer.exe """ + stempdir_ + """", vbMaximizedFocus)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", """" + stempdir_.Replace("\", "/") + """")
+        Else
+            Shell("explorer.exe """ + stempdir_ + """", vbMaximizedFocus)
+        End If
     End Sub
 
     Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton2.Click

@@ -427,6 +427,7 @@ ec:
 
         Exit Sub
 l1:
+        FileClose(1)
         MsgBox("Ошибка записи файла.", MsgBoxStyle.Critical, "Ошибка записи")
         On Error GoTo 0
         Exit Sub

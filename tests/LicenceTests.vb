@@ -29,7 +29,7 @@ Public Class LicenceTests
         IO.File.WriteAllText(Module1.stempdir_ & "key.key", String.Concat(url.Select(Function(c) Format(AscW(c), "000"))) & vbCrLf)
     End Sub
 
-    Private Shared Function FreePort() As Integer
+    Friend Shared Function FreePort() As Integer
         Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         l.Start()
         FreePort = CType(l.LocalEndpoint, Net.IPEndPoint).Port
@@ -79,19 +79,88 @@ Public Class LicenceTests
                End Sub)
     End Sub
 
-    ''' <summary>The key request shows the fingerprint that Timer10 hands over, the account and the network.</summary>
+    ''' <summary>Answers the next file dialog d shows (a timer of the test, ticking in the dialog's
+    ''' loop): types the file's path and presses Open or Save.</summary>
+    Private Shared Sub Choose(ByVal d As FileDialog, ByVal file As String)
+        d.InitialDirectory = IO.Path.GetDirectoryName(file)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim box = CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(d), ComboBox)
+                               If box.FindForm() Is Nothing OrElse Not box.FindForm().Visible Then Exit Sub
+                               t.Stop()
+                               box.Text = file
+                               CType(GetType(FileDialog).GetField("mwfFileView", Hidden).GetValue(d), ListView).SelectedItems.Clear()
+                               CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(d), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>The key request shows the fingerprint that Timer10 hands over, the account and the
+    ''' network. Saved as the .pkl file chosen, the request text is written, but its coding with the
+    ''' processor's name, which the registry does not give here, fails: the error is told and the
+    ''' file is closed.</summary>
     <Fact>
     Public Sub KeyRequestShowsTheFingerprint()
         Ui.Run(Sub()
                    Dim f = Spec.My.MyProject.Forms.Form1
-                   Ui.Answer("OK", "No")
+                   Dim pkl = IO.Path.Combine(Ui.WorkDir, "request")
+                   Ui.Answer("OK", "Yes")
+                   Choose(f.CD1Save, pkl)
                    Dim seen = Shown(Sub() f.m_kl_ish.PerformClick())
                    Assert.Contains("Ключ: Key: SP_1.10.0* " & Format(Field(f, "dsys"), "0") & "*", seen)
                    Assert.Contains("STATUS: ", seen)
                    Assert.Contains("NET: Other", seen)
                    Assert.Contains("Параметры ключа: Сохранить параметры ключа в файл на диск ?", seen)
                    Assert.True(f.kl.Enabled)
+                   Assert.EndsWith("Ошибка записи: Ошибка записи файла.", seen)
+                   Assert.StartsWith("""Key: SP_1.10.0* " & Format(Field(f, "dsys"), "0") & "*", IO.File.ReadAllText(pkl & ".pkl"))
                End Sub)
+    End Sub
+
+    ''' <summary>The key file chosen is copied into the working folder as key.key, which the next start
+    ''' reads (StartTests: the key server it names refuses).</summary>
+    <Fact>
+    Public Sub ChosenKeyFileIsInstalled()
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   Dim k = IO.Path.Combine(Ui.WorkDir, "dl", "key.key")
+                   IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(k))
+                   IO.File.WriteAllText(k, "104116116112058047047049050055046048046048046049047" & vbCrLf) ' http://127.0.0.1/
+                   Ui.Answer("OK")
+                   Choose(f.CD1Open, k)
+                   Assert.Contains("Ключ скопирован успешно", Shown(Sub() f.m_kl_reg.PerformClick()))
+                   Assert.Equal(IO.File.ReadAllText(k), IO.File.ReadAllText(Module1.stempdir_ & "key.key"))
+                   IO.File.Delete(Module1.stempdir_ & "key.key")
+               End Sub)
+    End Sub
+
+    ''' <summary>A key file of another name is refused.</summary>
+    <Fact>
+    Public Sub KeyFileOfAnotherNameIsRefused()
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   IO.File.WriteAllText(IO.Path.Combine(Ui.WorkDir, "a.key"), "")
+                   Ui.Answer("OK")
+                   Choose(f.CD1Open, IO.Path.Combine(Ui.WorkDir, "a.key"))
+                   Assert.Contains("Имя файла должно быть key.key.", Shown(Sub() f.m_kl_reg.PerformClick()))
+                   Assert.False(IO.File.Exists(Module1.stempdir_ & "key.key"))
+               End Sub)
+    End Sub
+
+    ''' <summary>The key folder opens with the system's opener (a stand-in for xdg-open on the PATH).</summary>
+    <Fact>
+    Public Sub KeyFolderOpensWithTheSystemOpener()
+        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), "spec_opener_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(bin)
+        IO.File.WriteAllText(bin & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > """ & bin & "/opened""" & vbLf)
+        Shell("chmod +x """ & bin & "/xdg-open""", AppWinStyle.Hide, True)
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Ui.Run(Sub() Spec.My.MyProject.Forms.Form1.m_kl_dir.PerformClick())
+        For i = 1 To 50
+            If IO.File.Exists(bin & "/opened") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal(Ui.WorkDir & "/", IO.File.ReadAllText(bin & "/opened").Trim())
     End Sub
 
     ''' <summary>A local answer key that the check does not accept leaves the key menu shown.</summary>

@@ -1,4 +1,5 @@
 Imports System.Diagnostics
+Imports System.Linq
 Imports System.Threading
 
 Public Class StartTests
@@ -7,20 +8,59 @@ Public Class StartTests
     <Fact>
     Public Sub StartOpensTheMainWindow()
         IO.File.Delete(IO.Path.Combine(Ui.WorkDir, "key.key"))
-        Dim p = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Spec.exe") & """") With {.UseShellExecute = False})
+        Dim p = Start("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Spec.exe") & """")
         Try
-            Dim shown = False
-            For i = 1 To 60
-                Thread.Sleep(500)
-                Dim x = Process.Start(New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                shown = x.StandardOutput.ReadToEnd().Contains(" - ()""")
-                If shown Then Exit For
-            Next
-            Assert.True(shown, "the main window did not open")
+            Assert.True(Shows(" - ()"""), "the main window did not open")
             Thread.Sleep(3000)
             Assert.False(p.HasExited, "the program ended on its own")
         Finally
             If Not p.HasExited Then p.Kill()
         End Try
     End Sub
+
+    ''' <summary>The key check at start, with key.key naming the refusing key server (refusing) or an
+    ''' address where nothing answers (no network): the message "Ключ не обнаружен…" or "Ошибка
+    ''' подключения к интернету…" (both titled "Проверка ключа"; their text can't be read from outside
+    ''' the program), answered Yes, opens the main window without a key; answered No, ends the program.
+    ''' A window manager makes keyhttp the active window, as on a desktop, which starts the check.</summary>
+    <Theory>
+    <InlineData(True, "Yes")>
+    <InlineData(True, "No")>
+    <InlineData(False, "Yes")>
+    <InlineData(False, "No")>
+    Public Sub KeyCheckAtStart(ByVal refusing As Boolean, ByVal answer As String)
+        Dim port = LicenceTests.FreePort()
+        Dim srv = If(refusing, New KeyServer(port), Nothing)
+        IO.Directory.CreateDirectory(Ui.WorkDir)
+        IO.File.WriteAllText(IO.Path.Combine(Ui.WorkDir, "key.key"), String.Concat(("http://127.0.0.1:" & port & "/").Select(Function(c) Format(AscW(c), "000"))) & vbCrLf)
+        Dim wm = Start("evilwm", "-fn fixed")
+        Dim p = Start("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Spec.exe") & """")
+        Try
+            Assert.True(Shows("""Проверка ключа"""), "no key check message")
+            Start("xdotool", "search --name ^" & answer & "$ mousemove --window %1 5 5 click 1").WaitForExit()
+            If answer = "Yes" Then
+                Assert.True(Shows(" - ()"""), "the main window did not open")
+                Assert.False(p.HasExited, "the program ended")
+            Else
+                Assert.True(p.WaitForExit(10000), "the program did not end")
+            End If
+        Finally
+            If Not p.HasExited Then p.Kill()
+            wm.Kill()
+            If srv IsNot Nothing Then srv.Dispose()
+        End Try
+    End Sub
+
+    Private Shared Function Start(ByVal file As String, ByVal args As String, Optional ByVal output As Boolean = False) As Process
+        Return Process.Start(New ProcessStartInfo(file, args) With {.UseShellExecute = False, .RedirectStandardOutput = output})
+    End Function
+
+    ''' <summary>True once a window whose name holds text is on the screen (30 s at most).</summary>
+    Private Shared Function Shows(ByVal text As String) As Boolean
+        For i = 1 To 60
+            Thread.Sleep(500)
+            If Start("xwininfo", "-root -tree", True).StandardOutput.ReadToEnd().Contains(text) Then Return True
+        Next
+        Return False
+    End Function
 End Class
