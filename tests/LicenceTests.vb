@@ -81,7 +81,7 @@ Public Class LicenceTests
 
     ''' <summary>Answers the next file dialog d shows (a timer of the test, ticking in the dialog's
     ''' loop): types the file's path and presses Open or Save.</summary>
-    Private Shared Sub Choose(ByVal d As FileDialog, ByVal file As String)
+    Friend Shared Sub Choose(ByVal d As FileDialog, ByVal file As String)
         d.InitialDirectory = IO.Path.GetDirectoryName(file)
         Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
