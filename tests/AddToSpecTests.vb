@@ -1,5 +1,4 @@
 Imports System.Linq
-Imports System.Reflection
 Imports Mono.Data.Sqlite
 
 ''' <summary>
@@ -8,7 +7,6 @@ Imports Mono.Data.Sqlite
 ''' becomes the current row of DBGrid1 and the cursor moves on to the next one.
 ''' </summary>
 Public Class AddToSpecTests
-    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
     ''' <summary>Puts the rows into a table of data.mdb, clicks toolbar button n and then runs the
     ''' test; the rows are taken out again afterwards.</summary>
@@ -30,7 +28,7 @@ Public Class AddToSpecTests
                        Dim f = Spec.My.MyProject.Forms.Form1
                        f.DBGrid1.RowCount = 1
                        f.DBGrid1.CurrentCell = f.DBGrid1(0, 0)
-                       GetType(Spec.Form1).GetMethod("ToolStrip1_ItemClicked", Hidden).Invoke(f, {f.ToolStrip1, New ToolStripItemClickedEventArgs(f.ToolStrip1.Items("ToolStripButton" & n))})
+                       Toolbar(n)
                        test(f)
                    End Sub)
         Finally
@@ -49,7 +47,7 @@ Public Class AddToSpecTests
         Dim j = f.DBGrid1.CurrentCell.RowIndex
         f.DBGrid2.CurrentCell = f.DBGrid2(0, k)
         Ui.Answer(answers)
-        GetType(Spec.Form1).GetMethod("DBGrid2_MouseDoubleClick", Hidden).Invoke(f, {f.DBGrid2, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)})
+        Handler(f, "DBGrid2_MouseDoubleClick", f.DBGrid2, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
         Return String.Join("|", Enumerable.Range(1, 5).Select(Function(c) If(c < 3, CStr(f.DBGrid1(c, j).Value), CStr(f.DBGrid1(c, j).Value).Replace(",", "."))))
     End Function
 

@@ -16,7 +16,7 @@ Public Class Catalogue1Tests
         Ui.Run(Sub()
                    Dim f = Spec.My.MyProject.Forms.Form1
                    Ui.Answer(pre)
-                   GetType(Spec.Form1).GetMethod("ToolStrip1_ItemClicked", Flags).Invoke(f, {f.ToolStrip1, New ToolStripItemClickedEventArgs(f.ToolStrip1.Items("ToolStripButton" & n))})
+                   Toolbar(n)
                    f.Combo2.Enabled = False
                    GetType(Spec.Form1).GetField("DBGrid2_Col", Flags).SetValue(f, CShort(9))
                End Sub)

@@ -12,7 +12,7 @@ Public Class CatalogueDataTests
         Dim t As DataTable = Nothing
         Ui.Run(Sub()
                    Dim f1 = Spec.My.MyProject.Forms.Form1
-                   GetType(Spec.Form1).GetMethod("ToolStrip1_ItemClicked", Hidden).Invoke(f1, {f1.ToolStrip1, New ToolStripItemClickedEventArgs(f1.ToolStrip1.Items("ToolStripButton29"))})
+                   Toolbar(29)
                    t = CType(f1.DBGrid2.DataSource, DataTable)
                End Sub)
         Assert.Equal("h, мм|b, мм|s, мм|Масса 1м, кг|ОАО ""ММК""", String.Join("|", t.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName)))

@@ -16,7 +16,7 @@ Public Class KeyRequestTests
                        Dim f = Spec.My.MyProject.Forms.Form1
                        Dim pkl = IO.Path.Combine(Ui.WorkDir, "request2")
                        Ui.Answer("OK", "Yes")
-                       LicenceTests.Choose(f.CD1Save, pkl)
+                       Choose(f.CD1Save, pkl)
                        f.m_kl_ish.PerformClick()
                        Assert.DoesNotContain("Ошибка записи", String.Join("|", Ui.Seen))
                        Dim lines = IO.File.ReadAllLines(pkl & ".pkl").ToList()

@@ -79,22 +79,6 @@ Public Class LicenceTests
                End Sub)
     End Sub
 
-    ''' <summary>Answers the next file dialog d shows (a timer of the test, ticking in the dialog's
-    ''' loop): types the file's path and presses Open or Save.</summary>
-    Friend Shared Sub Choose(ByVal d As FileDialog, ByVal file As String)
-        d.InitialDirectory = IO.Path.GetDirectoryName(file)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim box = CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(d), ComboBox)
-                               If box.FindForm() Is Nothing OrElse Not box.FindForm().Visible Then Exit Sub
-                               t.Stop()
-                               box.Text = file
-                               CType(GetType(FileDialog).GetField("mwfFileView", Hidden).GetValue(d), ListView).SelectedItems.Clear()
-                               CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(d), Button).PerformClick()
-                           End Sub
-        t.Start()
-    End Sub
-
     ''' <summary>The key request shows the fingerprint that Timer10 hands over, the account and the
     ''' network. Saved as the .pkl file chosen, the request text is written, but its coding with the
     ''' processor's name, which the registry does not give here, fails: the error is told and the

@@ -166,10 +166,6 @@ Public Class NodesTests
                End Sub)
     End Sub
 
-    Private Shared Sub Handler(ByVal f As Object, ByVal name As String)
-        f.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
-    End Sub
-
     Private Shared Property Field(ByVal f As Object, ByVal name As String) As Object
         Get
             Return f.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)

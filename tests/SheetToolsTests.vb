@@ -5,14 +5,6 @@ Imports System.Reflection
 Public Class SheetToolsTests
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    Private Shared Sub Handler(ByVal f As Object, ByVal name As String)
-        f.GetType().GetMethod(name, Hidden).Invoke(f, {f, EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub Toolbar(ByVal f As Spec.Form1, ByVal n As Integer)
-        GetType(Spec.Form1).GetMethod("ToolStrip1_ItemClicked", Hidden).Invoke(f, {f.ToolStrip1, New ToolStripItemClickedEventArgs(f.ToolStrip1.Items("ToolStripButton" & n))})
-    End Sub
-
     ''' <summary>Fills rows 1.. with columns 0–5 (text "a|b|c|d|e|f"), sets the range first..last
     ''' (1-based) with Command4/Command5 and leaves the current cell on row cur.</summary>
     Private Shared Function Sheet(ByVal first As Integer, ByVal last As Integer, ByVal cur As Integer, ByVal ParamArray rows As String()) As Spec.Form1
@@ -69,17 +61,8 @@ Public Class SheetToolsTests
         Dim txt = IO.Path.Combine(IO.Path.GetTempPath(), "spec_rows_" & Guid.NewGuid().ToString("N") & ".txt")
         Ui.Run(Sub()
                    Dim f = Sheet(2, 3, 1, "П1||Уголок 50x5|1|3,77|3,77", "П2|ГОСТ 8509-93|Уголок 63x5|2|4,81|9,62", "П3||Лист 10|1||", "П4||Лист 12|1||")
-                   ' The save dialog: the file name typed into its name box, then Save.
-                   Dim t As New Timer With {.Interval = 100}
-                   AddHandler t.Tick, Sub()
-                                          For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                              d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = txt
-                                              CType(d.AcceptButton, Button).PerformClick()
-                                          Next
-                                      End Sub
-                   t.Start()
+                   Choose(f.CD1Save, txt)
                    Handler(f, "m_to_txt_Click")
-                   t.Stop()
                End Sub)
         Assert.Equal({"П2|ГОСТ 8509-93|Уголок 63x5|2|4,81|9,62", "П3||Лист 10|1||"}, IO.File.ReadAllLines(txt))
     End Sub
@@ -132,7 +115,7 @@ Public Class SheetToolsTests
                    Next
                    f.DBGrid1.CurrentCell = f.DBGrid1(0, 0)
                    Ui.Answer("0", "No")
-                   Toolbar(f, 10)
+                   Toolbar(10)
                    lsp = IO.File.ReadAllText(Spec.Module1.stempdir_ & "spec.lsp")
                    Assert.Equal(lsp, IO.File.ReadAllText(Spec.Module1.sdir_ & "spec.lsp"))
                    Assert.Equal(lsp, IO.File.ReadAllText(Spec.Module1.stempdir_common & "spec.lsp"))
@@ -187,11 +170,11 @@ Public Class SheetToolsTests
         Ui.Run(Sub()
                    Dim f = Sheet(1, 1, 1, "1||Уголок", "2||Лист")
                    Ui.Answer("No")
-                   Toolbar(f, 7)
+                   Toolbar(7)
                    f.DBGrid1.CurrentCell = f.DBGrid1(2, 1)
                    counts = f.DBGrid1.RowCount & " " & f.Frame1.Text
                    Ui.Answer("Yes")
-                   Toolbar(f, 7)
+                   Toolbar(7)
                    counts &= ";" & f.DBGrid1.RowCount
                End Sub)
         Assert.Equal("3 Спецификация - строка  2 из  2 ... Лист;1", counts)
@@ -205,9 +188,9 @@ Public Class SheetToolsTests
                    Dim f = Spec.My.MyProject.Forms.Form1
                    f.DBGrid1.RowCount = 1
                    f.DBGrid1.CurrentCell = f.DBGrid1(2, 0)
-                   Toolbar(f, 13)
+                   Toolbar(13)
                    f.combo1.Text = "Детали"
-                   Toolbar(f, 16)
+                   Toolbar(16)
                    rows = String.Join(";", Enumerable.Range(0, 2).Select(Function(r) f.DBGrid1(0, r).Value & "|" & f.DBGrid1(2, r).Value)) & ";" & f.DBGrid1.CurrentCell.RowIndex
                End Sub)
         Assert.Equal("-----|ДРУГОЙ ЛИСТ;^|Детали;2", rows)

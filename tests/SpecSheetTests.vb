@@ -5,10 +5,6 @@ Imports System.Reflection
 Public Class SpecSheetTests
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    Private Shared Sub Handler(ByVal f As Object, ByVal name As String)
-        f.GetType().GetMethod(name, Hidden).Invoke(f, {f, EventArgs.Empty})
-    End Sub
-
     ''' <summary>Three rows saved as a.spc come back when a.spc is opened on a new sheet, and a.spc heads the recent files.</summary>
     <Fact>
     Public Sub SavedRowsComeBackWhenTheFileIsOpened()
@@ -83,9 +79,9 @@ Public Class SpecSheetTests
                        f.DBGrid1(0, r).Value = "П" & r
                    Next
                    Handler(f, "DBGrid1_GotFocus")
-                   For Each b In {"ToolStripButton8", "ToolStripButton9"}
+                   For Each b In {8, 9}
                        f.DBGrid1.CurrentCell = f.DBGrid1(0, 1)
-                       GetType(Spec.Form1).GetMethod("ToolStrip1_ItemClicked", Hidden).Invoke(f, {f.ToolStrip1, New ToolStripItemClickedEventArgs(f.ToolStrip1.Items(b))})
+                       Toolbar(b)
                        after &= String.Join(",", Enumerable.Range(0, f.DBGrid1.RowCount - 1).Select(Function(r) CStr(f.DBGrid1(0, r).Value & ""))) & ";"
                    Next
                End Sub)

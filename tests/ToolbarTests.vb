@@ -17,15 +17,6 @@ Public Class ToolbarTests
         Return Spec.My.MyProject.Forms.Form1
     End Function
 
-    ''' <summary>Clicks toolbar button n as the user does.</summary>
-    Private Shared Sub Click(ByVal n As Integer)
-        Call Handler(F1(), "ToolStrip1_ItemClicked", F1().ToolStrip1, New ToolStripItemClickedEventArgs(F1().ToolStrip1.Items("ToolStripButton" & n)))
-    End Sub
-
-    Private Shared Sub Handler(ByVal f As Object, ByVal name As String, Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing)
-        f.GetType().GetMethod(name, Hidden).Invoke(f, {sender, If(e, EventArgs.Empty)})
-    End Sub
-
     Private Shared Function Field(ByVal f As Object, ByVal name As String) As Object
         Return f.GetType().GetField(name, Hidden).GetValue(f)
     End Function
@@ -64,7 +55,7 @@ Public Class ToolbarTests
         Ui.Run(Sub() doc = Spec.Module1.sdir_ & "help_AC.pdf")
         IO.File.WriteAllText(doc, "%PDF")
         Try
-            Ui.Run(Sub() Click(2))
+            Ui.Run(Sub() Toolbar(2))
             For i = 1 To 50
                 If IO.File.Exists(bin & "/opened") Then Exit For
                 Threading.Thread.Sleep(100)
@@ -81,7 +72,7 @@ Public Class ToolbarTests
         ' Button 45: the standard from the folder of standards (sbase), which holds no such file.
         Ui.Run(Sub()
                    Spec.Module2.data2_RecordSource = "форматы"
-                   Click(45)
+                   Toolbar(45)
                End Sub)
         Assert.Contains(Ui.Seen, Function(s) s.StartsWith("Ошибка: Не найден искомый файл справочной информации") And s.EndsWith("14098-2014.pdf"))
     End Sub
@@ -92,14 +83,14 @@ Public Class ToolbarTests
         Ui.Run(Sub() file = Spec.Module1.sdir_ & "blank")
         Try
             Ui.Run(Sub()
-                       Click(1)
+                       Toolbar(1)
                        Dim f2 = Spec.My.MyProject.Forms.Form2
                        Assert.True(f2.Visible)
                        f2.Text1.Text = "КМ-12"
                        f2.Text2.Text = "Иванов"
                        f2.Command1.PerformClick()
                        Assert.False(f2.Visible)
-                       Click(1)
+                       Toolbar(1)
                        Assert.Equal({"КМ-12", "Иванов"}, {Spec.My.MyProject.Forms.Form2.Text1.Text, Spec.My.MyProject.Forms.Form2.Text2.Text})
                        Spec.My.MyProject.Forms.Form2.Close()
                    End Sub)
@@ -118,7 +109,7 @@ Public Class ToolbarTests
                                                           f.List1.SelectedIndex = 2
                                                           f.Command1.PerformClick()
                                                       End Sub)
-                   Click(32)
+                   Toolbar(32)
                    tm.Dispose()
                    Assert.True(F1().Enabled)
                    Assert.Equal("Трубы электросварные из коррозийно-стойкой стали ГОСТ 11068-81", F1().Frame2.Text)
@@ -133,7 +124,7 @@ Public Class ToolbarTests
     Public Sub ClosingForm10WithoutAChoiceLoadsTheSecondSeries()
         Ui.Run(Sub()
                    Dim tm = WhenOpen(Of Spec.Form10)(Sub(f) f.Close())
-                   Click(58)
+                   Toolbar(58)
                    tm.Dispose()
                    Assert.Equal(0, CInt(Spec.Module2.ifr))
                    Assert.True(F1().Enabled)
@@ -195,7 +186,7 @@ Public Class ToolbarTests
     <Fact>
     Public Sub EmbeddedPartsPickerLoadsTheChosenSeries()
         Ui.Run(Sub()
-                   Click(40)
+                   Toolbar(40)
                    Dim f3 = Spec.My.MyProject.Forms.Form3
                    Assert.True(f3.Visible And f3.VS1.Visible)
                    Assert.False(F1().Enabled)
@@ -212,9 +203,9 @@ Public Class ToolbarTests
     <Fact>
     Public Sub SchemeButtonShowsTheSchemeInForm3()
         Ui.Run(Sub()
-                   Click(57)
+                   Toolbar(57)
                    Assert.True(F1().ToolStripButton12.Enabled)
-                   Click(12)
+                   Toolbar(12)
                    Dim f3 = Spec.My.MyProject.Forms.Form3
                    Assert.Equal("Плиты тротуарные", f3.Text)
                    Assert.True(f3.Visible)
@@ -228,8 +219,8 @@ Public Class ToolbarTests
     <Fact>
     Public Sub SchemeButtonShowsTheSchemeInFrm2()
         Ui.Run(Sub()
-                   Click(65)
-                   Click(12)
+                   Toolbar(65)
+                   Toolbar(12)
                    Dim f = Spec.My.MyProject.Forms.Frm2
                    Assert.Equal("Ступени сборные железобетонные", f.Text)
                    Assert.True(f.Visible)
@@ -244,8 +235,8 @@ Public Class ToolbarTests
         Sql("insert into [окна металлические] (Марка) values ('ОМ1')")
         Try
             Ui.Run(Sub()
-                       Click(43)
-                       Click(14)
+                       Toolbar(43)
+                       Toolbar(14)
                        Dim f4 = Spec.My.MyProject.Forms.Form4
                        Assert.True(f4.Visible)
                        Assert.False(F1().Enabled)
@@ -263,7 +254,7 @@ Public Class ToolbarTests
         Try
             Ui.Run(Sub()
                        Spec.Module2.data2_RecordSource = "[Плиты тротуарные]"
-                       Click(11)
+                       Toolbar(11)
                        Dim f5 = Spec.My.MyProject.Forms.Form5
                        Assert.True(f5.Visible And Not F1().Visible)
                        Ui.Answer("6", "150")
@@ -275,7 +266,7 @@ Public Class ToolbarTests
                        Assert.Equal(56, CInt(Spec.Module1.ibut))
                        Assert.Equal(0, F1().DBGrid2.CurrentCell.RowIndex)
                        ' The search turns the scheme button on; this table has no scheme.
-                       Click(12)
+                       Toolbar(12)
                        Assert.True(F1().Enabled)
                    End Sub)
         Finally

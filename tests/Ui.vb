@@ -75,6 +75,35 @@ Public Module Ui
         Loop
     End Sub
 
+    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
+    ''' <summary>Runs f's event handler name as its control raises it (sender f unless given).</summary>
+    Public Sub Handler(ByVal f As Object, ByVal name As String, Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing)
+        f.GetType().GetMethod(name, Hidden).Invoke(f, {If(sender, f), If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>Clicks button n of the main window's toolbar as the user does.</summary>
+    Public Sub Toolbar(ByVal n As Integer)
+        Dim f = Spec.My.MyProject.Forms.Form1
+        Handler(f, "ToolStrip1_ItemClicked", f.ToolStrip1, New ToolStripItemClickedEventArgs(f.ToolStrip1.Items("ToolStripButton" & n)))
+    End Sub
+
+    ''' <summary>Answers the next file dialog d shows (a timer of the test, ticking in the dialog's
+    ''' loop): types the file's path and presses Open or Save.</summary>
+    Public Sub Choose(ByVal d As FileDialog, ByVal file As String)
+        d.InitialDirectory = IO.Path.GetDirectoryName(file)
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim box = CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(d), ComboBox)
+                               If box.FindForm() Is Nothing OrElse Not box.FindForm().Visible Then Exit Sub
+                               t.Stop()
+                               box.Text = file
+                               CType(GetType(FileDialog).GetField("mwfFileView", Hidden).GetValue(d), ListView).SelectedItems.Clear()
+                               CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(d), Button).PerformClick()
+                           End Sub
+        t.Start()
+    End Sub
+
     Private Sub Reply(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             Dim isBox = f.GetType().Name = "MessageBoxForm" OrElse (f.GetType() Is GetType(Form) AndAlso f.Modal)
