@@ -343,7 +343,7 @@ errorcd:
         ' The quotes keep paths with spaces as one argument. Under Linux the folder goes to xdg-open,
         ' as documents do in zap.
         If Environment.OSVersion.Platform = PlatformID.Unix Then
-            System.Diagnostics.Process.Start("xdg-open", """" + stempdir_.Replace("\", "/") + """")
+            xdg_open(stempdir_)
         Else
             Shell("explorer.exe """ + stempdir_ + """", vbMaximizedFocus)
         End If
@@ -352,11 +352,7 @@ errorcd:
 
     'папка для запуска программы
     Private Sub m_papka_Click(sender As Object, e As EventArgs) Handles m_papka.Click
-        If Environment.OSVersion.Platform = PlatformID.Unix Then
-            System.Diagnostics.Process.Start("xdg-open", """" + stempdir_.Replace("\", "/") + """")
-        Else
-            Shell("explorer.exe """ + stempdir_ + """", vbMaximizedFocus)
-        End If
+        m_kl_dir_Click(sender, e)
     End Sub
 
     Private Sub ToolStripButton2_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton2.Click

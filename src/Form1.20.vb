@@ -12,10 +12,15 @@ Partial Friend Class Form1
             Exit Sub
         End If
         If Environment.OSVersion.Platform = PlatformID.Unix Then
-            System.Diagnostics.Process.Start("xdg-open", """" + szap.Replace("\", "/") + """")
+            xdg_open(szap)
         Else
             System.Diagnostics.Process.Start(szap)
         End If
+    End Sub
+
+    ''' <summary>Hands a file or folder to the Linux system opener.</summary>
+    Private Sub xdg_open(ByVal s As String)
+        System.Diagnostics.Process.Start("xdg-open", """" + s.Replace("\", "/") + """")
     End Sub
 
     ''' <summary>
