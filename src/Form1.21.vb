@@ -431,7 +431,7 @@ Partial Friend Class Form1
     ''' <summary>
     ''' Shared flow of the fasteners ordered in pieces with the mass of 1000 pieces in column mas.
     ''' </summary>
-    Private Sub krep(ByVal gost As String, ByVal nazv As String, ByVal vopros As String, ByVal mas As Short)
+    Private Sub krep(ByVal gost As String, ByVal nazv As String, ByVal vopros As String, ByVal mas As Short, Optional ByVal fm4 As String = "0.0000", Optional ByVal fm5 As String = "0.000")
         Dim s10 As String
         For i As Short = 0 To 5
             DBGrid1_Col = i
@@ -448,9 +448,9 @@ Partial Friend Class Form1
                     DBGrid2_Col = mas
                 Case 4
                     ' 62.4 kg per 1000 gives 0.0624 for one and 6.240 for 100.
-                    Text1(4).Text = Format(Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) / 1000, "0.0000")
+                    Text1(4).Text = Format(Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) / 1000, fm4)
                 Case 5
-                    Text1(5).Text = Format(Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) / 1000 * Val(s10), "0.000")
+                    Text1(5).Text = Format(Val(DBGrid2.Item(DBGrid2_Col, DBGrid2_row).Value) / 1000 * Val(s10), fm5)
             End Select
         Next i
     End Sub

@@ -166,29 +166,7 @@ Partial Friend Class Form1
 
     ''' <summary>Studs (ibut 100): column 0 thread diameter, 1 length, 2 mass of 1000 pieces.</summary>
     Private Sub shpil()
-        Dim s10 As String
-        For i As Short = 0 To 5
-            DBGrid1_Col = i
-            Select Case i
-                Case 0
-                Case 1
-                    Text1(1).Text = "ГОСТ 22042-76"
-                Case 2
-                    DBGrid2_Col = 0
-                    Text1(2).Text = "Шпилька M" & DBGrid2(DBGrid2_Col, DBGrid2_row).Value & "x"
-                    DBGrid2_Col = 1
-                    Text1(2).Text = Text1(2).Text & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
-                Case 3
-                    s10 = InputBox("Введите количество шпилек, шт :", "Заполнение спецификации")
-                    If s10 = "" Then Exit Sub
-                    Text1(3).Text = s10
-                Case 4
-                    DBGrid2_Col = 2
-                    Text1(4).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value) / 1000, "0.0#####")
-                Case 5
-                    Text1(5).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value) * Val(s10) / 1000, "0.0#####")
-            End Select
-        Next i
+        krep("ГОСТ 22042-76", "Шпилька M" & DBGrid2(0, DBGrid2_row).Value & "x" & DBGrid2(1, DBGrid2_row).Value, "Введите количество шпилек, шт :", 2, "0.0#####", "0.0#####")
     End Sub
 
     ''' <summary>Porous rubber gaskets (ibut 107): column 0 mark, 1 section, 2 mass of 1 m.</summary>
@@ -251,54 +229,12 @@ Partial Friend Class Form1
 
     ''' <summary>Building nails (ibut 112): column 0 diameter, 1 length, 2 mass of 1000 pieces.</summary>
     Private Sub gvozdi()
-        Dim s10 As String
-        For i As Short = 0 To 5
-            DBGrid1_Col = i
-            Select Case i
-                Case 0
-                Case 1
-                    Text1(1).Text = "ГОСТ 4028-63"
-                Case 2
-                    DBGrid2_Col = 0
-                    Text1(2).Text = "Гвоздь " & DBGrid2(DBGrid2_Col, DBGrid2_row).Value & "x"
-                    DBGrid2_Col = 1
-                    Text1(2).Text = Text1(2).Text & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
-                Case 3
-                    s10 = InputBox("Введите количество гвоздей, шт :", "Заполнение спецификации")
-                    If s10 = "" Then Exit Sub
-                    Text1(3).Text = s10
-                Case 4
-                    DBGrid2_Col = 2
-                    Text1(4).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value) / 1000, "0.0#####")
-                Case 5
-                    Text1(5).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value) * Val(s10) / 1000, "0.0#####")
-            End Select
-        Next i
+        krep("ГОСТ 4028-63", "Гвоздь " & DBGrid2(0, DBGrid2_row).Value & "x" & DBGrid2(1, DBGrid2_row).Value, "Введите количество гвоздей, шт :", 2, "0.0#####", "0.0#####")
     End Sub
 
     ''' <summary>Wing nuts (ibut 114): column 0 thread, 1 mass of 1000 pieces.</summary>
     Private Sub barash()
-        Dim s10 As String
-        For i As Short = 0 To 5
-            DBGrid1_Col = i
-            Select Case i
-                Case 0
-                Case 1
-                    Text1(1).Text = "ГОСТ 3032-76"
-                Case 2
-                    DBGrid2_Col = 0
-                    Text1(2).Text = "Гайка-барашек " & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
-                Case 3
-                    s10 = InputBox("Введите количество гаек, шт :", "Заполнение спецификации")
-                    If s10 = "" Then Exit Sub
-                    Text1(3).Text = s10
-                Case 4
-                    DBGrid2_Col = 1
-                    Text1(4).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value) / 1000, "0.0#####")
-                Case 5
-                    Text1(5).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value) * Val(s10) / 1000, "0.0#####")
-            End Select
-        Next i
+        krep("ГОСТ 3032-76", "Гайка-барашек " & DBGrid2(0, DBGrid2_row).Value, "Введите количество гаек, шт :", 1, "0.0#####", "0.0#####")
     End Sub
 
     ''' <summary>Barbed wire (ibut 115): column 0 mark, 1 wire diameter, 2 mass of 1 m.</summary>
@@ -360,6 +296,13 @@ Partial Friend Class Form1
     ''' 2 mass of one piece.
     ''' </summary>
     Private Sub shb()
+        ogneup("Кирпич ШБ-", "Введите количество изделий, шт :")
+    End Sub
+
+    ''' <summary>
+    ''' Shared flow of the bricks of ГОСТ 8691-73: column 0 mark after slovo, 1 sizes, 2 mass of one piece.
+    ''' </summary>
+    Private Sub ogneup(ByVal slovo As String, ByVal vopros As String)
         Dim s10 As String
         For i As Short = 0 To 5
             DBGrid1_Col = i
@@ -369,11 +312,11 @@ Partial Friend Class Form1
                     Text1(1).Text = "ГОСТ 8691-73"
                 Case 2
                     DBGrid2_Col = 0
-                    Text1(2).Text = "Кирпич ШБ-" & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
+                    Text1(2).Text = slovo & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
                     DBGrid2_Col = 1
                     Text1(2).Text = Text1(2).Text & " " & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
                 Case 3
-                    s10 = InputBox("Введите количество изделий, шт :", "Заполнение спецификации")
+                    s10 = InputBox(vopros, "Заполнение спецификации")
                     If s10 = "" Then Exit Sub
                     Text1(3).Text = s10
                 Case 4
@@ -437,29 +380,7 @@ Partial Friend Class Form1
     ''' Fireclay bricks (ibut 122, table кирпич_ш): column 0 mark, 1 sizes, 2 mass of one brick.
     ''' </summary>
     Private Sub shamot()
-        Dim s10 As String
-        For i As Short = 0 To 5
-            DBGrid1_Col = i
-            Select Case i
-                Case 0
-                Case 1
-                    Text1(1).Text = "ГОСТ 8691-73"
-                Case 2
-                    DBGrid2_Col = 0
-                    Text1(2).Text = "Кирпич шамотный " & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
-                    DBGrid2_Col = 1
-                    Text1(2).Text = Text1(2).Text & " " & DBGrid2(DBGrid2_Col, DBGrid2_row).Value
-                Case 3
-                    s10 = InputBox("Введите количество кирпича, шт :", "Заполнение спецификации")
-                    If s10 = "" Then Exit Sub
-                    Text1(3).Text = s10
-                Case 4
-                    DBGrid2_Col = 2
-                    Text1(4).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value), "0.00")
-                Case 5
-                    Text1(5).Text = Format(Val(DBGrid2(DBGrid2_Col, DBGrid2_row).Value) * Val(s10), "0.0")
-            End Select
-        Next i
+        ogneup("Кирпич шамотный ", "Введите количество кирпича, шт :")
     End Sub
 
     ''' <summary>

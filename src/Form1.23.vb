@@ -256,25 +256,7 @@ Partial Friend Class Form1
     ''' designation.
     ''' </summary>
     Private Sub dve()
-        Dim i As Short, kol As String
-        For i = 0 To 5
-            DBGrid1_Col = i
-            Select Case i
-                Case 0
-                Case 1
-                    Text1(1).Text = "ГОСТ 30970-2014"
-                Case 2
-                    Text1(2).Text = DBGrid2(0, DBGrid2_row).Value
-                Case 3
-                    kol = InputBox("Введите количество, шт :", "Заполнение спецификации")
-                    If kol = "" Then Exit Sub
-                    Text1(3).Text = kol
-                Case 4
-                    Text1(4).Text = ""
-                    Text1(5).Text = ""
-                Case 5
-            End Select
-        Next i
+        sht("ГОСТ 30970-2014", "Введите количество, шт :")
     End Sub
 
     ''' <summary>
