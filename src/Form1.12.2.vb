@@ -1826,12 +1826,12 @@ Partial Friend Class Form1
                     combo1.Text = "Сборочные единицы" Or _
                     combo1.Text = "Изделия закладные" Or _
                     combo1.Text = "Детали" Then
-                    DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value = "^"
+                    DBGrid1.Item(DBGrid1_Col, itn).Value = "^"
                 Else
-                    DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value = ">"
+                    DBGrid1.Item(DBGrid1_Col, itn).Value = ">"
                 End If
                 If combo1.Text = "Бетон В15, м3" Or _
-                    combo1.Text = "Бетон В7.5, м3" Then DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value = ""
+                    combo1.Text = "Бетон В7.5, м3" Then DBGrid1.Item(DBGrid1_Col, itn).Value = ""
 
 
                 DBGrid1.CurrentCell = DBGrid1(icol, itn + 1)

@@ -8,4 +8,26 @@ Partial Friend Class Form1
     Private Sub DBGrid1_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DBGrid1.CellEnter
         DBGrid1_RowColChange()
     End Sub
+
+    ''' <summary>
+    ''' A click on Picture1 draws the sketch of the spec grid's current row again, from its A, B,
+    ''' C and Тип as they stand now.
+    ''' </summary>
+    Private Sub Picture1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Picture1.Click
+        DBGrid1_RowColChange()
+    End Sub
+
+    ''' <summary>
+    ''' Entering one of the sketch's dimension boxes A, B or C selects its text, so the size typed
+    ''' replaces the one before.
+    ''' </summary>
+    Private Sub Text4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text4.Enter
+        Text4.SelectAll()
+    End Sub
+    Private Sub Text5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text5.Enter
+        Text5.SelectAll()
+    End Sub
+    Private Sub Text6_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text6.Enter
+        Text6.SelectAll()
+    End Sub
 End Class

@@ -14,6 +14,17 @@ Partial Friend Class Form1
             Frame3.Visible = True
         End If
     End Sub
+    ''' <summary>
+    ''' The mouse over the spec grid hides the panel Frame3 that DBGrid2_MouseMove opens and gives
+    ''' Frame1 and DBGrid1 back the full widths, as a catalogue click does.
+    ''' </summary>
+    Private Sub DBGrid1_MouseMove(sender As Object, e As MouseEventArgs) Handles DBGrid1.MouseMove
+        If Frame3.Visible = True Then
+            Frame3.Visible = False
+            Frame1.Width = TwipsToPixelsX(12825)
+            DBGrid1.Width = TwipsToPixelsX(12510)
+        End If
+    End Sub
     Private Sub DBGrid2_RowColChange()
         'ряд листвью изменен
         Dim s As String

@@ -74,6 +74,27 @@ Public Class AddToSpecTests
                       End Sub)
     End Sub
 
+    ''' <summary>A bar bent by a sketch of P1: entering each of its boxes A, B and C selects the
+    ''' size there, and the double-click writes the sizes into the row's A, B, C and Тип, the length
+    ''' being their sum.</summary>
+    <Fact>
+    Public Sub RebarBySketchSizes()
+        WithCatalogue("арматура", {New Object() {12, 1.131, 0.888}}, 25,
+                      Sub(f)
+                          f.tsb2.PerformClick()
+                          f.Text4.Text = "1000" : f.Text5.Text = "500" : f.Text6.Text = "250"
+                          For Each b In {f.Text4, f.Text5, f.Text6}
+                              b.SelectionStart = b.Text.Length
+                              b.Focus()
+                              Assert.Equal(b.Text, b.SelectedText)
+                          Next
+                          Dim row = Add(f, 0, "2")
+                          f.P1.Visible = False
+                          Assert.Equal({"12-A-III   l=1750", "2"}, row.Split("|"c).Skip(1).Take(2))
+                          Assert.Equal("1000|500|250| 2", String.Join("|", Enumerable.Range(6, 4).Select(Function(c) CStr(f.DBGrid1(c, 0).Value))))
+                      End Sub)
+    End Sub
+
     ''' <summary>Foundation bolts: an ordered bolt of execution 2, then a stud, a nut and a washer
     ''' chosen from the grid's context menu (a new sheet after two rows: the demo allows three).</summary>
     <Fact>

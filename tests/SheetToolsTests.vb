@@ -136,16 +136,36 @@ Public Class SheetToolsTests
                    f.Picture1.Image = Nothing
                    f.DBGrid1.CurrentCell = f.DBGrid1(2, 1)
                    caption = f.Frame1.Text
-                   Dim b = CType(f.Picture1.Image, Drawing.Bitmap)
-                   For x = 0 To b.Width - 1
-                       For y = 0 To b.Height - 1
-                           If b.GetPixel(x, y).ToArgb() = Drawing.Color.White.ToArgb() Then white += 1
-                       Next
-                   Next
+                   white = WhitePixels(f)
                End Sub)
         Assert.Equal("Спецификация - строка  2 из  2 ... Воздуховод", caption)
         Assert.True(white > 50)
     End Sub
+
+    ''' <summary>A click on Picture1 draws the current row's sketch from the sizes the row holds now.</summary>
+    <Fact>
+    Public Sub PictureClickDrawsTheRowSketchAgain()
+        Dim white As Integer
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 1, 2, "1||Короб", "2||Воздуховод")
+                   f.DBGrid1(6, 1).Value = "500" : f.DBGrid1(7, 1).Value = "250" : f.DBGrid1(9, 1).Value = "1"
+                   f.Picture1.Image = Nothing
+                   GetType(Control).GetMethod("OnClick", Hidden).Invoke(f.Picture1, {EventArgs.Empty})
+                   white = WhitePixels(f)
+               End Sub)
+        Assert.True(white > 50)
+    End Sub
+
+    ''' <summary>The white pixels of the sketch in Picture1 (its lines and letters).</summary>
+    Private Shared Function WhitePixels(ByVal f As Spec.Form1) As Integer
+        Dim b = CType(f.Picture1.Image, Drawing.Bitmap), n = 0
+        For x = 0 To b.Width - 1
+            For y = 0 To b.Height - 1
+                If b.GetPixel(x, y).ToArgb() = Drawing.Color.White.ToArgb() Then n += 1
+            Next
+        Next
+        Return n
+    End Function
 
     ''' <summary>A right click on the quantity of a rebar row (Check1 ticked) adds the bars of a span at a step and recounts the total.</summary>
     <Fact>

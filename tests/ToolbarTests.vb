@@ -200,6 +200,22 @@ Public Class ToolbarTests
         Assert.Empty(Ui.Seen)
     End Sub
 
+    ''' <summary>With an embedded-parts series chosen, the mouse over the spec grid hides its drawing
+    ''' and gives the grid its full width; over the catalogue the drawing comes back.</summary>
+    <Fact>
+    Public Sub MouseOverTheSpecGridHidesTheSeriesDrawing()
+        Ui.Run(Sub()
+                   Toolbar(40)
+                   Handler(Spec.My.MyProject.Forms.Form3, "Image1_Click")
+                   Dim narrow = F1().DBGrid1.Width
+                   GetType(Control).GetMethod("OnMouseMove", Hidden).Invoke(F1().DBGrid1, {New MouseEventArgs(MouseButtons.None, 0, 20, 20, 0)})
+                   Assert.False(F1().Frame3.Visible)
+                   Assert.True(F1().DBGrid1.Width > narrow)
+                   GetType(Control).GetMethod("OnMouseMove", Hidden).Invoke(F1().DBGrid2, {New MouseEventArgs(MouseButtons.None, 0, 20, 20, 0)})
+                   Assert.Equal({True, narrow}, {F1().Frame3.Visible, F1().DBGrid1.Width})
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub SchemeButtonShowsTheSchemeInForm3()
         Ui.Run(Sub()
