@@ -23,10 +23,6 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
             End Get
         End Property
 
-        Public Function Count() As Short
-            Return CShort(items.Count)
-        End Function
-
         Public Sub SetIndex(ByVal o As T, ByVal Index As Short)
             items(Index) = o
             HookUpEvents(o)
@@ -39,7 +35,8 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
             Return -1
         End Function
 
-        Protected MustOverride Sub HookUpEvents(ByVal o As T)
+        Protected Overridable Sub HookUpEvents(ByVal o As T)
+        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -52,7 +49,6 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
         Inherits BaseControlArray(Of RadioButton)
 
         Public Event CheckedChanged As EventHandler
-        Public Event Click As EventHandler
 
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
@@ -60,25 +56,14 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
 
         Protected Overrides Sub HookUpEvents(ByVal o As RadioButton)
             AddHandler o.CheckedChanged, Sub(sender, e) RaiseEvent CheckedChanged(sender, e)
-            AddHandler o.Click, Sub(sender, e) RaiseEvent Click(sender, e)
         End Sub
     End Class
 
     Public Class TextBoxArray
         Inherits BaseControlArray(Of TextBox)
 
-        Public Event TextChanged As EventHandler
-        Public Event Enter As EventHandler
-        Public Event KeyPress As KeyPressEventHandler
-
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
-        End Sub
-
-        Protected Overrides Sub HookUpEvents(ByVal o As TextBox)
-            AddHandler o.TextChanged, Sub(sender, e) RaiseEvent TextChanged(sender, e)
-            AddHandler o.Enter, Sub(sender, e) RaiseEvent Enter(sender, e)
-            AddHandler o.KeyPress, Sub(sender, e) RaiseEvent KeyPress(sender, e)
         End Sub
     End Class
 
@@ -122,26 +107,9 @@ Namespace Global.Microsoft.VisualBasic.Compatibility.VB6
         End Sub
     End Class
 
-    ''' <summary>Lists the subfolders of Path.</summary>
+    ''' <summary>The folder list box that Form1 holds (nothing sets its folder).</summary>
     Public Class DirListBox
         Inherits ListBox
-
-        Private _path As String = System.IO.Directory.GetCurrentDirectory()
-
-        Public Property Path() As String
-            Get
-                Return _path
-            End Get
-            Set(ByVal value As String)
-                _path = value
-                Items.Clear()
-                If System.IO.Directory.Exists(value) Then
-                    For Each d As String In System.IO.Directory.GetDirectories(value)
-                        Items.Add(d)
-                    Next
-                End If
-            End Set
-        End Property
     End Class
 
     Public Module Support
