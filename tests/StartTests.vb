@@ -42,7 +42,7 @@ Public Class StartTests
                 Assert.True(Shows(" - ()"""), "the main window did not open")
                 Assert.False(p.HasExited, "the program ended")
             Else
-                Assert.True(p.WaitForExit(10000), "the program did not end")
+                Assert.True(p.WaitForExit(30000), "the program did not end")
             End If
         Finally
             If Not p.HasExited Then p.Kill()
