@@ -19,15 +19,15 @@ Partial Friend Class Form1
 
     ''' <summary>
     ''' Entering one of the sketch's dimension boxes A, B or C selects its text, so the size typed
-    ''' replaces the one before.
+    ''' replaces the one before (after the click that entered it has placed the caret).
     ''' </summary>
     Private Sub Text4_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text4.Enter
-        Text4.SelectAll()
+        BeginInvoke(New MethodInvoker(AddressOf Text4.SelectAll))
     End Sub
     Private Sub Text5_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text5.Enter
-        Text5.SelectAll()
+        BeginInvoke(New MethodInvoker(AddressOf Text5.SelectAll))
     End Sub
     Private Sub Text6_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text6.Enter
-        Text6.SelectAll()
+        BeginInvoke(New MethodInvoker(AddressOf Text6.SelectAll))
     End Sub
 End Class

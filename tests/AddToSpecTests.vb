@@ -86,6 +86,7 @@ Public Class AddToSpecTests
                           For Each b In {f.Text4, f.Text5, f.Text6}
                               b.SelectionStart = b.Text.Length
                               b.Focus()
+                              Application.DoEvents()
                               Assert.Equal(b.Text, b.SelectedText)
                           Next
                           Dim row = Add(f, 0, "2")

@@ -200,13 +200,12 @@ Public Class ToolbarTests
         Assert.Empty(Ui.Seen)
     End Sub
 
-    ''' <summary>With an embedded-parts series chosen, the mouse over the spec grid hides its drawing
-    ''' and gives the grid its full width; over the catalogue the drawing comes back.</summary>
+    ''' <summary>With the metal windows catalogue, the mouse over the spec grid hides the window
+    ''' drawing (Frame3) and gives the grid its full width; over the catalogue the drawing comes back.</summary>
     <Fact>
-    Public Sub MouseOverTheSpecGridHidesTheSeriesDrawing()
+    Public Sub MouseOverTheSpecGridHidesTheWindowDrawing()
         Ui.Run(Sub()
-                   Toolbar(40)
-                   Handler(Spec.My.MyProject.Forms.Form3, "Image1_Click")
+                   Toolbar(43)
                    Dim narrow = F1().DBGrid1.Width
                    GetType(Control).GetMethod("OnMouseMove", Hidden).Invoke(F1().DBGrid1, {New MouseEventArgs(MouseButtons.None, 0, 20, 20, 0)})
                    Assert.False(F1().Frame3.Visible)
