@@ -22,14 +22,13 @@ Partial Friend Class Form1
 
     Private Function wmi_value(ByVal query As String, ByVal prop As String) As String
         Dim s As String = ""
-        Try
-            For Each mo As ManagementObject In New ManagementObjectSearcher(query).Get()
-                If mo(prop) IsNot Nothing Then s = s & mo(prop).ToString()
-            Next
-        Catch
-            s = ""
-        End Try
+        On Error GoTo m_err
+        For Each mo As ManagementObject In New ManagementObjectSearcher(query).Get()
+            If Not mo(prop) Is Nothing Then s = s & mo(prop).ToString()
+        Next
         Return s
+m_err:
+        Return ""
     End Function
 
     ''' <summary>
@@ -63,11 +62,11 @@ Partial Friend Class Form1
     ''' </summary>
     Private Sub cmdGetValue_Click()
         Dim roots() As Microsoft.Win32.RegistryKey = {Microsoft.Win32.Registry.ClassesRoot, Microsoft.Win32.Registry.CurrentUser, Microsoft.Win32.Registry.LocalMachine, Microsoft.Win32.Registry.Users, Microsoft.Win32.Registry.CurrentConfig}
-        Try
-            lblValue.Text = CStr(roots(cboHKey.SelectedIndex).OpenSubKey(txtKey.Text).GetValue(txtSubkey.Text))
-        Catch
-            lblValue.Text = ""
-        End Try
+        On Error GoTo m_err
+        lblValue.Text = CStr(roots(cboHKey.SelectedIndex).OpenSubKey(txtKey.Text).GetValue(txtSubkey.Text))
+        Exit Sub
+m_err:
+        lblValue.Text = ""
     End Sub
 
     ''' <summary>

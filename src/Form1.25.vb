@@ -1,4 +1,3 @@
-Imports System.Collections.Generic
 Partial Friend Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -20,7 +19,7 @@ Partial Friend Class Form1
         Dim s_u(), s_zn(), s_lab() As String
         Dim m_p() As ToolStripMenuItem = uzel_mp()
 
-        n = Array.IndexOf(s_uzel_kod, si_mgs)
+        n = uzel_ind(s_uzel_kod, UBound(s_uzel_kod), si_mgs)
         s_u = uzel_gsu(uzel_file(n) & "u.gsu")
         If s_u Is Nothing Then
             MsgBox("Нет списка узлов " & uzel_file(n) & "u.gsu. Выполните конвертацию файла Excel.", MsgBoxStyle.Exclamation, "Спецификация на узлы")
@@ -58,13 +57,13 @@ Partial Friend Class Form1
     ''' up; 3 makes such a list for each node type under a ">" row with the type.
     ''' </summary>
     Private Sub podch()
-        Dim i, j, k, n, i_gr As Short
+        Dim i, j, k, n, i_gr, n_gr, n_mat As Short
         Dim d_uz, d_m As Double
-        Dim s_u(), s_f(), s_zn(), s_lab(), s_m() As String
+        Dim s_g As String
+        Dim s_u(), s_f(), s_zn(), s_lab(), s_m(), s_gr() As String
+        Dim s_mat()() As String
+        Dim d_kol() As Double
         Dim m_p() As ToolStripMenuItem = uzel_mp()
-        Dim s_gr As New List(Of String)
-        Dim s_mat As New List(Of String())
-        Dim d_kol As New List(Of Double)
 
         If dgv_upg.RowCount = 0 Then
             MsgBox("Для создания спецификации узлов необходимо добавить в спецификацию узлов из списка сами узлы.", MsgBoxStyle.Exclamation, "Подсчет спецификации на узлы")
@@ -78,12 +77,12 @@ Partial Friend Class Form1
         Next
 
         For i = 0 To dgv_upg.RowCount - 1
-            n = Array.IndexOf(s_uzel_tip, dgv_upg(5, i).Value & "")
-            If n < 0 Then Continue For
+            n = uzel_ind(s_uzel_tip, UBound(s_uzel_tip), dgv_upg(5, i).Value & "")
+            If n < 0 Then GoTo 1
             ' The node list's line j describes sheet j + 2, whose file ends in "_<j + 2>.gsu".
             s_f = Nothing
             s_u = uzel_gsu(uzel_file(n) & "u.gsu")
-            If s_u IsNot Nothing Then
+            If Not s_u Is Nothing Then
                 For j = 1 To UBound(s_u)
                     If Split(s_u(j), ",")(0) = dgv_upg(0, i).Value & "" Then s_f = uzel_gsu(uzel_file(n) & Format(j + 2, "0") & ".gsu")
                 Next
@@ -103,40 +102,49 @@ Partial Friend Class Form1
             End If
 
             d_uz = Val(Replace(dgv_upg(2, i).Value & "", ",", "."))
-            If i_podchet = 1 Then s_gr.Add(dgv_upg(0, i).Value & " " & s_f(102) & " - " & dgv_upg(2, i).Value & " " & dgv_upg(1, i).Value)
-            If i_podchet = 2 And s_gr.Count = 0 Then s_gr.Add("")
-            If i_podchet = 3 And s_gr.IndexOf(uzel_menu(n).Text) < 0 Then s_gr.Add(uzel_menu(n).Text)
-            i_gr = s_gr.Count - 1
-            If i_podchet = 3 Then i_gr = s_gr.IndexOf(uzel_menu(n).Text)
+            s_g = ""
+            If i_podchet = 1 Then s_g = dgv_upg(0, i).Value & " " & s_f(102) & " - " & dgv_upg(2, i).Value & " " & dgv_upg(1, i).Value
+            If i_podchet = 3 Then s_g = uzel_menu(n).Text
+            i_gr = uzel_ind(s_gr, n_gr - 1, s_g)
+            If i_podchet = 1 Or i_podchet = 2 And n_gr = 0 Or i_podchet = 3 And i_gr < 0 Then
+                ReDim Preserve s_gr(n_gr)
+                s_gr(n_gr) = s_g
+                i_gr = n_gr
+                n_gr = n_gr + 1
+            End If
 
             ' Cell (column c, row r) is line (c - 1) * 102 + r of the node's file.
             For k = 4 To 101
-                If s_f(204 + k) = "" Then Continue For
+                If s_f(204 + k) = "" Then GoTo 2
                 d_m = Val(Replace(s_f(306 + k), ",", ".")) * d_uz
                 If s_f(1530 + k) <> "" Then
-                    j = Array.IndexOf(s_lab, s_f(1530 + k))
+                    j = uzel_ind(s_lab, UBound(s_lab), s_f(1530 + k))
                     If j > 0 Then d_m = d_m * Val(Replace(s_zn(j), ",", "."))
                 End If
                 s_m = New String() {Format(i_gr, "0"), s_f(k), s_f(102 + k), s_f(204 + k), s_f(408 + k), s_f(510 + k)}
-                For j = 0 To s_mat.Count - 1
+                For j = 0 To n_mat - 1
                     If String.Join(vbTab, s_mat(j)) = String.Join(vbTab, s_m) Then Exit For
                 Next
-                If j = s_mat.Count Then
-                    s_mat.Add(s_m)
-                    d_kol.Add(0)
+                If j = n_mat Then
+                    ReDim Preserve s_mat(n_mat)
+                    ReDim Preserve d_kol(n_mat)
+                    s_mat(n_mat) = s_m
+                    n_mat = n_mat + 1
                 End If
                 d_kol(j) = d_kol(j) + d_m
+2:
             Next
+1:
         Next
 
-        For i_gr = 0 To s_gr.Count - 1
+        For i_gr = 0 To n_gr - 1
             If s_gr(i_gr) <> "" Then
                 i = uzel_stroka()
                 DBGrid1(0, i).Value = ">"
                 DBGrid1(2, i).Value = s_gr(i_gr)
             End If
-            For k = 0 To s_mat.Count - 1
-                If s_mat(k)(0) <> Format(i_gr, "0") Then Continue For
+            For k = 0 To n_mat - 1
+                If s_mat(k)(0) <> Format(i_gr, "0") Then GoTo 3
                 i = uzel_stroka()
                 DBGrid1(0, i).Value = s_mat(k)(1)
                 DBGrid1(1, i).Value = s_mat(k)(2)
@@ -144,6 +152,7 @@ Partial Friend Class Form1
                 DBGrid1(3, i).Value = Format(d_kol(k), "0.##")
                 DBGrid1(4, i).Value = s_mat(k)(4)
                 DBGrid1(5, i).Value = s_mat(k)(5)
+3:
             Next
         Next
     End Sub
@@ -183,11 +192,11 @@ Partial Friend Class Form1
         If n = 5 Then s_sp = spar_upv_p
         If n = 6 Then s_sp = spar_ukp
         For j = 1 To 20
-            If s_2 IsNot Nothing Then
+            If Not s_2 Is Nothing Then
                 s_lab(j) = s_2(j - 1)
                 s_zn(j) = s_2(313 + j)
             End If
-            If s_sp IsNot Nothing Then
+            If Not s_sp Is Nothing Then
                 If s_sp(j) <> "" And s_sp(j) <> "#ERROR 448#" Then s_zn(j) = s_sp(j)
             End If
         Next
@@ -197,18 +206,30 @@ Partial Friend Class Form1
     ''' <summary>Every value of a .gsu file in order (one a line), or Nothing when it can't be read.</summary>
     Private Function uzel_gsu(ByVal s_file As String) As String()
         Dim s As String
-        Dim s_m As New List(Of String)
+        Dim i As Integer
+        Dim s_m(-1) As String
         On Error GoTo m_err
         FileOpen(1, s_file, OpenMode.Input)
         Do While Not EOF(1)
             Input(1, s)
-            s_m.Add(s)
+            ReDim Preserve s_m(i)
+            s_m(i) = s
+            i = i + 1
         Loop
         FileClose(1)
-        Return s_m.ToArray()
+        Return s_m
 m_err:
         FileClose(1)
         Return Nothing
+    End Function
+
+    ''' <summary>Index of the first of s_m(0) to s_m(i_max) equal to s; -1 when there is none (i_max = -1: s_m may be Nothing).</summary>
+    Private Function uzel_ind(ByVal s_m() As String, ByVal i_max As Short, ByVal s As String) As Short
+        Dim i As Short
+        For i = 0 To i_max
+            If s_m(i) = s Then Return i
+        Next
+        Return -1
     End Function
 
     Private Function uzel_mp() As ToolStripMenuItem()
