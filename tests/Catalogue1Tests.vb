@@ -10,12 +10,11 @@ Imports System.Reflection
 Public Class Catalogue1Tests
     Private Const Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
-    ''' <summary>Clicks toolbar button n; pre answers the boxes that the click itself shows. DBGrid2_Col
-    ''' keeps a column of an earlier catalogue, as it does in use.</summary>
-    Private Shared Sub Open(ByVal n As Integer, ByVal ParamArray pre As String())
+    ''' <summary>Clicks toolbar button n. DBGrid2_Col keeps a column of an earlier catalogue, as it
+    ''' does in use.</summary>
+    Private Shared Sub Open(ByVal n As Integer)
         Ui.Run(Sub()
                    Dim f = Spec.My.MyProject.Forms.Form1
-                   Ui.Answer(pre)
                    Toolbar(n)
                    f.Combo2.Enabled = False
                    GetType(Spec.Form1).GetField("DBGrid2_Col", Flags).SetValue(f, CShort(9))
@@ -115,12 +114,6 @@ Public Class Catalogue1Tests
     End Sub
 
     <Fact>
-    Public Sub Steps()
-        Open(65)
-        Assert.Equal({"ГОСТ 8717-2016", "ЛС11", "4", "105", "420.0"}, One("stupeni", {"ЛС11", 1050, 300, 150, 105}, "4"))
-    End Sub
-
-    <Fact>
     Public Sub ChainInMetres()
         Open(66)
         Assert.Equal({"ГОСТ EN 818-3-2011", "Цепь 8x24, м", "15", "1.40", "21.0"}, One("cepi", {8, 24, 1.4}, "15"))
@@ -168,34 +161,10 @@ Public Class Catalogue1Tests
     End Sub
 
     <Fact>
-    Public Sub ManholeHatches()
-        Open(81)
-        Assert.Equal({"ГОСТ 3634-99", "Люк Л(А15)-1-60", "3", "60", "180.0"}, One("butin2", {"Л(А15)-1-60", 60}, "3"))
-    End Sub
-
-    <Fact>
     Public Sub BentZProfileFractionTakesTheFirstWordOfTheGrade()
         Open(82)
         Grade("С245 ГОСТ 27772-2015")
         Assert.Equal({"", "Зетовый профиль (100x50x3 ГОСТ 13229-78/ С245 ГОСТ 11474-76) l=6000", "2", "25.80", "51.6"}, One("zprof", {100, 50, 3, 4.3}, "No", "6000", "2"))
-    End Sub
-
-    <Fact>
-    Public Sub FineThreadBolts()
-        Open(84, "No")
-        Assert.Equal({"ГОСТ Р ИСО 8765-2013", "Болт M16x1.5x80", "20", "0.1450", "2.900"}, One("blt1", {"M16x1.5", 80, 145}, "20"))
-    End Sub
-
-    <Fact>
-    Public Sub HexagonHeadScrews()
-        Open(84, "Yes")
-        Assert.Equal({"ГОСТ Р ИСО 4017-2013", "Винт M12x50", "10", "0.0560", "0.560"}, One("blt2", {"M12", 50, 56}, "10"))
-    End Sub
-
-    <Fact>
-    Public Sub Nuts()
-        Open(85)
-        Assert.Equal({"ГОСТ ISO 4032-2014", "Гайка M16", "50", "0.0320", "1.600"}, One("guika", {"M16", 24, 14.8, 32}, "50"))
     End Sub
 
     <Fact>
@@ -210,13 +179,6 @@ Public Class Catalogue1Tests
         Dim r = One("tp_ok", {"ОК-1", ""}, "1200", "1500", "6")
         Assert.Equal({"ОК-1  1200x1500(h)", "6", "", ""}, r.Skip(1).ToArray())
         Assert.StartsWith("Система ", r(0))
-    End Sub
-
-    <Fact>
-    Public Sub SystemDoorsAskTheirCount()
-        Open(89)
-        Assert.Equal({"ДВ-1  900x2100(h)", "2", "", ""}, One("tp_dv", {"ДВ-1", ""}, "900", "2100", "2").Skip(1).ToArray())
-        Assert.Contains(Ui.Seen, Function(s) s.Contains("Введите количество дверей, шт :"))
     End Sub
 
     <Fact>

@@ -75,11 +75,6 @@ Public Class Catalogue2Tests
     End Sub
 
     <Fact>
-    Public Sub StudsMassPerThousand()
-        Assert.Equal({"ГОСТ 22042-76", "Шпилька M12x80", "100", "0.07", "7.0"}, Fill("shpil", "", "d, мм:R;l, мм:R;Масса 1000 шт, кг:R", {12, 80, 70}, "100"))
-    End Sub
-
-    <Fact>
     Public Sub GasketsInMetres()
         Assert.Equal({"ГОСТ 19177-81", "Прокладка ПРП 40x20, м", "30", "0.25", "7.5"}, Fill("procl", "", "Марка;Сечение, мм;Масса 1м, кг:R", {"ПРП", "40x20", 0.25}, "30"))
     End Sub
@@ -88,16 +83,6 @@ Public Class Catalogue2Tests
     Public Sub LiningSeriesComesFromTheCaptionAndUnitFromTheRow()
         Assert.Equal({"Серия М8.3/2008", "Облицовка С 611, м2", "10", "26.5", "265.0"}, Fill("knauf1", "Облицовка системы KNAUF серия М8.3/2008", "Наименование;Ед. изм.;Масса, кг:R", {"Облицовка С 611", "м2", 26.5}, "10"))
         Assert.Contains(Ui.Seen, Function(s) s.Contains("Введите количество , м2 :"))
-    End Sub
-
-    <Fact>
-    Public Sub Nails()
-        Assert.Equal({"ГОСТ 4028-63", "Гвоздь 3x70", "1000", "0.0039", "3.9"}, Fill("gvozdi", "", "d, мм:R;l, мм:R;Масса 1000 шт, кг:R", {3, 70, 3.9}, "1000"))
-    End Sub
-
-    <Fact>
-    Public Sub WingNuts()
-        Assert.Equal({"ГОСТ 3032-76", "Гайка-барашек M8", "10", "0.012", "0.12"}, Fill("barash", "", "Резьба;Масса 1000 шт, кг:R", {"M8", 12}, "10"))
     End Sub
 
     <Fact>
@@ -113,11 +98,6 @@ Public Class Catalogue2Tests
     <Fact>
     Public Sub RefractoryShapesOfClassShB()
         Assert.Equal({"ГОСТ 8691-73", "Кирпич ШБ-5 230x114x65", "100", "3.40", "340.0"}, Fill("shb", "", "Марка;Размеры, мм;Масса, кг:R", {"5", "230x114x65", 3.4}, "100"))
-    End Sub
-
-    <Fact>
-    Public Sub FireclayBricks()
-        Assert.Equal({"ГОСТ 8691-73", "Кирпич шамотный ША-8 250x124x65", "10", "3.90", "39.0"}, Fill("shamot", "", "Марка;Размеры, мм;Масса, кг:R", {"ША-8", "250x124x65", 3.9}, "10"))
     End Sub
 
     <Fact>

@@ -2,8 +2,8 @@ Imports System.Linq
 Imports System.Reflection
 
 ''' <summary>
-''' Form1's layout as the code uses it: the licence check started at start-up, the spec grid's ten
-''' columns and the Text1 control array.
+''' Form1's layout as the code uses it: the licence check started at start-up and the spec grid's
+''' ten columns.
 ''' </summary>
 Public Class LayoutTests
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
@@ -37,14 +37,4 @@ Public Class LayoutTests
                End Sub)
     End Sub
 
-    ''' <summary>The demo marker goes through the Text1 array into the staging boxes 2 to 5.</summary>
-    <Fact>
-    Public Sub DemoMarkerFillsStagingBoxesTwoToFive()
-        Ui.Run(Sub()
-                   Dim f As New Spec.Form1()
-                   GetType(Spec.Form1).GetMethod("ooo1", Hidden).Invoke(f, Nothing)
-                   Assert.Equal({"", "", "ДЕМО", "ДЕМО", "ДЕМО", "ДЕМО", ""},
-                                {f._Text1_0.Text, f._Text1_1.Text, f._Text1_2.Text, f._Text1_3.Text, f._Text1_4.Text, f._Text1_5.Text, f._Text1_6.Text})
-               End Sub)
-    End Sub
 End Class

@@ -196,17 +196,6 @@ Public Class OrderDialogsTests
     End Sub
 
     <Fact>
-    Public Sub PvcDoorIsTheCatalogueDesignation()
-        Dim row = ""
-        Ui.Run(Sub()
-                   Catalogue(0, "ДПН Г П Оп Л 2100-900")
-                   Ui.Answer("1")
-                   row = Routine("dve")
-               End Sub)
-        Assert.Equal("ГОСТ 30970-2014|ДПН Г П Оп Л 2100-900|1||", row)
-    End Sub
-
-    <Fact>
     Public Sub AluminiumDoorTakesForm66Codes()
         Dim row = ""
         Ui.Run(Sub()

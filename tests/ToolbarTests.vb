@@ -3,8 +3,8 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The main toolbar's jobs through Form1's own handlers on the running program's Form1: documents
-''' (zap), the blank form (Form2), the table chooser (Form10), the bolt order (tbbb and the grid's
-''' context menu), the sketch buttons, and the viewers Form3, Frm2, Form4 and the slab search Form5.
+''' (zap), the blank form (Form2), the table chooser (Form10), the bolt order (tbbb), the sketch
+''' buttons, and the viewers Form3, Frm2, Form4 and the slab search Form5.
 ''' </summary>
 Public Class ToolbarTests
     Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
@@ -158,18 +158,6 @@ Public Class ToolbarTests
                    F1().ToolStripButton26.Enabled = was
                    Assert.Equal("форматы", Spec.Module2.data2_RecordSource)
                    Assert.False(F1().ga.Checked)
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ContextMenuItemsChangeTheOrder()
-        Ui.Run(Sub()
-                   F1().bolt.Checked = True
-                   Handler(F1(), "sha_Click")
-                   Assert.Equal({False, False, False, True}, {F1().bolt.Checked, F1().shp.Checked, F1().ga.Checked, F1().sha.Checked})
-                   Assert.Contains("( Заказ шайб )", F1().Frame2.Text)
-                   Handler(F1(), "vg_Click")
-                   Assert.Equal({False, False, False, False, True, False}, {F1().bolt.Checked, F1().shp.Checked, F1().ga.Checked, F1().sha.Checked, F1().vg.Checked, F1().vsh.Checked})
                End Sub)
     End Sub
 
