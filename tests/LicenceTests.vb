@@ -134,17 +134,7 @@ Public Class LicenceTests
     ''' <summary>The key folder opens with the system's opener (a stand-in for xdg-open on the PATH).</summary>
     <Fact>
     Public Sub KeyFolderOpensWithTheSystemOpener()
-        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), "spec_opener_" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(bin)
-        IO.File.WriteAllText(bin & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > """ & bin & "/opened""" & vbLf)
-        Shell("chmod +x """ & bin & "/xdg-open""", AppWinStyle.Hide, True)
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
-        Ui.Run(Sub() Spec.My.MyProject.Forms.Form1.m_kl_dir.PerformClick())
-        For i = 1 To 50
-            If IO.File.Exists(bin & "/opened") Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.Equal(Ui.WorkDir & "/", IO.File.ReadAllText(bin & "/opened").Trim())
+        Assert.Equal(Ui.WorkDir & "/", Opened(Sub() Spec.My.MyProject.Forms.Form1.m_kl_dir.PerformClick()))
     End Sub
 
     ''' <summary>A local answer key that the check does not accept leaves the key menu shown.</summary>

@@ -46,21 +46,11 @@ Public Class ToolbarTests
 
     <Fact>
     Public Sub HelpButtonOpensTheDocumentWithTheSystemOpener()
-        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), "spec_opener_" & Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(bin)
-        IO.File.WriteAllText(bin & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > """ & bin & "/opened""" & vbLf)
-        Shell("chmod +x """ & bin & "/xdg-open""", AppWinStyle.Hide, True)
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim doc As String = Nothing
         Ui.Run(Sub() doc = Spec.Module1.sdir_ & "help_AC.pdf")
         IO.File.WriteAllText(doc, "%PDF")
         Try
-            Ui.Run(Sub() Toolbar(2))
-            For i = 1 To 50
-                If IO.File.Exists(bin & "/opened") Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
-            Assert.Equal(doc.Replace("\", "/"), IO.File.ReadAllText(bin & "/opened").Trim())
+            Assert.Equal(doc.Replace("\", "/"), Opened(Sub() Toolbar(2)))
             Assert.Empty(Ui.Seen)
         Finally
             IO.File.Delete(doc)

@@ -82,6 +82,22 @@ Public Module Ui
         f.GetType().GetMethod(name, Hidden).Invoke(f, {If(sender, f), If(e, EventArgs.Empty)})
     End Sub
 
+    ''' <summary>Runs action on the UI thread with a stand-in for the system's opener (xdg-open) first
+    ''' on the PATH, and returns what the program handed to it (5 s at most).</summary>
+    Public Function Opened(ByVal action As Action) As String
+        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), "spec_opener_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(bin)
+        IO.File.WriteAllText(bin & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" > """ & bin & "/opened""" & vbLf)
+        Shell("chmod +x """ & bin & "/xdg-open""", AppWinStyle.Hide, True)
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Run(action)
+        For i = 1 To 50
+            If IO.File.Exists(bin & "/opened") Then Exit For
+            Thread.Sleep(100)
+        Next
+        Return IO.File.ReadAllText(bin & "/opened").Trim()
+    End Function
+
     ''' <summary>Clicks button n of the main window's toolbar as the user does.</summary>
     Public Sub Toolbar(ByVal n As Integer)
         Dim f = Spec.My.MyProject.Forms.Form1
