@@ -36,6 +36,10 @@ Partial Friend Class Form1
         Dim rl As String
         Dim ko As Short
 
+        ' The grid keeps the mouse capture while this handler runs; given up here, the clicks
+        ' reach the order dialogs that the branches below show and wait for.
+        DBGrid2.Capture = False
+
         ' With more than two rows in DBGrid1 and kl shown, the double-click is handed to ooo
         ' and nothing else here runs, so no prompt appears and no row is written.
         If DBGrid1.RowCount > 2 And kl.Visible = True Then
@@ -405,6 +409,8 @@ Partial Friend Class Form1
                                 ' If the row being filled is the last row, a new row is
                                 ' appended here, and sd = 1 keeps the block after label 10
                                 ' from appending another.
+                                ' With no current cell, the last row is made current first.
+                                If DBGrid1.CurrentCell Is Nothing Then DBGrid1.CurrentCell = DBGrid1(0, DBGrid1.RowCount - 1)
                                 If DBGrid1.RowCount - 1 = DBGrid1.CurrentCell.RowIndex Then
                                     DBGrid1.Rows.Add()
                                     sd = 1

@@ -44,7 +44,7 @@ Public Class AddToSpecTests
     ''' <summary>Clicks catalogue row k, double-clicks it with the answers queued and returns the
     ''' spec row that it filled: columns 1 to 5, numbers with a decimal point.</summary>
     Private Shared Function Add(ByVal f As Spec.Form1, ByVal k As Integer, ByVal ParamArray answers As String()) As String
-        Dim j = f.DBGrid1.CurrentCell.RowIndex
+        Dim j = If(f.DBGrid1.CurrentCell Is Nothing, 0, f.DBGrid1.CurrentCell.RowIndex)
         f.DBGrid2.CurrentCell = f.DBGrid2(0, k)
         Ui.Answer(answers)
         Handler(f, "DBGrid2_MouseDoubleClick", f.DBGrid2, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
@@ -76,7 +76,7 @@ Public Class AddToSpecTests
 
     ''' <summary>A bar bent by a sketch of P1: entering each of its boxes A, B and C selects the
     ''' size there, and the double-click writes the sizes into the row's A, B, C and Тип, the length
-    ''' being their sum.</summary>
+    ''' being their sum; the spec grid has no current cell, as after the program's start.</summary>
     <Fact>
     Public Sub RebarBySketchSizes()
         WithCatalogue("арматура", {New Object() {12, 1.131, 0.888}}, 25,
@@ -89,6 +89,7 @@ Public Class AddToSpecTests
                               Application.DoEvents()
                               Assert.Equal(b.Text, b.SelectedText)
                           Next
+                          f.DBGrid1.CurrentCell = Nothing
                           Dim row = Add(f, 0, "2")
                           f.P1.Visible = False
                           Assert.Equal({"12-A-III   l=1750", "2"}, row.Split("|"c).Skip(1).Take(2))

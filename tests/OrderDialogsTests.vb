@@ -1,4 +1,6 @@
+Imports System.Linq
 Imports System.Reflection
+Imports System.Threading
 
 ''' <summary>
 ''' The catalogue items ordered through a dialog (Form1.23.vb): each routine shows its dialog with
@@ -62,6 +64,51 @@ Public Class OrderDialogsTests
                End Sub)
         Assert.Equal("ГОСТ 7338-90|Пластина 1Ф-I-ТМКЩ-С1-3, м2|2|6.20|12.4", row)
     End Sub
+
+    ''' <summary>The rubber plate ordered as the user orders it: under a window manager, real pointer
+    ''' events double-click the catalogue row's header, pick class 1 in rezina and press «Заказать», and the
+    ''' quantity's answer writes the spec row.</summary>
+    <Fact>
+    Public Sub RubberPlateOrderedWithThePointer()
+        Dim wm = StartTests.Start("evilwm", "-fn fixed")
+        Dim clicks = "", row = ""
+        Try
+            Thread.Sleep(1000)
+            Ui.Run(Sub()
+                       Dim f1 = Spec.My.MyProject.Forms.Form1
+                       f1.DBGrid1.RowCount = 1
+                       Ui.Toolbar(101)
+                       Catalogue(0, "I", "3", "6.2")
+                       clicks = ClickAt(f1.DBGrid2, New Point(f1.DBGrid2.RowHeadersWidth \ 2, f1.DBGrid2.GetRowDisplayRectangle(0, False).Y + 5)) & "click --repeat 2 --delay 80 1"
+                   End Sub)
+            StartTests.Start("xdotool", clicks).WaitForExit(30000)
+            clicks = ""
+            For i = 1 To 60
+                Thread.Sleep(500)
+                Ui.Run(Sub()
+                           Dim d = Spec.My.MyProject.Forms.rezina
+                           If d.Visible Then clicks = ClickAt(d.Option1(6), New Point(5, 5)) & ClickAt(d.Command1, New Point(5, 5))
+                       End Sub)
+                If clicks <> "" Then Exit For
+            Next
+            Ui.Answer("2")
+            StartTests.Start("xdotool", clicks).WaitForExit(30000)
+            For i = 1 To 60
+                Thread.Sleep(500)
+                If Ui.Seen.Any(Function(s) s.Contains("м2")) Then Ui.Run(Sub() row = String.Join("|", Enumerable.Range(1, 5).Select(Function(c) CStr(Spec.My.MyProject.Forms.Form1.DBGrid1(c, 0).Value))))
+                If row.Trim("|"c) <> "" Then Exit For
+            Next
+        Finally
+            wm.Kill()
+        End Try
+        Assert.Equal("ГОСТ 7338-90|Пластина 1Ф-I-АМС-С1-3, м2|2|6.20|12.4", row)
+    End Sub
+
+    ''' <summary>xdotool's words for a click at point p of control c, then half a second's pause.</summary>
+    Private Shared Function ClickAt(ByVal c As Control, ByVal p As Point) As String
+        p = c.PointToScreen(p)
+        Return "mousemove " & p.X & " " & p.Y & " click 1 sleep 0.5 "
+    End Function
 
     ''' <summary>form11 refuses strength class М1 for an entrance door (row 0) and keeps the dialog
     ''' open; with М2 and all three properties classed the designation gets "М2 1-2-3".</summary>

@@ -51,7 +51,7 @@ Public Class StartTests
         End Try
     End Sub
 
-    Private Shared Function Start(ByVal file As String, ByVal args As String, Optional ByVal output As Boolean = False) As Process
+    Friend Shared Function Start(ByVal file As String, ByVal args As String, Optional ByVal output As Boolean = False) As Process
         Return Process.Start(New ProcessStartInfo(file, args) With {.UseShellExecute = False, .RedirectStandardOutput = output})
     End Function
 
