@@ -66,8 +66,8 @@ Public Class OrderDialogsTests
     End Sub
 
     ''' <summary>The rubber plate ordered as the user orders it: under a window manager, real pointer
-    ''' events double-click the catalogue row's header, pick class 1 in rezina and press «Заказать», and the
-    ''' quantity's answer writes the spec row.</summary>
+    ''' events double-click the catalogue row's header, pick class 1 and grade ТМКЩ in rezina and
+    ''' press «Заказать», and the quantity's answer writes the spec row.</summary>
     <Fact>
     Public Sub RubberPlateOrderedWithThePointer()
         Dim wm = StartTests.Start("evilwm", "-fn fixed")
@@ -87,7 +87,7 @@ Public Class OrderDialogsTests
                 Thread.Sleep(500)
                 Ui.Run(Sub()
                            Dim d = Spec.My.MyProject.Forms.rezina
-                           If d.Visible Then clicks = ClickAt(d.Option1(6), New Point(5, 5)) & ClickAt(d.Command1, New Point(5, 5))
+                           If d.Visible Then clicks = ClickAt(d.Option1(6), New Point(5, 5)) & ClickAt(d.Option1(4), New Point(5, 5)) & ClickAt(d.Command1, New Point(5, 5))
                        End Sub)
                 If clicks <> "" Then Exit For
             Next
@@ -101,7 +101,7 @@ Public Class OrderDialogsTests
         Finally
             wm.Kill()
         End Try
-        Assert.Equal("ГОСТ 7338-90|Пластина 1Ф-I-АМС-С1-3, м2|2|6.20|12.4", row)
+        Assert.Equal("ГОСТ 7338-90|Пластина 1Ф-I-ТМКЩ-С1-3, м2|2|6.20|12.4", row)
     End Sub
 
     ''' <summary>xdotool's words for a click at point p of control c, then half a second's pause.</summary>
