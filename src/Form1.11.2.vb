@@ -71,11 +71,17 @@ Partial Friend Class Form1
         ' The context menu is attached only for a right click while popFormat_Enabled is True.
         If (e.Button = MouseButtons.Right) And popFormat_Enabled Then
             Me.ContextMenuStrip = ContextMenuStrip1
+            RemoveHandler bolt.Click, AddressOf bolt_Click
             AddHandler bolt.Click, AddressOf bolt_Click
+            RemoveHandler shp.Click, AddressOf shp_Click
             AddHandler shp.Click, AddressOf shp_Click
+            RemoveHandler ga.Click, AddressOf ga_Click
             AddHandler ga.Click, AddressOf ga_Click
+            RemoveHandler sha.Click, AddressOf sha_Click
             AddHandler sha.Click, AddressOf sha_Click
+            RemoveHandler vg.Click, AddressOf vg_Click
             AddHandler vg.Click, AddressOf vg_Click
+            RemoveHandler vsh.Click, AddressOf vsh_Click
             AddHandler vsh.Click, AddressOf vsh_Click
         End If
     End Sub
