@@ -67,7 +67,7 @@ Partial Friend Class Form1
         End If
 
         ' itbt1 is reset to 0 for every catalogue button; the rebar cases set it back to 1.
-        If nbut >= 16 + i2 Then
+        If nbut >= 16 + i2 And Not nbut = 83 Then
             fl = True
             'форма - есть кнопки заказа и поэтому курсор руки на таблице
             itbt1 = 0 ' на dbgrid2
@@ -1070,7 +1070,7 @@ Partial Friend Class Form1
                                 ' and "2,5" give 10. z2 keeps the column 4 value, which tells the
                                 ' "?" handling whether a product exists.
                                 zz = zz * Val(vl0)
-                                zz = Val(VB6.Format(zz, "0.0"))
+                                zz = Val(Replace(VB6.Format(zz, "0.0"), ",", "."))
                                 z2 = Val(vl0)
                                 vl0 = vlz
                             Case 5
@@ -1265,7 +1265,7 @@ Partial Friend Class Form1
                                     PrintLine(1, "(command ""_Text"" ""_j"" ""_f"" (list (+ x 1)(+ y 2)) (list (+ x 14)(+ y 2)) ""3.5"" ""Профиль"")")
                                     PrintLine(1, "(command ""_Line"" (list (+ x 15)(+ y 4)) ""@40,0"" c )")
                                     PrintLine(1, "(command ""_Text"" ""_j"" ""_f"" (list (+ x 15)(+ y 5)) (list (+ x 55)(+ y 5)) ""2.5"" """ + Mid(vl0, 10, InStr(1, vl0, "/", CompareMethod.Binary) - 10) + """)")
-                                    PrintLine(1, "(command ""_Text"" ""_j"" ""_f"" (list (+ x 15)(+ y 1)) (list (+ x 55)(+ y 1)) ""2.5"" """ + Mid(vl0, InStr(1, vl0, "/", CompareMethod.Binary) + 2, InStr(1, vl0, ")", CompareMethod.Binary) - InStr(1, vl0, "/", CompareMethod.Binary) - 3) + """)")
+                                    PrintLine(1, "(command ""_Text"" ""_j"" ""_f"" (list (+ x 15)(+ y 1)) (list (+ x 55)(+ y 1)) ""2.5"" """ + Mid(vl0, InStr(1, vl0, "/", CompareMethod.Binary) + 2, InStr(1, vl0, ")", CompareMethod.Binary) - InStr(1, vl0, "/", CompareMethod.Binary) - 2) + """)")
                                     PrintLine(1, "(command ""_Text"" (list (+ x 55)(+ y 2)) ""3.5"" ""0"" """ + Mid(vl0, InStr(1, vl0, ")", CompareMethod.Binary) + 2, Len(vl0) - InStr(1, vl0, ")", CompareMethod.Binary)) + """)")
                                 End If
                                 ' This mark and "4С" are cut at fixed character positions, not at
@@ -1882,9 +1882,10 @@ Partial Friend Class Form1
 
         End Select
 
-        ' Keep this list in step with the branches of the scheme Select in Case 12.
+        ' Keep this list in step with the branches of the scheme Select in Case 12; 30 (profiled
+        ' sheet) is switched row by row in DBGrid2_RowColChange.
         Select Case tbut 'для смены схем сдезать кнопку активной
-            Case 55, 57, 63, 64, 65, 67, 69, 88, 111
+            Case 53, 55, 57, 63, 64, 65, 67, 69, 88, 99, 111
                 ToolStripButton12.Enabled = True
             Case Else
                 ToolStripButton12.Enabled = False

@@ -528,11 +528,10 @@ Partial Friend Class Form1
     End Sub
 
     ''' <summary>
-    ''' Closed welded profile, Case 2 + 107 ("Труба прямоугольная": h, b, s, mass of 1 m). The
-    ''' AutoLISP output drops the character before ")" of a "Профиль (" name, hence the space.
+    ''' Closed welded profile, Case 2 + 107 ("Труба прямоугольная": h, b, s, mass of 1 m).
     ''' </summary>
     Private Sub tr_kva1()
-        prokat("ГОСТ 30245-2003", "Профиль", DBGrid2.Item(0, DBGrid2_row).Value & "x" & DBGrid2.Item(1, DBGrid2_row).Value & "x" & DBGrid2.Item(2, DBGrid2_row).Value, Val(DBGrid2.Item(3, DBGrid2_row).Value), " " & Combo2.Text & " ", "профиля", "профилей")
+        prokat("ГОСТ 30245-2003", "Профиль", DBGrid2.Item(0, DBGrid2_row).Value & "x" & DBGrid2.Item(1, DBGrid2_row).Value & "x" & DBGrid2.Item(2, DBGrid2_row).Value, Val(DBGrid2.Item(3, DBGrid2_row).Value), " " & Combo2.Text, "профиля", "профилей")
     End Sub
 
 End Class

@@ -191,7 +191,7 @@ Public Class Catalogue1Tests
     Public Sub ClosedProfileFractionKeepsASpaceBeforeTheBracket()
         Open(109)
         Grade("С345")
-        Assert.Equal({"", "Профиль (100x60x4 ГОСТ 30245-2003/ С345 ) l=9000", "5", "87.84", "439.2"}, One("tr_kva1", {100, 60, 4, 9.76}, "No", "9000", "5"))
+        Assert.Equal({"", "Профиль (100x60x4 ГОСТ 30245-2003/ С345) l=9000", "5", "87.84", "439.2"}, One("tr_kva1", {100, 60, 4, 9.76}, "No", "9000", "5"))
     End Sub
 
     ''' <summary>Runs prov (Case 2 + 75) on a 2 mm wire row; once Form8 is shown, checks the
