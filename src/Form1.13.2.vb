@@ -40,7 +40,7 @@ Partial Friend Class Form1
             CD1Open.Title = "Открытие файла"
             CD1Save.Title = "Открытие файла"
             CD1Open.Filter = "спецификации (*.spc)|*.spc"
-            CD1Open.ShowDialog()
+            If CD1Open.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             CD1Save.FileName = CD1Open.FileName
             s1 = CD1Open.FileName
             If s1 = "" Then Exit Sub
@@ -64,7 +64,7 @@ Partial Friend Class Form1
         FileSystem.FileOpen(1, stempdir_ & "spec.mdb", OpenMode.Input)
         FileSystem.Input(1, s2)
         FileSystem.FileClose(1)
-        If Strings.Left(s2, 11) <> "ZENMETRO_spec_" Then
+        If Strings.Left(s2, 14) <> "ZENMETRO_spec_" Then
 
             On Error GoTo L6
             ' The database format keeps the two format menu texts in a side file named like
@@ -86,11 +86,13 @@ L0:         On Error GoTo 0
 
         DT1.Clear()
         SqlCom1 = New OleDbCommand(data1_RecordSource, conn)
+        On Error GoTo L8
         conn.Open()
         DA = New OleDb.OleDbDataAdapter(SqlCom1)
         DA.Fill(DT1)
         dgv1.DataSource = DT1
         conn.Close()
+        On Error GoTo 0
         ' The selected columns are copied by position into the unbound DBGrid1, so the select
         ' list must stay in DBGrid1's column order.
         DBGrid1.RowCount = dgv1.RowCount
@@ -237,6 +239,10 @@ L6:
 
 L7:
         Resume Next
+
+L8:
+        conn.Close()
+        Throw Err.GetException()
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
@@ -247,6 +253,7 @@ L7:
 
         ' Without a name the save-as handler picks one first.
         If sf = "" Then ToolStripButton6_Click(ToolStripButton5, New System.EventArgs())
+        If sf = "" Then Exit Sub
         data1_RecordSource = "спецификация"
 
         On Error GoTo L4
@@ -349,6 +356,7 @@ L2:         FileSystem.FileOpen(1, stempdir_ & "spec.mdb", OpenMode.Output)
         FileSystem.FileClose(1)
 
         ' файл с открытым именем должен быть закрыт и скопирован 
+        On Error GoTo 0
         FileSystem.FileCopy(stempdir_ & "spec.mdb", sf)
 
         ' Recent list shift: the new name goes to f1 and f5 drops off; a name already in f1 is
