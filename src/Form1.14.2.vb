@@ -16,8 +16,8 @@ Partial Friend Class Form1
         Dim mStr2 As String
         Dim My_Count_Row As Short
         Dim My_Count_Row_s As Short
-        Dim My_Def_Len As Short
-        Dim My_Def_Len2 As Short
+        Dim My_Def_Len As Short = -1
+        Dim My_Def_Len2 As Short = -1
         Dim my_ent As Short
         Dim f_ent As Short
         Dim rez_ent As String
@@ -170,7 +170,7 @@ Partial Friend Class Form1
                 ' first.
                 f_ent = InStr(rez_ent, "=")
                 If f_ent > 0 Then kg = Val(VB.Right(rez_ent, Len(rez_ent) - f_ent))
-                f_ent = InStr(rez_ent, " , м")
+                f_ent = InStr(rez_ent, ", м")
                 If f_ent > 0 Then kg = 1000
                 f_ent = InStr(rez_ent, "п.")
                 If f_ent > 0 Then kg = 1000
@@ -231,8 +231,8 @@ Error_dzam:
         CD1Open.Title = "Сохранение файла"
         CD1Save.Title = "Сохранение файла"
 
-        ' The dialog result is not checked; only an empty file name stops the save.
-        CD1Save.ShowDialog()
+        ' A cancelled dialog or an empty file name stops the save.
+        If CD1Save.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         CD1Open.FileName = CD1Save.FileName
 
