@@ -62,12 +62,14 @@ Partial Friend Class Form1
             If InStr(xlSheet_uzel_s.Name, ",") > 0 Then
                 MsgBox("В названии узла (вкладки) не должно быть запятых, узел - " & xlSheet_uzel_s.Name, MsgBoxStyle.Critical, "Названия узлов")
                 xlApp.Workbooks.Close()
+                xlApp.Quit()
                 FileClose(1)
                 Exit Sub
             End If
             If InStr(xlSheet_uzel_s.Name, Chr(34)) > 0 Then
                 MsgBox("В названии узла (вкладки) не должно быть двойных кавычек, узел - " & xlSheet_uzel_s.Name, MsgBoxStyle.Critical, "Названия узлов")
                 xlApp.Workbooks.Close()
+                xlApp.Quit()
                 FileClose(1)
                 Exit Sub
             End If
@@ -77,6 +79,7 @@ Partial Friend Class Form1
                 If xlSheet_uzel_s.Name = xlSheet_uzel.Name Then
                     MsgBox("Совпадение названия вкладок - " & xlSheet_uzel.Name, MsgBoxStyle.Critical, "Дублирование названий узлов")
                     xlApp.Workbooks.Close()
+                    xlApp.Quit()
                     FileClose(1)
                     Exit Sub
                 End If
@@ -86,12 +89,14 @@ Partial Friend Class Form1
             If xlSheet_uzel_s.Range("C1").Value = Nothing Then
                 MsgBox("Для узла (вкладки) " & xlSheet_uzel_s.Name & " в ячейке С1 не задана единица измерения узла.", MsgBoxStyle.Critical, "Единица измерения узла")
                 xlApp.Workbooks.Close()
+                xlApp.Quit()
                 FileClose(1)
                 Exit Sub
             End If
             If xlSheet_uzel_s.Range("B1").Value = Nothing Then
                 MsgBox("Для узла (вкладки) " & xlSheet_uzel_s.Name & " в ячейке B1 не задано название узла.", MsgBoxStyle.Critical, "Название узла")
                 xlApp.Workbooks.Close()
+                xlApp.Quit()
                 FileClose(1)
                 Exit Sub
             End If
@@ -131,7 +136,7 @@ Partial Friend Class Form1
                 On Error GoTo 3
                 For si = 1 To 26
                     For sk = 1 To 1000
-                        If xlSheet_uzel_s.Range(Chr(64 + si) & Format(sk, "0")).Value = Nothing Then
+                        If xlSheet_uzel_s.Range(Chr(64 + si) & Format(sk, "0")).Value Is Nothing Then
                             WriteLine(1, "")
                         Else
                             v_voz = xlSheet_uzel_s.Range(Chr(64 + si) & Format(sk, "0")).Value.ToString
@@ -241,22 +246,26 @@ Partial Friend Class Form1
         MsgBox("Конвертация выполнена успешно.", vbInformation, "Спецификация на узлы")
         ToolStripProgressBar1.Visible = False
         xlApp.Workbooks.Close()
+        xlApp.Quit()
         Exit Sub
 1:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Ошибка открытия файла " & nfile & ". " & Err.Description)
         On Error GoTo 0
         xlApp.Workbooks.Close()
+        xlApp.Quit()
         Exit Sub
 2:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Ошибка открытия файла " & mm & ". " & Err.Description)
         On Error GoTo 0
         xlApp.Workbooks.Close()
+        xlApp.Quit()
         ToolStripProgressBar1.Visible = False
         Exit Sub
 3:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Ошибка записи файла " & mm & ". " & Err.Description)
         On Error GoTo 0
         xlApp.Workbooks.Close()
+        xlApp.Quit()
         ToolStripProgressBar1.Visible = False
         FileClose(1)
     End Sub
