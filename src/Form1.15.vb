@@ -22,6 +22,8 @@ Partial Friend Class Form1
         Dim sstr1, s3, st1, st11, mgost As String
         Dim si40, si41, ssi As Single
         Dim i71, i72, i_po As Short
+        i_col = -1
+        i1 = -1
 
         DBGrid1_Col = 2
 
@@ -172,6 +174,7 @@ m61:
                 si40 = Val(st11)
                 DBGrid1_Col = 2
                 st11 = DBGrid1.Item(DBGrid1_Col, i_po).Value.ToString
+                si41 = 0
                 ' The length is the number after "="; names marked as sold per metre (", м" forms
                 ' or "п.") use 1000 instead, so their unit weight equals ssi.
                 i71 = InStr(st11, "=")
@@ -247,14 +250,14 @@ n1:
         CD1Open.Title = "Сохранение файла"
         CD1Save.Title = "Сохранение файла"
 
-        CD1Save.ShowDialog()
+        If (CD1Save.ShowDialog() <> DialogResult.OK) Then Exit Sub
         ' The chosen name is routed through CD1Open.FileName, so both dialogs start from the same
         ' file next time.
         CD1Open.FileName = CD1Save.FileName
 
         sStrOK = CD1Open.FileName
-        ' An empty name, from a cancelled dialog, goes to the n2 exit without changing sf or the
-        ' title.
+        ' A cancelled dialog ends the method above; an empty name goes to the n2 exit without
+        ' changing sf or the title.
         If (sStrOK = "") Then GoTo n2
 
         sf = sStrOK
