@@ -14,8 +14,9 @@ Partial Friend Class Form1
     ''' <summary>
     ''' Reads the workbook selected by si_mgs in a fresh Excel instance and writes it out as text
     ''' files in stempdir_. It first writes an index file after checking the node sheets, then
-    ''' writes one file per sheet. Every exit path closes the workbooks; a validation failure stops
-    ''' the method before any per-sheet file is written.
+    ''' writes one file per sheet. Every exit path closes the workbooks and quits Excel; a failed
+    ''' index check stops the method before any per-sheet file is written, and a Cyrillic column
+    ''' name in a node sheet stops it during the per-sheet export.
     ''' </summary>
     Private Sub m_gsu1()
         Dim asheet As Excel.Worksheet
@@ -26,8 +27,8 @@ Partial Friend Class Form1
         Dim k, k1 As Short
         Dim s_c As String
 
-        ' A new Excel instance is created on each call, and only its workbooks are closed at the
-        ' exits below.
+        ' A new Excel instance is created on each call; its workbooks are closed and it is quit
+        ' at the exits below.
         xlapp = New Excel.Application
         ' Runs Command11's click handler before the workbook is opened.
         Call Command11_Click(Command11, New System.EventArgs())
@@ -72,6 +73,7 @@ Partial Friend Class Form1
             If InStr(asheet.Name, ",") > 0 Then
                 MsgBox("В названии узла (вкладки) не должно быть запятых, узел - " + asheet.Name, MsgBoxStyle.Critical, "Названия узлов")
                 xlapp.Workbooks.Close()
+                xlapp.Quit()
                 FileClose(1)
                 Exit Sub
             End If
@@ -80,6 +82,7 @@ Partial Friend Class Form1
             If InStr(asheet.Name, Chr(34)) > 0 Then
                 MsgBox("В названии узла (вкладки) не должно быть двойных кавычек, узел - " + asheet.Name, MsgBoxStyle.Critical, "Названия узлов")
                 xlapp.Workbooks.Close()
+                xlapp.Quit()
                 FileClose(1)
                 Exit Sub
             End If
@@ -90,6 +93,7 @@ Partial Friend Class Form1
                 If asheet.Name = bsheet.Name Then
                     MsgBox("Совпадение названия вкладок - " + bsheet.Name, MsgBoxStyle.Critical, "Дублирование названий узлов")
                     xlapp.Workbooks.Close()
+                    xlapp.Quit()
                     FileClose(1)
                     Exit Sub
 
@@ -100,12 +104,14 @@ Partial Friend Class Form1
             If asheet.Range("C1").Value = Nothing Then
                 MsgBox("Для узла (вкладки) " + asheet.Name + " в ячейке С1 не задана единица измерения узла.", MsgBoxStyle.Critical, "Единица измерения узла")
                 xlapp.Workbooks.Close()
+                xlapp.Quit()
                 FileClose(1)
                 Exit Sub
             End If
             If asheet.Range("B1").Value = Nothing Then
                 MsgBox("Для узла (вкладки) " + asheet.Name + " в ячейке B1 не задано название узла.", MsgBoxStyle.Critical, "Название узла")
                 xlapp.Workbooks.Close()
+                xlapp.Quit()
                 FileClose(1)
                 Exit Sub
             End If
@@ -237,13 +243,18 @@ Partial Friend Class Form1
                             WriteLine(1, s_c)
                             ' Column P (k = 16) from row 5 down is checked character by character.
                             ' Any character whose lowercase code falls between 224 and 255 shows
-                            ' the message. The loop does not exit, so writing carries on
-                            ' afterwards.
+                            ' the message once and stops the run, leaving the files already
+                            ' written in place.
                             If k = 16 And k1 >= 5 Then
                                 For m_i As Short = 1 To Len(s_c)
                                     If Asc(LCase(Mid(s_c, m_i, 1))) >= 224 And Asc(LCase(Mid(s_c, m_i, 1))) <= 255 Then
                                         MsgBox("Во вкладке " + asheet.Name + " имя колонки с доппараметрами указано кириллицей, допускается только латиница.",
                                    MsgBoxStyle.Critical, "Доппараметры")
+                                        FileClose(1)
+                                        xlapp.Workbooks.Close()
+                                        xlapp.Quit()
+                                        ToolStripProgressBar1.Visible = False
+                                        Exit Sub
                                     End If
                                 Next
                             End If
@@ -260,21 +271,24 @@ Partial Friend Class Form1
                        MsgBoxStyle.Information, "Спецификация на узлы")
         ToolStripProgressBar1.Visible = False
         xlapp.Workbooks.Close()
+        xlapp.Quit()
 
 
         Exit Sub
 ' Reached when the workbook cannot be opened. No output file exists yet, so only the workbooks are
-' closed.
+' closed and Excel is quit.
 m_err_op:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Ошибка открытия файла " + s_nv1 + ". " + Err.Description)
         On Error GoTo 0
         xlapp.Workbooks.Close()
+        xlapp.Quit()
         Exit Sub
 ' Reached when FileOpen fails. Handle 1 is not open at that moment, so it is not closed here.
 err_write:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Ошибка открытия файла " + sfile + ". " + Err.Description)
         On Error GoTo 0
         xlapp.Workbooks.Close()
+        xlapp.Quit()
         ToolStripProgressBar1.Visible = False
         Exit Sub
 ' Reached on a failed write or cell read while handle 1 is open. It closes the handle and ends the
@@ -283,6 +297,7 @@ err_write_1:
         MsgBox(Err.Description, MsgBoxStyle.Critical, "Ошибка записи файла " + sfile + ". " + Err.Description)
         On Error GoTo 0
         xlapp.Workbooks.Close()
+        xlapp.Quit()
         ToolStripProgressBar1.Visible = False
         FileClose(1)
     End Sub

@@ -16,6 +16,11 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 Return Workbooks.opened(Workbooks.opened.Count - 1)
             End Get
         End Property
+
+        ''' <summary>Ends this Excel: its open workbooks are closed.</summary>
+        Public Sub Quit()
+            Workbooks.Close()
+        End Sub
     End Class
 
     Public Class Workbooks
