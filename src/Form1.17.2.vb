@@ -302,7 +302,7 @@ Partial Friend Class Form1
         ' A value above 9 leaves the menu text, irezerv and the file unchanged. A value of 0 or
         ' less changes only the menu text, not irezerv or the saved file.
         If Val(s_t) <= 0 Or Val(s_t) > 9 Then
-            If Val(s_t) <= 0 Then rezrv.Text = s_t & "1 - количество резервных копирований при сохранении файлов со спецификацией (*.sp#)"
+            If Val(s_t) <= 0 Then rezrv.Text = "1 - количество резервных копирований при сохранении файлов со спецификацией (*.sp#)"
             Exit Sub
         End If
         sys9 = sys8
