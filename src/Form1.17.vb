@@ -355,10 +355,11 @@ Partial Friend Class Form1
 
 		CD1Save.Title = "Сохранение файла"
 		CD1Save.Filter = "текст (*.txt)|*.txt"
-		CD1Save.ShowDialog()
+		If CD1Save.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then GoTo neet_to_save_spc
 		CD1Open.FileName = CD1Save.FileName
 
 		Dim w, z_pr As Short
+		Dim b_sliv As Boolean
 		Dim s_filename As String
 		s_filename = CD1Open.FileName
 		' An empty file name skips writing and goes straight to the cleanup that restores the .spc
@@ -383,6 +384,7 @@ Partial Friend Class Form1
 			' Converts the 1-based rows to 0-based grid indexes, so rows 3 to 10 become w = 2 to
 			' 9.
 			For w = Val(Command4.Text) - 1 To Val(s5) - 1
+				b_sliv = False
 				For z_pr = 0 To 5
 					' A row with an empty column 1 always takes the normal path below.
 					If .Item(1, w).Value = Nothing Then
@@ -405,6 +407,7 @@ Partial Friend Class Form1
 
 							' Skips the normal write so the merged field is not followed by a
 							' second copy of this cell.
+							b_sliv = True
 							GoTo sledi
 						End If
 					End If
@@ -423,12 +426,12 @@ sledi:
 						Print(1, "|")
 					End If
 				Next
-				' If column 1 contains "32603" and column 2 lacks "класс", w is stepped past the
+				' If a merge was written, column 1 contains "32603" and column 2 lacks "класс", w is stepped past the
 				' next row. The continuation row merged above is therefore not written again. For
 				' example, at w = 4 the next iteration becomes 6.
 				If .Item(1, w).Value = Nothing Then
 				Else
-					If InStr(.Item(1, w).Value.ToString, "32603") > 0 And InStr(.Item(2, w).Value.ToString, "класс") <= 0 Then w = w + 1
+					If b_sliv And InStr(.Item(1, w).Value.ToString, "32603") > 0 And InStr(Convert.ToString(.Item(2, w).Value), "класс") <= 0 Then w = w + 1
 				End If
 
 			Next
