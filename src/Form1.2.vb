@@ -65,6 +65,7 @@ Partial Friend Class Form1
 		DBGrid1_Col = 0
 		' Only the first row with a given mark is kept. Rows are added in grid order.
 		For shetI = rows To shetlast
+			If DBGrid1.Item(DBGrid1_Col, shetI).Value = "-----" Then Exit For
 			For n = 1 To List1.Items.Count
 				' Marks are compared by Val, so "12" and "12*" count as the same mark: both give
 				' 12. The leading six characters of each item hold the padded mark. A match jumps
