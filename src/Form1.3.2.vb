@@ -32,6 +32,7 @@ Partial Friend Class Form1
         List3.Items.Clear()
 nov_pr_l:
         p = InputBox("Укажите начальную длину прутков (не более 12000мм) в мм:", "Подсчет обрезков", "11700")
+        If p = "" Then Exit Sub
         ' Only 1 to 12000 mm is accepted; any other value repeats the prompt.
         If Val(p) <= 0 Or Val(p) > 12000 Then GoTo nov_pr_l
         ' Grid rows are zero-based, so the one-based row numbers entered are reduced by one.
@@ -40,7 +41,7 @@ nov_pr_l:
         ' The current cell is saved here and restored after counting or on error.
         k1 = DBGrid1.CurrentCell.RowIndex
         k2 = DBGrid1.CurrentCell.ColumnIndex
-        If DBGrid1.RowCount < max - max0 + 1 Then
+        If DBGrid1.RowCount < max - max0 + 1 Or DBGrid1.RowCount < max + 1 Then
             On Error GoTo 0
             MsgBox("Укажите корректно диапазон подсчета - начальную и конечную строки спецификации.", MsgBoxStyle.Exclamation, "Обрезки")
             Exit Sub
@@ -123,6 +124,7 @@ nov_pr_l:
                 ' Its column 3 value goes into the metre total and no offcuts are made. This test
                 ' runs first, so such a row is never cut even if it also has "l=".
                 If InStr(a, "м") > 1 And InStr(a, a1) >= 1 Then
+                    If (z = 1 And (InStr(a, "1" & a1) >= 1 Or InStr(a, "3" & a1) >= 1)) Or (z = 2 And (InStr(a, "1" & a1) >= 1 Or InStr(a, "2" & a1) >= 1)) Then GoTo m1043
                     DBGrid1_Col = 3
                     st_arm = st_arm + Val(DBGrid1.Item(DBGrid1_Col, i).Value)
                     GoTo m1043
@@ -238,7 +240,7 @@ begin_sear:
                     ' past each merged entry.
                     If j < List2.Items.Count Then
                         If List2.Items.Item(j - 1) = List2.Items.Item(j) Then
-                            kost = kost + 1
+                            kost = kost + Val(VB.Right(List2.Items.Item(j), Len(List2.Items.Item(j)) - 5))
                             j = j + 1
                             GoTo begin_sear
                         End If
