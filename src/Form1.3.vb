@@ -22,9 +22,9 @@ Partial Friend Class Form1
     ' проверка включения фиксированного ввода
 
     Private Sub Check2_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Check2.CheckStateChanged
-        ' Combo2 follows Check2 only while IsInitializing is True; otherwise the handler returns
-        ' without changing it.
-        If Not IsInitializing Then Exit Sub
+        ' Combo2 follows Check2 once initialization is over; while IsInitializing is True the
+        ' handler returns without changing it.
+        If IsInitializing Then Exit Sub
         If Check2.CheckState = CheckState.Checked Then
             Combo2.Enabled = True
         Else
@@ -369,9 +369,8 @@ M20:
             Next n
             ' Shows the total with the key's trailing space trimmed, for example "Ø12 (37.5)кг".
             n = MsgBox("Общий расход арматуры в указанном диапазоне " + RTrim(tonagestr) + " (" + LTrim(Str(dd)) + ")кг", MsgBoxStyle.Information, "Подсчет арматуры")
-            ' Returns the cursor to the starting row, keeping the column that the loops left
-            ' current.
-            DBGrid1.CurrentCell = DBGrid1.Item(DBGrid1.CurrentCell.ColumnIndex, Ii)
+            ' Returns the cursor to the starting row and column.
+            DBGrid1.CurrentCell = DBGrid1.Item(jj, Ii)
             DBGrid1.Focus()
             Exit Sub
 M30:
