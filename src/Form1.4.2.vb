@@ -4,7 +4,7 @@ Partial Friend Class Form1
 	Inherits System.Windows.Forms.Form
     Private Sub DBGrid1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DBGrid1.MouseDown
         Dim kol_st As String
-        ' Any error, such as having no current cell, ends the handler silently.
+        ' Any error in reading the current cell, such as having none, ends the handler silently.
         On Error GoTo L0
         Dim kod As Short
         kod = DBGrid1.CurrentCell.ColumnIndex
@@ -13,6 +13,7 @@ Partial Friend Class Form1
 L0:
         Exit Sub
 L1:
+        On Error GoTo L2
         If e.Button <> System.Windows.Forms.MouseButtons.Right Or Check1.Checked = False Or kod <> 3 Then
             Exit Sub
         End If
@@ -70,6 +71,10 @@ L1:
         DBGrid1_Col = 5
         DBGrid1(DBGrid1_Col, DBGrid1_row).Value = VB6.Format(Val(dlina) * Val(kol_st), "0.0")
         DBGrid1_Col = 3
+        Exit Sub
+L2:
+        DBGrid1_Col = 3
+        MsgBox(Err.Description, vbCritical, "Ошибка")
     End Sub
     Private Sub DBGrid2_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DBGrid2.CellEnter
         DBGrid2_RowColChange()
