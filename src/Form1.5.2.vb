@@ -344,7 +344,7 @@ Dim lo, kk, grp As Short
 								If ivd = 5 Or ivd = 10 Then ddd = ddd + 150
 								If ivd = 12 Then ddd = ddd + 75
 								If ivd = 0 Then ddd = ddd + 175
-								If ivd = 8 Or ivd = 9 Then nxn = InputBox("Задайте длину анкеровки (загиба) стержня, мм", "Анкеровка", "75") : ddd = ddd + nxn * 2
+								If ivd = 8 Or ivd = 9 Then nxn = Val(InputBox("Задайте длину анкеровки (загиба) стержня, мм", "Анкеровка", "75")) : ddd = ddd + nxn * 2
 								If ivd = 10 Then ddd = ddd + Val(Text4.Text)
 								If ivd = 12 Or ivd = 0 Then ddd = ddd + 175
 
@@ -358,7 +358,7 @@ Dim lo, kk, grp As Short
 
 
 							If Text5.Visible = False Then DBGrid1_Col = 7 : DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value = ""
-							If Text6.Visible = False And ivd <> 8 Then DBGrid1_Col = 8 : DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value = ""
+							If Text6.Visible = False And ivd <> 8 And ivd <> 9 Then DBGrid1_Col = 8 : DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value = ""
 
 							If ivd = 4 Or ivd = 8 Then
 								' For ivd 4 and 8, the first two lengths are written again and
