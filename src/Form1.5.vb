@@ -106,7 +106,7 @@ Partial Friend Class Form1
 				' The step is saved before the zero check, so a zero step is still offered next
 				' time.
 				shag = sh
-				If Val(sh) = 0 Then
+				If Val(sh) <= 0 Then
 					MsgBox("Шаг должен быть больше нуля !", MsgBoxStyle.Critical, "Ошибка")
 					Exit Sub
 				End If
