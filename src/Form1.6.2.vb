@@ -12,7 +12,8 @@ Partial Class Form1
     Private Sub DBGrid1_RowColChange()
         Graf1.Clear(Color.FromArgb(69, 143, 235))
         ' Any run-time error after this point, including a missing current cell, goes to L0. The
-        ' sub then leaves without drawing the rest or reassigning Picture1.Image. The clear above
+        ' sub then puts back the column index, reassigns Picture1.Image and leaves without drawing
+        ' the rest. The clear above
         ' runs before this handler is set.
         On Error GoTo L0
         If irowtext = 0 Then
@@ -26,6 +27,8 @@ Partial Class Form1
         DBGrid1_row = DBGrid1.CurrentCell.RowIndex
         GoTo L1
 L0:
+        If DBGrid1.CurrentCell IsNot Nothing Then DBGrid1_Col = DBGrid1.CurrentCell.ColumnIndex
+        Picture1.Image = img1
 84:     Exit Sub
 L1:
 85:     If DBGrid1.RowCount > 0 And data1_RecordSource = "select марка, обозначение, наименование, количество, [масса ед, кг], примечание, A, B, C, Тип from спецификация order by por" Then
@@ -37,8 +40,8 @@ L1:
 
             ' DBGrid1_Col is borrowed as the column index for reading Тип, C, B and A, and must be
             ' put back from s1. The guards restore it before Exit Sub, and the end of this block
-            ' restores it after drawing. An error that jumps to L0 leaves it at the last index
-            ' set.
+            ' restores it after drawing. An error that jumps to L0 sets it back to the current
+            ' cell's column.
             s1 = DBGrid1_Col
             ' Indexes 6 to 9 follow the column order of the select checked above, where A, B, C
             ' and Тип come after six other columns. Any change to that query text stops the
@@ -152,7 +155,7 @@ L1:
                     If pp > 1 Then pp = 1
                     pp1 = Val(s0) / Val(s2k)
                     If pp1 > 1 Then pp1 = 1
-                    If Val(s0) >= Val(s2k) Then Graf1.DrawLine(Pen1, CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2)), CInt(TwipsToPixelsY(1462)), CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2)), CInt(TwipsToPixelsY(1462 - 1162 * pp)))
+                    If Val(s0) >= Val(s2k) Then Graf1.DrawLine(Pen1, CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2)), CInt(TwipsToPixelsY(1462)), CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2)), CInt(TwipsToPixelsY(1462 - 1162 * pp1)))
                     If Val(s2k) >= Val(s0) Then Graf1.DrawLine(Pen1, CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2)), CInt(TwipsToPixelsY(1462)), CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2)), CInt(TwipsToPixelsY(1462 - 1162 * pp1)))
                     Graf1.DrawLine(Pen1, CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2)), CInt(TwipsToPixelsY(1462)), CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2 + p * 2325)), CInt(TwipsToPixelsY(1462)))
                     If Val(s2k) >= Val(s0) Then Graf1.DrawLine(Pen1, CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2 + p * 2325)), CInt(TwipsToPixelsY(1462)), CInt(TwipsToPixelsX(300 + (2325 - p * 2325) / 2 + p * 2325)), CInt(TwipsToPixelsY(2625)))
