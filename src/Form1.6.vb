@@ -437,10 +437,10 @@ Partial Friend Class Form1
                                     If ivd = 0 Then si = si + 175
                                     ' For ivd 8 and 9 an end length (default 75) is asked and
                                     ' added twice, so 1000 + 2 * 75 = 1150. The answer is
-                                    ' assigned to a Short, and text that cannot be converted
-                                    ' raises an exception here.
+                                    ' read through Val, so an empty or non-numeric answer
+                                    ' counts as 0.
                                     If ivd = 8 Or ivd = 9 Then
-                                        anker = InputBox("Задайте длину анкеровки (загиба) стержня, мм", "Анкеровка", "75")
+                                        anker = Val(InputBox("Задайте длину анкеровки (загиба) стержня, мм", "Анкеровка", "75"))
                                         si = si + anker * 2
                                     End If
                                     If ivd = 10 Then si = si + Val(Text4.Text)
@@ -468,12 +468,12 @@ Partial Friend Class Form1
                                 End If
                                 ' Hidden boxes blank their columns, so values from an earlier
                                 ' fill of the same row do not remain. Column 8 is kept for ivd
-                                ' 8 because it has just been set to the end length.
+                                ' 8 and 9 because it has just been set to the end length.
                                 If Text5.Visible = False Then
                                     DBGrid1_Col = 7
                                     DBGrid1(DBGrid1_Col, DBGrid1_row).Value = ""
                                 End If
-                                If Text6.Visible = False And ivd <> 8 Then
+                                If Text6.Visible = False And ivd <> 8 And ivd <> 9 Then
                                     DBGrid1_Col = 8
                                     DBGrid1(DBGrid1_Col, DBGrid1_row).Value = ""
                                 End If
@@ -2246,6 +2246,7 @@ DD3:
                 ' When no row was appended, row j + 1 may already hold other data, so a row is
                 ' inserted below j unless row j + 1 already contains the RAL marker text; in
                 ' that case it is overwritten.
+                If j + 1 >= DBGrid1.RowCount Then DBGrid1.Rows.Add()
                 If row1 <> 1 And sd <> 1 Then
 
                     If DBGrid1(2, j + 1).Value <> Nothing Then
