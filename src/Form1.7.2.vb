@@ -278,7 +278,7 @@ err1:
                     Case 60, 61
                         szacc = sdir_ & "o19.wmf"
                     Case 62
-                        szacc = sdir_ & "20.wmf"
+                        szacc = sdir_ & "o20.wmf"
                     Case 63, 64, 65, 66
                         szacc = sdir_ & "o21.wmf"
                     Case 67, 68
@@ -315,7 +315,13 @@ eror1:
                 ' szac is set before loading, so when loading fails the message shows once and the
                 ' pass back through 310 finds szacc equal to szac and does not retry.
                 szac = szacc
-                Image1.Image = Image.FromFile(szac)
+                Dim oldImg As Image = Image1.Image
+                If szac = "" Then
+                    Image1.Image = Nothing
+                Else
+                    Image1.Image = Image.FromFile(szac)
+                End If
+                If oldImg IsNot Nothing Then oldImg.Dispose()
             End If
         End If
     End Sub
