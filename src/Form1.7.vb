@@ -24,7 +24,7 @@ Partial Friend Class Form1
 		Graf1.Clear(Color.FromArgb(69, 143, 235)) 'чистим экран
 		
 		' From here any runtime error jumps to m22 and leaves the method, for example when
-		' CurrentCell is Nothing or when a DBNull cell fails the conversion to String. The handler
+		' CurrentCell is Nothing. The handler
 		' stays active to the end, so a later error also skips restoring DBGrid1_Col and the
 		' Picture1.Image assignment.
 		On Error GoTo m22
@@ -68,18 +68,18 @@ m23:
             DBGrid1_Col = 9 'определяем тип детали
             ' The type code selects the sketch. Val of an empty or non-numeric code gives 0, which
             ' falls into the code 0 branch.
-            i_col_sto = DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value 'тип
+            i_col_sto = Convert.ToString(DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value) 'тип
             'если значение невалидно не строим схемку
             DBGrid1_Col = 8
             ' i_kol3 and i_kol2 are both read from column C. i_kol3 is used only by code 8, where
             ' it is added to the printed dimensions.
-            i_kol3 = DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value 'сторона
-            i_kol2 = DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value 'сторона
+            i_kol3 = Convert.ToString(DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value) 'сторона
+            i_kol2 = Convert.ToString(DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value) 'сторона
             DBGrid1_Col = 7
-            i_kol1 = DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value 'сторона
+            i_kol1 = Convert.ToString(DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value) 'сторона
             DBGrid1_Col = 6
             ' By column position, i_kol is side A, i_kol1 side B and i_kol2 side C.
-            i_kol = DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value 'сторона
+            i_kol = Convert.ToString(DBGrid1.Item(DBGrid1_Col, DBGrid1_row).Value) 'сторона
 
             ' Each code requires the sides it draws from to be nonzero, which also keeps the ratio
             ' divisions below away from zero. Val of an empty cell is 0, and Val stops at a comma,
@@ -202,7 +202,7 @@ m23:
                     If k1 > 1 Then k1 = 1
 
 
-                    If Val(i_kol) >= Val(i_kol2) Then Graf1.DrawLine(Pen1, VB6.TwipsToPixelsX(300 + (2325 - kk * 2325) / 2), VB6.TwipsToPixelsY(1462), VB6.TwipsToPixelsX(300 + (2325 - kk * 2325) / 2), VB6.TwipsToPixelsY(1462 - 1162 * k2))
+                    If Val(i_kol) >= Val(i_kol2) Then Graf1.DrawLine(Pen1, VB6.TwipsToPixelsX(300 + (2325 - kk * 2325) / 2), VB6.TwipsToPixelsY(1462), VB6.TwipsToPixelsX(300 + (2325 - kk * 2325) / 2), VB6.TwipsToPixelsY(1462 - 1162 * k1))
                     ' When C is at least A, A rises 1162*k1 above the baseline, and C drops from
                     ' the baseline down to y=2625 at the right end.
                     If Val(i_kol2) >= Val(i_kol) Then Graf1.DrawLine(Pen1, VB6.TwipsToPixelsX(300 + (2325 - kk * 2325) / 2), VB6.TwipsToPixelsY(1462), VB6.TwipsToPixelsX(300 + (2325 - kk * 2325) / 2), VB6.TwipsToPixelsY(1462 - 1162 * k1))
