@@ -172,7 +172,7 @@ l0:
                 ElseIf DBGrid2.CurrentCell.RowIndex >= 60 And DBGrid2.CurrentCell.RowIndex <= 61 Then  'узел редуктора
                     s = sdir_ + "o19.wmf"
                 ElseIf DBGrid2.CurrentCell.RowIndex = 62 Then  'узел редуктора
-                    s = sdir_ + "20.wmf"
+                    s = sdir_ + "o20.wmf"
                 ElseIf DBGrid2.CurrentCell.RowIndex >= 63 And DBGrid2.CurrentCell.RowIndex <= 66 Then  'узел редуктора
                     s = sdir_ + "o21.wmf"
                 ElseIf DBGrid2.CurrentCell.RowIndex >= 67 And DBGrid2.CurrentCell.RowIndex <= 68 Then  'узел редуктора
@@ -208,7 +208,9 @@ l0:
             If s = szac Then Exit Sub
             szac = s
 
+            Dim oldImg As Image = Image1.Image
             Image1.Image = Image.FromFile(szac)
+            If oldImg IsNot Nothing Then oldImg.Dispose()
         End If
         Exit Sub
 l1:
@@ -448,7 +450,7 @@ l2:
     Public Sub m_kolz_Click(eventSender As Object, eventArgs As EventArgs) Handles m_kolz.Click
         Dim vdrv As String
         vdrv = InputBox("Задайте количество знаков (0...5):", "Заказ арматуры")
-        If Val(vdrv) < 0 Or Val(vdrv) > 5 Then Exit Sub
+        If vdrv = "" Or Val(vdrv) < 0 Or Val(vdrv) > 5 Then Exit Sub
         m_kolz.Text = Str(Val(vdrv)) + " - количество знаков после запятой при заказе арматуры для одного стержня"
     End Sub
     Public Sub m_kolz1_Click(eventSender As Object, eventArgs As EventArgs) Handles m_kolz1.Click
