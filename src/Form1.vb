@@ -424,7 +424,7 @@ Partial Friend Class Form1
 	''' Reads a named value from a key opened with RegOpenKeyEx. The result is ERROR_SUCCESS when
 	''' the read works.
 	''' </summary>
-	Private Declare Function RegQueryValueEx Lib "advapi32.dll" Alias "RegQueryValueExA" (ByVal hKey As Long, ByVal lpValueName As String, ByVal lpReserved As Long, ByVal lpType As Long, ByVal lpData As Long, ByVal lpcbData As Long) As Long
+	Private Declare Function RegQueryValueEx Lib "advapi32.dll" Alias "RegQueryValueExA" (ByVal hKey As Integer, ByVal lpValueName As String, ByVal lpReserved As Integer, ByRef lpType As Integer, ByVal lpData As String, ByRef lpcbData As Integer) As Integer
 	''' <summary>
 	''' Closes a handle obtained from RegOpenKeyEx. It must not be used on the predefined HKEY
 	''' roots, which were never opened.
