@@ -137,7 +137,9 @@ error_handler:
 	Private Sub VS1_Change(ByVal newScrollValue As Integer)
         ' Combo1 is hidden and only maps scroll position to file name, so its item order must
         ' follow the scroll values.
+        Dim oldImage As System.Drawing.Image = Image1.Image
         Image1.Image = System.Drawing.Image.FromFile(sdir_ & VB6.GetItemString(Combo1, newScrollValue))
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 	End Sub
 	
 	Private Sub VS1_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ScrollEventArgs) Handles VS1.Scroll
