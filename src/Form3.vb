@@ -150,6 +150,7 @@ Friend Class Form3
 ' Reached on any failure, such as a missing drawing file or a database error; the form was already
 ' minimized by then, so Form3_Resize has re-enabled Form1.
 Err:
+        dbConnection.Close()
         MsgBox(
            "Не найден искомый файл по справочной информации",
            MsgBoxStyle.Critical,
@@ -161,7 +162,9 @@ Err:
 	''' drawing to show.
 	''' </summary>
 	Private Sub VS1_Change(ByVal newScrollValue As Integer)
+		Dim oldImage As System.Drawing.Image = Image1.Image
 		Image1.Image = System.Drawing.Image.FromFile(sdir_ & VB6.GetItemString(Combo1, newScrollValue))
+		If oldImage IsNot Nothing Then oldImage.Dispose()
 	End Sub
 
     Private Sub VS1_Scroll(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.ScrollEventArgs) Handles VS1.Scroll
