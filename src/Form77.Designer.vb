@@ -589,7 +589,7 @@
         Me.RadioButton17.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.RadioButton17.Size = New System.Drawing.Size(112, 18)
         Me.RadioButton17.TabIndex = 22
-        Me.RadioButton17.Text = "4М -12-4М -12-К4"
+        Me.RadioButton17.Text = "4М -12-4М -12-И4"
         Me.RadioButton17.UseVisualStyleBackColor = False
         '
         'RadioButton16
