@@ -153,7 +153,7 @@ Friend Class keyhttp
 
 66:
 
-        i = MsgBox("Ошибка подключения к интернету. Повторить попытку ?", vbYesNo + MsgBoxStyle.Critical + vbQuestion, "Проверка обновлений")
+        i = MsgBox("Ошибка подключения к интернету. Повторить попытку ?", vbYesNo + MsgBoxStyle.Critical, "Проверка обновлений")
         If i = vbNo Then
             Form1.Enabled = True
             i_keyform = 2
@@ -162,7 +162,7 @@ Friend Class keyhttp
         End If
 
         If i = vbYes Then
-            GoTo 4040
+            Resume 4040
         End If
 
 22:
