@@ -33,6 +33,16 @@ Partial Friend Class rezina
             Option1(14).Visible = True
 
             Option1(10).Checked = True
+        Else
+            Option1(3).Visible = True
+            Option1(5).Visible = True
+            If Option1(4).Checked Then
+                Option1(9).Visible = True
+                Option1(11).Visible = True
+                Option1(12).Visible = True
+                Option1(13).Visible = True
+                Option1(14).Visible = True
+            End If
         End If
 
         ' Hides options the block above just showed, so rows past 23 leave only hardness 7 and 10
