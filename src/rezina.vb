@@ -20,7 +20,7 @@ Friend Class rezina
 
     ''' <summary>
     ''' Activated runs every time the form gains focus, so the row rules are applied again for each
-    ''' new grid selection. Only rows above 23 change anything here.
+    ''' new grid selection. Rows at or below 23 get grades 3 and 5 and the full grade 4 hardness back.
     ''' </summary>
     Private Sub rezina_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 
@@ -39,6 +39,16 @@ Friend Class rezina
             Option1.Item(13).Visible = 1
             Option1.Item(14).Visible = 1
             Option1.Item(10).Checked = True
+        Else
+            Option1.Item(3).Visible = 1
+            Option1.Item(5).Visible = 1
+            If Option1.Item(4).Checked Then
+                Option1.Item(9).Visible = 1
+                Option1.Item(11).Visible = 1
+                Option1.Item(12).Visible = 1
+                Option1.Item(13).Visible = 1
+                Option1.Item(14).Visible = 1
+            End If
         End If
 
         ' This undoes part of the block above. For row 30 the net result is grade 4 checked and
