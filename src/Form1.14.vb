@@ -46,8 +46,8 @@ Partial Friend Class Form1
             CD1Save.Title = "Открытие файла"
             CD1Open.Filter = "спецификации (*.spc)|*.spc"
             ' A failure while the dialog is shown jumps to x1, which skips loading and goes
-            ' straight to the recalculation at m3.
-            CD1Open.ShowDialog()
+            ' straight to the recalculation at m3; a cancelled dialog opens nothing.
+            If CD1Open.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then GoTo m9
             CD1Save.FileName = CD1Open.FileName
             sf1 = CD1Open.FileName
             If sf1 = "" Then GoTo m9
@@ -92,11 +92,13 @@ m2:
 
         DT1.Clear()
         SqlCom1 = New OleDb.OleDbCommand(data1_RecordSource, SqlCon1)
+        On Error GoTo x5
         SqlCon1.Open()
         DA = New OleDbDataAdapter(SqlCom1)
         DA.Fill(DT1)
         dgv1.DataSource = DT1
         SqlCon1.Close()
+        On Error GoTo 0
         ' Cells are copied by position, so DBGrid1 must have no more columns than the ten selected
         ' fields.
         DBGrid1.RowCount = dgv1.RowCount
@@ -222,12 +224,16 @@ x3:
         Resume m2
 x4:
         Resume Next
+x5:
+        SqlCon1.Close()
+        Throw Err.GetException()
     End Sub
 
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
-        ' With no current path, ToolStripButton6_Click is called first; if sf is still empty, the
-        ' backup steps fail and the save continues from m2.
+        ' With no current path, ToolStripButton6_Click is called first; if sf is still empty, as
+        ' after a cancelled dialog, nothing is saved.
         If sf = "" Then Call ToolStripButton6_Click(ToolStripButton5, New System.EventArgs())
+        If sf = "" Then Exit Sub
         data1_RecordSource = "спецификация"
 
         Dim i As Short
@@ -316,6 +322,7 @@ m2:
         WriteLine(1, CheckBox1.Checked)
         WriteLine(1, irezerv)
         FileClose(1)
+        On Error GoTo 0
         FileCopy(stempdir_ & "spec.mdb", sf)
         ' Moves the saved path to the top of the recent list, shifting the others down and
         ' dropping f5; saving the file already at f1 leaves the list as it is.
