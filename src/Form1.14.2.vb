@@ -165,9 +165,8 @@ Partial Friend Class Form1
                 DBGrid1_Col = 2
                 rez_ent = DBGrid1(DBGrid1_Col, my_ent).Value.ToString
                 ' kg is the number after "=" (the "l=" length). Markers such as ", м" or "п." set
-                ' it to 1000, which makes the weight per metre. kg is not reset between rows: a
-                ' row with neither keeps the value from the previous matched row, or 0 for the
-                ' first.
+                ' it to 1000, which makes the weight per metre. A row with neither gets 0.
+                kg = 0
                 f_ent = InStr(rez_ent, "=")
                 If f_ent > 0 Then kg = Val(VB.Right(rez_ent, Len(rez_ent) - f_ent))
                 f_ent = InStr(rez_ent, ", м")
