@@ -153,7 +153,7 @@ Partial Friend Class Form1
                 ' has 35000 lines.
                 For si = 1 To 9
                     For sk = 1 To 1000
-                        If xlSheet_uzel_s.Range("A" & Chr(64 + si) & Format(sk, "0")).Value = Nothing Then
+                        If xlSheet_uzel_s.Range("A" & Chr(64 + si) & Format(sk, "0")).Value Is Nothing Then
                             WriteLine(1, "")
                         Else
                             v_voz = xlSheet_uzel_s.Range("A" & Chr(64 + si) & Format(sk, "0")).Value.ToString
@@ -185,7 +185,7 @@ Partial Friend Class Form1
                     ' The second sheet gives columns A and B times 314 rows, 628 lines in all, in
                     ' the same column-by-column order.
                     For sk = 1 To 314
-                        If xlSheet_uzel_s.Range(Chr(64 + si) & Format(sk, "0")).Value = Nothing Then
+                        If xlSheet_uzel_s.Range(Chr(64 + si) & Format(sk, "0")).Value Is Nothing Then
                             WriteLine(1, "")
                         Else
                             v_voz = xlSheet_uzel_s.Range(Chr(64 + si) & Format(sk, "0")).Value.ToString
@@ -217,7 +217,7 @@ Partial Friend Class Form1
                 For si = 1 To 16
                     ' Each node sheet gives columns A to P times 102 rows, 1632 lines in all.
                     For sk = 1 To 102
-                        If xlSheet_uzel_s.Range(Chr(64 + si) & Format(sk, "0")).Value = Nothing Then
+                        If xlSheet_uzel_s.Range(Chr(64 + si) & Format(sk, "0")).Value Is Nothing Then
                             WriteLine(1, "")
                         Else
                             v_voz = xlSheet_uzel_s.Range(Chr(64 + si) & Format(sk, "0")).Value.ToString

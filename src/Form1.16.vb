@@ -153,7 +153,7 @@ Partial Friend Class Form1
                 ' = 26000 lines here.
                 For k = 1 To 26
                     For k1 = 1 To 1000
-                        If asheet.Range(Chr(65 + k - 1) + Format(k1, "0")).Value = Nothing Then
+                        If asheet.Range(Chr(65 + k - 1) + Format(k1, "0")).Value Is Nothing Then
                             WriteLine(1, "")
                         Else
                             s_c = asheet.Range(Chr(65 + k - 1) + Format(k1, "0")).Value.ToString()
@@ -170,7 +170,7 @@ Partial Friend Class Form1
                 ' 35000 lines in total.
                 For k = 1 To 9
                     For k1 = 1 To 1000
-                        If asheet.Range("A" + Chr(65 + k - 1) + Format(k1, "0")).Value = Nothing Then
+                        If asheet.Range("A" + Chr(65 + k - 1) + Format(k1, "0")).Value Is Nothing Then
                             WriteLine(1, "")
                         Else
                             s_c = asheet.Range("A" + Chr(65 + k - 1) + Format(k1, "0")).Value.ToString()
@@ -200,7 +200,7 @@ Partial Friend Class Form1
                 ' Sheet 2 writes only columns A and B, rows 1 to 314, which makes 628 lines.
                 For k = 1 To 2
                     For k1 = 1 To 314
-                        If asheet.Range(Chr(65 + k - 1) + Format(k1, "0")).Value = Nothing Then
+                        If asheet.Range(Chr(65 + k - 1) + Format(k1, "0")).Value Is Nothing Then
                             WriteLine(1, "")
                         Else
                             s_c = asheet.Range(Chr(65 + k - 1) + Format(k1, "0")).Value.ToString()
@@ -233,7 +233,7 @@ Partial Friend Class Form1
                 ' same column-by-column order.
                 For k = 1 To 16
                     For k1 = 1 To 102
-                        If asheet.Range(Chr(65 + k - 1) + Format(k1, "0")).Value = Nothing Then
+                        If asheet.Range(Chr(65 + k - 1) + Format(k1, "0")).Value Is Nothing Then
                             WriteLine(1, "")
                         Else
                             s_c = asheet.Range(Chr(65 + k - 1) + Format(k1, "0")).Value.ToString()
