@@ -207,10 +207,10 @@ Partial Friend Class Form1
         List3.Items.Clear()
 
 45:
-        ' The stock bar length in mm. An empty answer, as from Cancel, gives Val 0 and the
-        ' question is asked again. The loop only leaves for a value above 0 and no more than
-        ' 12000.
+        ' The stock bar length in mm. An empty answer, as from Cancel, ends the count. The loop
+        ' only leaves for a value above 0 and no more than 12000.
         str1 = InputBox("Укажите начальную длину прутков (не более 12000мм) в мм:", "Подсчет обрезков", "11700")
+        If str1 = "" Then Exit Sub
         If Val(str1) <= 0 Or Val(str1) > 12000 Then GoTo 45
 
         'Начало и конец строк подсчета
@@ -222,8 +222,8 @@ Partial Friend Class Form1
         vi = DBGrid1.CurrentCell.RowIndex 'строка
         vi3 = DBGrid1.CurrentCell.ColumnIndex 'столбец
 
-        ' The run stops when the grid has fewer rows than the requested range spans.
-        If DBGrid1.RowCount < (vi4 - vi1 + 1) Then
+        ' The run stops when the grid has fewer rows than the requested range spans or ends at.
+        If DBGrid1.RowCount < (vi4 - vi1 + 1) Or DBGrid1.RowCount < vi4 + 1 Then
             On Error GoTo 0
             MsgBox("Укажите корректно диапазон подсчета - начальную и конечную строки спецификации.", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "Обрезки")
             Exit Sub
@@ -319,6 +319,8 @@ Partial Friend Class Form1
 
                 'Находим блок арматуры
                 If InStr(num_арм, "м") > 1 And InStr(num_арм, str3) >= 1 Then
+                    ' "6-…" and "8-…" also stand in 16, 36, 18 and 28 mm names, which are not added.
+                    If (s2 = 1 And (InStr(num_арм, "1" & str3) >= 1 Or InStr(num_арм, "3" & str3) >= 1)) Or (s2 = 2 And (InStr(num_арм, "1" & str3) >= 1 Or InStr(num_арм, "2" & str3) >= 1)) Then GoTo 34
                     DBGrid1_Col = 3
                     s1 = s1 + Val(DBGrid1.Item(DBGrid1_Col, vi2).Value)
                     GoTo 34
@@ -357,7 +359,6 @@ Partial Friend Class Form1
                 If tip_arm.Text = "Тип арматуры - АIII" Then
                     ' "6-…" is a substring of "16-…" and "36-…", and "8-…" is a substring of
                     ' "18-…" and "28-…". Those rows are skipped here so they are not cut twice.
-                    ' The metre rows summed at 289 pass before this filter.
                     If s2 = 1 And (InStr(str2, "16-A-III") >= 1 Or InStr(str2, "36-A-III") >= 1) Then GoTo 34
                     If s2 = 2 And (InStr(str2, "18-A-III") >= 1 Or InStr(str2, "28-A-III") >= 1) Then GoTo 34
                 End If
