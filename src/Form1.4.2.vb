@@ -40,7 +40,7 @@ L1:
         If walag = "" Then Exit Sub
         ' The step is kept as the next default before the zero check.
         shag = walag
-        If Val(walag) = 0 Then
+        If Val(walag) <= 0 Then
             MsgBox("Шаг должен быть больше нуля !", vbCritical, "Ошибка")
             Exit Sub
         End If

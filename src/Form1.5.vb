@@ -67,8 +67,8 @@ Partial Friend Class Form1
 	
 	Private Sub DBGrid1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DBGrid1.MouseDown
 		Dim que As String
-		' A missing current cell, or a count too large for CShort, jumps to label 4 and leaves the
-		' handler without a message.
+		' A missing current cell jumps to label 4 and leaves the handler without a message; a later
+		' error, such as a count too large for CShort, is shown at label 6.
 		On Error GoTo 4
 		Dim vel1, dl, sh As String
 		Dim i1, cur_strok, ss As Short
@@ -78,6 +78,7 @@ Partial Friend Class Form1
 4:
 		Exit Sub
 5:
+		On Error GoTo 6
 		' Works only for a right click with Check1 ticked while the current cell is in column 3;
 		' cur_strok holds that column index.
 		If e.Button <> System.Windows.Forms.MouseButtons.Right Or Check1.Checked = False Or cur_strok <> 3 Then Exit Sub
@@ -161,6 +162,10 @@ Partial Friend Class Form1
 				DBGrid1_Col = 3
 			End If
 		End If
+		Exit Sub
+6:
+		DBGrid1_Col = 3
+		MsgBox(Err.Description, MsgBoxStyle.Critical, "Ошибка")
 	End Sub
 	
 	''' <summary>
