@@ -36,9 +36,9 @@ Partial Friend Class Form1
 	''' </summary>
 	Private Sub m_vpi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_vpi.Click
 		Dim s_vpi_lmax As String = InputBox("Задайте количество знаков:", "Наименование")
-		' A negative or over-100 entry exits without changing the caption, so the previous limit
-		' stays.
-		If Val(s_vpi_lmax) < 0 Or Val(s_vpi_lmax) > 100 Then Exit Sub
+		' A cancelled, negative or over-100 entry exits without changing the caption, so the
+		' previous limit stays.
+		If s_vpi_lmax = "" Or Val(s_vpi_lmax) < 0 Or Val(s_vpi_lmax) > 100 Then Exit Sub
 		m_vpi.Text = Format(Val(s_vpi_lmax), "0") & " - МАХ количество знаков в колонке Наименование, при котором не использовать режим Вписать текст "
 	End Sub
 #End Region

@@ -216,8 +216,9 @@ Partial Friend Class Form1
         Dim din As String
 
         din = InputBox("Задайте количество резервных копирований (не менее 1). Перед сохранением текущего файла он будет копироваться в файл с расширениями от sp1 до sp9. В файле с расширением sv0 всегда хранится копия результатов работы за прошедший период.", "Резервное копирование", "")
-        ' Val reads the leading number, and Format rounds it to a whole number. For example, "3.6"
-        ' becomes "4", and "abc" or an empty entry becomes "0".
+        ' A cancelled entry changes nothing. Val reads the leading number, and Format rounds it to
+        ' a whole number. For example, "3.6" becomes "4", and "abc" becomes "0".
+        If din = "" Then Exit Sub
         din = Format(Val(din), "0")
         ' Out-of-range entries save nothing. A value of 0 or less only resets the caption to show
         ' 1, while a value such as 12 leaves the caption unchanged. In both cases irezerv keeps

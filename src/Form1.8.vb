@@ -456,7 +456,7 @@ l2:
     Public Sub m_kolz1_Click(eventSender As Object, eventArgs As EventArgs) Handles m_kolz1.Click
         Dim vdrv As String
         vdrv = InputBox("Задайте количество знаков (0...5):", "Заказ арматуры")
-        If Val(vdrv) < 0 Or Val(vdrv) > 5 Then Exit Sub
+        If vdrv = "" Or Val(vdrv) < 0 Or Val(vdrv) > 5 Then Exit Sub
         m_kolz1.Text = Str(Val(vdrv)) + " - количество знаков после запятой при заказе арматуры для общего веса стержней"
     End Sub
     Public Sub of_Renamed_Click(eventSender As Object, eventArgs As EventArgs)
