@@ -65,6 +65,13 @@ Public Class SheetToolsTests
                    Handler(f, "m_to_txt_Click")
                End Sub)
         Assert.Equal({"П2|ГОСТ 8509-93|Уголок 63x5|2|4,81|9,62", "П3||Лист 10|1||"}, IO.File.ReadAllLines(txt))
+        ' A ГОСТ 32603 row whose next row is no "класс" continuation is not merged, and that row is still written.
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 2, 1, "П1|ГОСТ 32603-2021|Профнастил|1||", "П2||Лист 10|1||")
+                   Choose(f.CD1Save, txt)
+                   Handler(f, "m_to_txt_Click")
+               End Sub)
+        Assert.Equal({"П1|ГОСТ 32603-2021|Профнастил|1||", "П2||Лист 10|1||"}, IO.File.ReadAllLines(txt))
     End Sub
 
     ''' <summary>Button1 puts the catalogue's current diameter into the range's rows of the current row's diameter, with new masses.</summary>
@@ -101,6 +108,14 @@ Public Class SheetToolsTests
         Assert.Equal(2, asked)
         Assert.Equal("l=4650мм - 1шт. - 12-A-III;l=6700мм - 1шт. - 12-A-III;Длина обрезков L=11.35м - 12-A-III;В м.п. заказано L=0.0м.п. - 12-A-III; ;" &
                      "l=700мм - 1шт. - 14-A-III;Длина обрезков L=0.7м - 14-A-III;В м.п. заказано L=0.0м.п. - 14-A-III; ", list)
+        ' Metres of 16 mm bars are not counted again as 6 mm metres.
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 2, 1, "1|ГОСТ 5781-82|6-A-III   l=2350|1", "2|ГОСТ 5781-82|16-A-III , м|5")
+                   Ui.Answer("Yes", "11700")
+                   Handler(f, "Command15_Click")
+                   list = String.Join(";", f.List3.Items.Cast(Of Object)())
+               End Sub)
+        Assert.Equal("l=9350мм - 1шт. - 6-A-III;Длина обрезков L=9.35м - 6-A-III;В м.п. заказано L=0.0м.п. - 6-A-III; ", list)
     End Sub
 
     ''' <summary>Toolbar 10, answered "parts list", writes spec.lsp with a cell, mark and sketch for each "*" row of a type, and copies it.</summary>

@@ -32,6 +32,40 @@ Public Class SpecSheetTests
         Assert.Equal({"П0|Уголок 50x5|1", "П1|Уголок 50x5|2", "П2|Уголок 50x5|3"}, rows)
         Assert.Equal(spc, recent)
     End Sub
+    ''' <summary>A file opened through the dialog, then the dialog cancelled: the sheet keeps its
+    ''' edit. A save whose copy to the file fails raises the error and does not list the file.</summary>
+    <Fact>
+    Public Sub CancelledOpenAndFailedSaveLeaveTheSheetAndList()
+        Dim spc = IO.Path.Combine(IO.Path.GetTempPath(), "spec_sheet_" & Guid.NewGuid().ToString("N") & ".spc")
+        Dim bad = IO.Path.Combine(IO.Path.GetTempPath(), "no_" & Guid.NewGuid().ToString("N"), "b.spc")
+        Dim kept As String = "", recent As String = "", failed As Boolean
+        Ui.Run(Sub()
+                   Dim f = Spec.My.MyProject.Forms.Form1
+                   f.DBGrid1.RowCount = 2
+                   f.DBGrid1(0, 0).Value = "П1"
+                   GetType(Spec.Form1).GetField("sf", Hidden).SetValue(f, spc)
+                   Handler(f, "ToolStripButton5_Click")
+                   GetType(Spec.Form1).GetField("s_sf", Hidden).SetValue(f, "")
+                   GetType(Spec.Form1).GetField("iof", Hidden).SetValue(f, CShort(0))
+                   For Each file In {spc, Nothing}
+                       f.DBGrid1(0, 0).Value = "П2"
+                       Ui.Answer("No")
+                       Choose(f.CD1Open, file)
+                       Handler(f, "of1_Click")
+                   Next
+                   kept = f.DBGrid1(0, 0).Value & ""
+                   GetType(Spec.Form1).GetField("sf", Hidden).SetValue(f, bad)
+                   Try
+                       Handler(f, "ToolStripButton5_Click")
+                   Catch ex As TargetInvocationException
+                       failed = True
+                   End Try
+                   recent = f.f1.Text
+               End Sub)
+        Assert.Equal("П2", kept)
+        Assert.True(failed)
+        Assert.Equal(spc, recent)
+    End Sub
     ''' <summary>"?" typed into column 5 of the row entered gives quantity × unit mass ("0,5" read with a comma).</summary>
     <Fact>
     Public Sub QuestionMarkInTheTotalGivesQuantityTimesUnitMass()

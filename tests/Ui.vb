@@ -105,7 +105,7 @@ Public Module Ui
     End Sub
 
     ''' <summary>Answers the next file dialog d shows (a timer of the test, ticking in the dialog's
-    ''' loop): types the file's path and presses Open or Save.</summary>
+    ''' loop): types the file's path and presses Open or Save, or with Nothing presses Cancel.</summary>
     Public Sub Choose(ByVal d As FileDialog, ByVal file As String)
         d.InitialDirectory = IO.Path.GetDirectoryName(file)
         Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
@@ -113,6 +113,7 @@ Public Module Ui
                                Dim box = CType(GetType(FileDialog).GetField("fileNameComboBox", Hidden).GetValue(d), ComboBox)
                                If box.FindForm() Is Nothing OrElse Not box.FindForm().Visible Then Exit Sub
                                t.Stop()
+                               If file Is Nothing Then CType(GetType(FileDialog).GetField("cancelButton", Hidden).GetValue(d), Button).PerformClick() : Exit Sub
                                box.Text = file
                                CType(GetType(FileDialog).GetField("mwfFileView", Hidden).GetValue(d), ListView).SelectedItems.Clear()
                                CType(GetType(FileDialog).GetField("openSaveButton", Hidden).GetValue(d), Button).PerformClick()
