@@ -17,7 +17,6 @@ Partial Friend Class Form1
         Dim shetI As Short
         Dim cols As Short
         Dim rows As Integer
-        Dim mark As Object
         Dim n As Short
         Dim m As Single
         Dim a As String
@@ -65,6 +64,8 @@ Partial Friend Class Form1
 		DBGrid1_Col = 0
 		' Only the first row with a given mark is kept. Rows are added in grid order.
 		For shetI = rows To shetlast
+			' A mark cell of "-----" ends the scan early; that row and every row after it are
+			' ignored.
 			If DBGrid1.Item(DBGrid1_Col, shetI).Value = "-----" Then Exit For
 			For n = 1 To List1.Items.Count
 				' Marks are compared by Val, so "12" and "12*" count as the same mark: both give
@@ -72,12 +73,8 @@ Partial Friend Class Form1
 				' to kn2 and skips the row.
 				If Val(DBGrid1.Item(DBGrid1_Col, shetI).Value) = Val(Microsoft.VisualBasic.Left(Compatibility.VB6.GetItemString(List1, n - 1), 6)) Then GoTo kn2
 			Next 
-			mark = DBGrid1.Item(DBGrid1_Col, shetI).Value
 			
 			
-			' A mark cell of "-----" ends the scan early; that row and every row after it are
-			' ignored.
-			If mark = "-----" Then Exit For
 			' Each item has a fixed shape: the mark padded to six digits, a space, then the row
 			' index padded to six digits. For example, mark "12*" on row 10 becomes "000012
 			' 000010". The second pass relies on that single space.
