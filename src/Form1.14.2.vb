@@ -16,6 +16,7 @@ Partial Friend Class Form1
         Dim mStr2 As String
         Dim My_Count_Row As Short
         Dim My_Count_Row_s As Short
+        ' A value of -1 tells the error handler that no position was saved yet.
         Dim My_Def_Len As Short = -1
         Dim My_Def_Len2 As Short = -1
         Dim my_ent As Short
@@ -97,9 +98,6 @@ Partial Friend Class Form1
 
         s_diam9 = VB.Left(DBGrid1(DBGrid1_Col, DBGrid1_row).Value, 9)
 
-        ' A value of -1 tells the error handler that no position was saved yet.
-        My_Def_Len = -1
-        My_Def_Len2 = -1
         My_Def_Len = DBGrid1.CurrentCell.RowIndex
         My_Def_Len2 = DBGrid1.CurrentCell.ColumnIndex
 
@@ -231,7 +229,7 @@ Error_dzam:
         CD1Save.Title = "Сохранение файла"
 
         ' A cancelled dialog or an empty file name stops the save.
-        If CD1Save.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        If CD1Save.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
         CD1Open.FileName = CD1Save.FileName
 
