@@ -188,7 +188,7 @@ Public Class Catalogue1Tests
     End Sub
 
     <Fact>
-    Public Sub ClosedProfileFractionKeepsASpaceBeforeTheBracket()
+    Public Sub ClosedWeldedProfile()
         Open(109)
         Grade("С345")
         Assert.Equal({"", "Профиль (100x60x4 ГОСТ 30245-2003/ С345) l=9000", "5", "87.84", "439.2"}, One("tr_kva1", {100, 60, 4, 9.76}, "No", "9000", "5"))
