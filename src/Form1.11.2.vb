@@ -68,21 +68,10 @@ Partial Friend Class Form1
 
     Private Sub DBGrid2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DBGrid2.MouseDown
         sys9 = sys8
-        ' The context menu is attached only for a right click while popFormat_Enabled is True.
+        ' The context menu is attached only for a right click while popFormat_Enabled is True; its
+        ' items' handlers are joined once, by their Handles clauses.
         If (e.Button = MouseButtons.Right) And popFormat_Enabled Then
             Me.ContextMenuStrip = ContextMenuStrip1
-            RemoveHandler bolt.Click, AddressOf bolt_Click
-            AddHandler bolt.Click, AddressOf bolt_Click
-            RemoveHandler shp.Click, AddressOf shp_Click
-            AddHandler shp.Click, AddressOf shp_Click
-            RemoveHandler ga.Click, AddressOf ga_Click
-            AddHandler ga.Click, AddressOf ga_Click
-            RemoveHandler sha.Click, AddressOf sha_Click
-            AddHandler sha.Click, AddressOf sha_Click
-            RemoveHandler vg.Click, AddressOf vg_Click
-            AddHandler vg.Click, AddressOf vg_Click
-            RemoveHandler vsh.Click, AddressOf vsh_Click
-            AddHandler vsh.Click, AddressOf vsh_Click
         End If
     End Sub
 
