@@ -46,7 +46,9 @@ Public Class StartTests
             End If
         Finally
             If Not p.HasExited Then p.Kill()
-            wm.Kill()
+            ' The window manager is gone before the next test starts one: two at once make the second quit.
+            If Not wm.HasExited Then wm.Kill()
+            wm.WaitForExit()
             If srv IsNot Nothing Then srv.Dispose()
         End Try
     End Sub
