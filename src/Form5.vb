@@ -48,6 +48,9 @@ Friend Class Form5
 			Exit Sub
 		End If
 		Frame1.Text = "Результаты поиска ( пролет " & otvetl & " м )"
+		' Val reads only a decimal point, so a comma typed as the decimal separator becomes one.
+		otvetl = Replace(otvetl, ",", ".")
+		otveta = Replace(otveta, ",", ".")
 		Dim sz As String
 		' Keeps the grid's current query and row so they can be put back after the four tables
 		' have been loaded over them.
@@ -146,6 +149,8 @@ Friend Class Form5
 			End If
 		Next i
 		
+		' With no catalogue shown before the search there is nothing to put back.
+		If sz = "" Then Exit Sub
 		' A saved value without "select" is treated as a bare table name and wrapped in a query.
 		If InStr(LCase(sz), "select") < 1 Then 
 			sz = "select * from " & sz

@@ -246,9 +246,15 @@ Public Class ToolbarTests
         Sql("insert into [Панели железобетонные ПК] (марка, [l, мм], [b, мм]) values ('ПК63.12', 6280, 1200), ('ПК72.12', 7180, 1200)")
         Try
             Ui.Run(Sub()
-                       Spec.Module2.data2_RecordSource = "[Плиты тротуарные]"
+                       ' No catalogue shown yet, as at start, and the span typed with a decimal comma.
+                       Spec.Module2.data2_RecordSource = Nothing
                        Toolbar(11)
                        Dim f5 = Spec.My.MyProject.Forms.Form5
+                       Ui.Answer("6,9", "150")
+                       f5.Command1.PerformClick()
+                       Assert.Equal({"Плита ПК72.12 ( l,мм = 7180    b,мм = 1200 )"}, f5.List1.Items.Cast(Of String)().ToArray())
+                       Spec.Module2.data2_RecordSource = "[Плиты тротуарные]"
+                       Toolbar(11)
                        Assert.True(f5.Visible And Not F1().Visible)
                        Ui.Answer("6", "150")
                        f5.Command1.PerformClick()
