@@ -290,7 +290,8 @@ L1:             ' резервное копирование файла с ном
 
 ' The file is written in the temp folder and then copied over sf, so sf is only overwritten after
 ' the whole file has been written.
-L2:         FileSystem.FileOpen(1, stempdir_ & "spec.mdb", OpenMode.Output)
+L2:         On Error GoTo L6
+        FileSystem.FileOpen(1, stempdir_ & "spec.mdb", OpenMode.Output)
         ' The loader checks this header prefix to tell the text format from the database
         ' format.
         FileSystem.WriteLine(1, "ZENMETRO_spec_" & "SP_" & "1.8.5") ' Версия
@@ -356,7 +357,6 @@ L2:         FileSystem.FileOpen(1, stempdir_ & "spec.mdb", OpenMode.Output)
         FileSystem.FileClose(1)
 
         ' файл с открытым именем должен быть закрыт и скопирован 
-        On Error GoTo 0
         FileSystem.FileCopy(stempdir_ & "spec.mdb", sf)
 
         ' Recent list shift: the new name goes to f1 and f5 drops off; a name already in f1 is
@@ -380,6 +380,9 @@ L4:         Resume L1
         '   обработка ошибок при открытии и копировании резервного файл
 
 L5:         Resume Next
+        ' A failed write or copy closes the temp file and raises its error to the caller.
+L6:         FileSystem.FileClose(1)
+        Throw Err.GetException()
 
     End Sub
 

@@ -271,7 +271,9 @@ m1:
         End If
 m2:
         ' The text format is built in the temp file and then copied over sf, so sf is only
-        ' replaced once the whole file has been written.
+        ' replaced once the whole file has been written. A failed write or copy
+        ' closes the temp file at x2 and raises its error to the caller.
+        On Error GoTo x2
         FileOpen(1, (stempdir_ & "spec.mdb"), OpenMode.Output)
         WriteLine(1, "ZENMETRO_spec_SP_1.10.0")
         WriteLine(1, DBGrid1.RowCount)
@@ -322,7 +324,6 @@ m2:
         WriteLine(1, CheckBox1.Checked)
         WriteLine(1, irezerv)
         FileClose(1)
-        On Error GoTo 0
         FileCopy(stempdir_ & "spec.mdb", sf)
         ' Moves the saved path to the top of the recent list, shifting the others down and
         ' dropping f5; saving the file already at f1 leaves the list as it is.
@@ -344,6 +345,9 @@ m4:
         Resume m1
 x1:
         Resume Next
+x2:
+        FileClose(1)
+        Throw Err.GetException()
     End Sub
 
     Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click

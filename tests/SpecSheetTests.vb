@@ -33,12 +33,13 @@ Public Class SpecSheetTests
         Assert.Equal(spc, recent)
     End Sub
     ''' <summary>A file opened through the dialog, then the dialog cancelled: the sheet keeps its
-    ''' edit. A save whose copy to the file fails raises the error and does not list the file.</summary>
+    ''' edit. A save whose copy to the file, or whose temp file, fails raises the error and does not
+    ''' list or overwrite the file.</summary>
     <Fact>
     Public Sub CancelledOpenAndFailedSaveLeaveTheSheetAndList()
         Dim spc = IO.Path.Combine(IO.Path.GetTempPath(), "spec_sheet_" & Guid.NewGuid().ToString("N") & ".spc")
         Dim bad = IO.Path.Combine(IO.Path.GetTempPath(), "no_" & Guid.NewGuid().ToString("N"), "b.spc")
-        Dim kept As String = "", recent As String = "", failed As Boolean
+        Dim kept As String = "", recent As String = "", saved As String = "", failed As Boolean, unwritten As Boolean
         Ui.Run(Sub()
                    Dim f = Spec.My.MyProject.Forms.Form1
                    f.DBGrid1.RowCount = 2
@@ -61,10 +62,22 @@ Public Class SpecSheetTests
                        failed = True
                    End Try
                    recent = f.f1.Text
+                   ' The temp file held by another reader: the save raises and leaves the file as it was.
+                   saved = IO.File.ReadAllText(spc)
+                   GetType(Spec.Form1).GetField("sf", Hidden).SetValue(f, spc)
+                   Using held As New IO.FileStream(Spec.Module1.stempdir_ & "spec.mdb", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+                       Try
+                           Handler(f, "ToolStripButton5_Click")
+                       Catch ex As TargetInvocationException
+                           unwritten = True
+                       End Try
+                   End Using
                End Sub)
         Assert.Equal("П2", kept)
         Assert.True(failed)
         Assert.Equal(spc, recent)
+        Assert.True(unwritten)
+        Assert.Equal(saved, IO.File.ReadAllText(spc))
     End Sub
     ''' <summary>"?" typed into column 5 of the row entered gives quantity × unit mass ("0,5" read with a comma).</summary>
     <Fact>
