@@ -327,6 +327,7 @@ Partial Friend Class Form1
         Dim s1, s2 As String
         Dim k, r As Short
         Dim mufon As String
+        Dim b_sliv As Boolean
         s1 = Command4.Text
         ' The end row is Command5's caption with its first three characters dropped, so that
         ' caption must be at least three characters long.
@@ -370,6 +371,7 @@ Partial Friend Class Form1
         For r = Val(s1) - 1 To Val(s2) - 1
             ' k walks columns 0 to 5. The jump back to label 132 repeats the body once per column.
             k = 0
+            b_sliv = False
 132:        If DBGrid1.Item(1, r).Value = vbNullString Then GoTo 4
             ' In column 2 of a row whose column 1 contains "32603", the next row's column 2 is
             ' appended. This happens only when that next row's column 2 contains "класс" and its
@@ -388,6 +390,7 @@ Partial Friend Class Form1
                 End If
                 ' Jumps past the plain write at label 4 so the merged cell is not written a second
                 ' time.
+                b_sliv = True
                 GoTo 5
             End If
 4:          If DBGrid1.Item(k, r).Value <> vbNullString Then
@@ -409,10 +412,10 @@ Partial Friend Class Form1
 
             ' An empty column 1 never causes a row to be skipped.
             If DBGrid1.Item(1, r).Value = vbNullString Then GoTo 44
-            ' A row with "32603" in column 1 and no "класс" in its own column 2 makes the loop
-            ' skip the following row. Changing r inside the For loop carries into the next step,
-            ' so Next moves on by two rows.
-            If InStr(DBGrid1.Item(1, r).Value.ToString(), "32603") > 0 And InStr(DBGrid1.Item(2, r).Value.ToString(), "класс") <= 0 Then
+            ' A row whose column 2 was merged with the next row's, with "32603" in column 1 and no
+            ' "класс" in its own column 2, makes the loop skip that next row. Changing r inside the
+            ' For loop carries into the next step, so Next moves on by two rows.
+            If b_sliv And InStr(DBGrid1.Item(1, r).Value.ToString(), "32603") > 0 And InStr(Convert.ToString(DBGrid1.Item(2, r).Value), "класс") <= 0 Then
                 r = r + 1
             End If
 44:     Next r
