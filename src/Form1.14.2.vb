@@ -150,9 +150,9 @@ Partial Friend Class Form1
         For my_ent = My_Count_Row To My_Count_Row_s
             DBGrid1.CurrentCell = DBGrid1(2, my_ent)
             DBGrid1_Col = 2
-            ' Only rows whose name contains the old diameter prefix are rewritten. Other rows in
-            ' the range stay untouched.
-            If InStr(DBGrid1.CurrentCell.Value.ToString, s_diam) > 0 Then
+            ' Only rows whose name starts with the old diameter prefix are rewritten, so "6-… "
+            ' does not catch "16-… ". Other rows in the range stay untouched.
+            If InStr(DBGrid1.CurrentCell.Value.ToString, s_diam) = 1 Then
                 DBGrid1_Col = 3
                 rez_ent = DBGrid1(DBGrid1_Col, my_ent).Value.ToString
                 f_ent = InStr(1, rez_ent, ",", CompareMethod.Text)
@@ -162,10 +162,11 @@ Partial Friend Class Form1
                 kg1 = Val(rez_ent)
                 DBGrid1_Col = 2
                 rez_ent = DBGrid1(DBGrid1_Col, my_ent).Value.ToString
-                ' kg is the number after "=" (the "l=" length). Markers such as ", м" or "п." set
-                ' it to 1000, which makes the weight per metre. A row with neither gets 0.
+                ' kg is the number after the last "=" (the "l=" length, or a range's mean "lср=").
+                ' Markers such as ", м" or "п." set it to 1000, which makes the weight per metre.
+                ' A row with neither gets 0.
                 kg = 0
-                f_ent = InStr(rez_ent, "=")
+                f_ent = InStrRev(rez_ent, "=")
                 If f_ent > 0 Then kg = Val(VB.Right(rez_ent, Len(rez_ent) - f_ent))
                 f_ent = InStr(rez_ent, ", м")
                 If f_ent > 0 Then kg = 1000

@@ -164,7 +164,7 @@ m61:
             DBGrid1_Col = 2
 
 
-            If (InStr(DBGrid1.CurrentCell.Value.ToString, sstr1) > 0) Then
+            If (InStr(DBGrid1.CurrentCell.Value.ToString, sstr1) = 1) Then
                 DBGrid1_Col = 3
                 ' Quantity from column 3 has its decimal comma turned into a point because Val
                 ' only reads a point, so "2,5" becomes 2.5.
@@ -175,9 +175,10 @@ m61:
                 DBGrid1_Col = 2
                 st11 = DBGrid1.Item(DBGrid1_Col, i_po).Value.ToString
                 si41 = 0
-                ' The length is the number after "="; names marked as sold per metre (", м" forms
-                ' or "п.") use 1000 instead, so their unit weight equals ssi.
-                i71 = InStr(st11, "=")
+                ' The length is the number after the last "=" (a range's mean "lср="); names marked
+                ' as sold per metre (", м" forms or "п.") use 1000 instead, so their unit weight
+                ' equals ssi.
+                i71 = InStrRev(st11, "=")
                 If (i71 > 0) Then
                     si41 = Val(Microsoft.VisualBasic.Right(st11, Len(st11) - i71))
                 End If

@@ -91,6 +91,20 @@ Public Class SheetToolsTests
                    rows = String.Join(";", Enumerable.Range(0, 4).Select(Function(r) f.DBGrid1(2, r).Value & "|" & f.DBGrid1(4, r).Value & "|" & f.DBGrid1(5, r).Value))
                End Sub)
         Assert.Equal("16-A-III   l=2350|3.71|7.4;14-A-III   l=500|0,6|0,6;16-A-III , м|1.58|1.6;12-A-III   l=900|0,8|0,8", rows)
+        ' 6 mm to 8 mm leaves a 16 mm row alone, and a range's mass is taken at its mean length.
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 3, 1, "1|ГОСТ 5781-82|6-A-III   l=2350|1|0,52|0,5", "2|ГОСТ 5781-82|16-A-III   l=3000|1|4,74|4,7", "3|ГОСТ 5781-82|6-A-III   l=3000...4000  lср=3500|2|0,78|1,6")
+                   Dim dt As New DataTable
+                   dt.Columns.Add("d") : dt.Columns.Add("s") : dt.Columns.Add("m", GetType(Double))
+                   dt.Rows.Add("8", "0,503", 0.395)
+                   f.DBGrid2.DataSource = dt
+                   f.DBGrid2.CurrentCell = f.DBGrid2(0, 0)
+                   f.Frame2.Text = "Арматура ГОСТ 5781-82"
+                   Ui.Answer("Yes")
+                   Handler(f, "Button1_Click")
+                   rows = String.Join(";", Enumerable.Range(0, 3).Select(Function(r) f.DBGrid1(2, r).Value & "|" & f.DBGrid1(4, r).Value & "|" & f.DBGrid1(5, r).Value))
+               End Sub)
+        Assert.Equal("8-A-III   l=2350|0.93|0.9;16-A-III   l=3000|4,74|4,7;8-A-III   l=3000...4000  lср=3500|1.38|2.8", rows)
     End Sub
 
     ''' <summary>Command15 lists the offcuts per diameter for stock bars of 11700 mm; 13000 is refused and asked again.</summary>
@@ -116,6 +130,14 @@ Public Class SheetToolsTests
                    list = String.Join(";", f.List3.Items.Cast(Of Object)())
                End Sub)
         Assert.Equal("l=9350мм - 1шт. - 6-A-III;Длина обрезков L=9.35м - 6-A-III;В м.п. заказано L=0.0м.п. - 6-A-III; ", list)
+        ' A range of lengths is cut at its mean.
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 1, 1, "1|ГОСТ 5781-82|12-A-III   l=3000...4000  lср=3500|2")
+                   Ui.Answer("Yes", "11700")
+                   Handler(f, "Command15_Click")
+                   list = String.Join(";", f.List3.Items.Cast(Of Object)())
+               End Sub)
+        Assert.Equal("l=4700мм - 1шт. - 12-A-III;Длина обрезков L=4.7м - 12-A-III;В м.п. заказано L=0.0м.п. - 12-A-III; ", list)
     End Sub
 
     ''' <summary>Toolbar 10, answered "parts list", writes spec.lsp with a cell, mark and sketch for each "*" row of a type, and copies it.</summary>
