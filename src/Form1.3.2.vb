@@ -130,8 +130,9 @@ nov_pr_l:
                     GoTo m1043
                 End If
                 ' The length is read from up to five characters after "l=". Val stops at the first
-                ' non-digit, so "l=2350мм" gives 2350. Column 3 holds the number of pieces.
-                If (InStr(a, "l=") > 1 And InStr(a, a1) >= 1) Then
+                ' non-digit, so "l=2350мм" gives 2350. Column 3 holds the number of pieces. A range
+                ' "l=3000...4000  lср=3500" is read at its mean below.
+                If (InStr(a, "l=") > 1 And InStr(a, "lср=") = 0 And InStr(a, "lcp=") = 0 And InStr(a, a1) >= 1) Then
                     a = Mid(a, (InStr(a, "l=") + 2), 5)
                     maxl = Val(a)
                     DBGrid1_Col = 3

@@ -324,9 +324,10 @@ Partial Friend Class Form1
                     DBGrid1_Col = 3
                     s1 = s1 + Val(DBGrid1.Item(DBGrid1_Col, vi2).Value)
                     GoTo 34
-                ElseIf InStr(num_арм, "l=") > 1 And InStr(num_арм, str3) >= 1 Then
+                ElseIf InStr(num_арм, "l=") > 1 And InStr(num_арм, "lср=") = 0 And InStr(num_арм, "lcp=") = 0 And InStr(num_арм, str3) >= 1 Then
                     ' Up to five characters after "l=" are read as the bar length. For "l=2350 "
-                    ' this gives Val 2350 mm.
+                    ' this gives Val 2350 mm. A range "l=3000...4000  lср=3500" is read at its
+                    ' mean below.
                     num_арм = Mid(num_арм, InStr(num_арм, "l=") + 2, 5)
                     s3e = Val(num_арм)
                     DBGrid1_Col = 3
