@@ -285,6 +285,10 @@ m2:
             For j = 0 To 9
                 If IsDBNull(DBGrid1(j, i).Value) Then
                     WriteLine(1, "")
+                ElseIf TypeOf DBGrid1(j, i).Value Is String Then
+                    ' WriteLine does not double a quote inside the text, so Input would split the
+                    ' field there; a double quote is saved as an apostrophe.
+                    WriteLine(1, Replace(DBGrid1(j, i).Value, Chr(34), Chr(39)))
                 Else
                     WriteLine(1, DBGrid1(j, i).Value)
                 End If
@@ -314,8 +318,8 @@ m2:
         For i = 0 To dgv_upg.RowCount - 1
             WriteLine(1, ColorTranslator.ToWin32(dgv_upg(0, i).Style.BackColor))
             For j = 0 To dgv_upg.ColumnCount - 1
-                If dgv_upg(j, i).Value <> Nothing Then
-                    WriteLine(1, dgv_upg(j, i).Value.ToString)
+                If Not IsDBNull(dgv_upg(j, i).Value) AndAlso dgv_upg(j, i).Value <> Nothing Then
+                    WriteLine(1, Replace(dgv_upg(j, i).Value.ToString, Chr(34), Chr(39)))
                 Else
                     WriteLine(1, "")
                 End If

@@ -150,6 +150,8 @@ Public Class NodesTests
         Ui.Run(Sub()
                    Dim f = Panel(New Spec.Form1(), "gipro_uzel_panel_gorizont_user.xlsx", "m_gsu_Click", "m_upg_Click")
                    AddNode(f, 0, "10")
+                   ' A cell the user typed in and cleared holds DBNull.
+                   f.dgv_upg(3, 0).Value = DBNull.Value
                    Ui.Answer("2,5")
                    Handler(f, "m_p1_Click")
                    Field(f, "sf") = spc

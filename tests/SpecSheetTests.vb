@@ -10,7 +10,7 @@ Public Class SpecSheetTests
     Public Sub SavedRowsComeBackWhenTheFileIsOpened()
         Dim spc = IO.Path.Combine(IO.Path.GetTempPath(), "spec_sheet_" & Guid.NewGuid().ToString("N") & ".spc")
         Dim rows As String() = Nothing
-        Dim recent As String = ""
+        Dim recent As String = "", note As String = ""
         Ui.Run(Sub()
                    Dim f = Spec.My.MyProject.Forms.Form1
                    f.DBGrid1.RowCount = 4
@@ -19,6 +19,7 @@ Public Class SpecSheetTests
                        f.DBGrid1(2, r).Value = "Уголок 50x5"
                        f.DBGrid1(3, r).Value = CStr(r + 1)
                    Next
+                   f.DBGrid1(5, 0).Value = "ООО ""Завод"""
                    GetType(Spec.Form1).GetField("sf", Hidden).SetValue(f, spc)
                    Handler(f, "ToolStripButton5_Click")
                    recent = f.f1.Text
@@ -28,8 +29,11 @@ Public Class SpecSheetTests
                    Ui.Answer("No")
                    Handler(g, "of1_Click")
                    rows = Enumerable.Range(0, 3).Select(Function(r) CStr(g.DBGrid1(0, r).Value & "|" & g.DBGrid1(2, r).Value & "|" & g.DBGrid1(3, r).Value)).ToArray()
+                   note = g.DBGrid1(5, 0).Value & ""
                End Sub)
         Assert.Equal({"П0|Уголок 50x5|1", "П1|Уголок 50x5|2", "П2|Уголок 50x5|3"}, rows)
+        ' A double quote would split its field on reading; it comes back as an apostrophe.
+        Assert.Equal("ООО 'Завод'", note)
         Assert.Equal(spc, recent)
     End Sub
     ''' <summary>A file opened through the dialog, then the dialog cancelled: the sheet keeps its
