@@ -61,6 +61,8 @@ Partial Friend Class Form1
         ' s_sf is applied last, so it overrides both the dialog result and the recent-file choice.
         If s_sf <> "" Then sf = s_sf
         On Error GoTo x2
+        ' The cells the load fills are no user edits, so DBGrid1_CellValueChanged warns of none.
+        b_det = True
         ' The source is always copied into the temp folder first, and both formats are read from
         ' that copy.
         FileCopy(sf, (stempdir_ + "spec.mdb"))
@@ -206,6 +208,7 @@ Label1:
         FileClose(1)
 m3:
         On Error GoTo 0
+        b_det = False
         ' Every successful load, from either format, ends by running the Command11 handler.
         Call Command11_Click(Command11, New System.EventArgs())
 m9:
@@ -215,6 +218,7 @@ x1:
 x2:
         MsgBox(Err.Description + " " + "Ошибка открытия файла " + stempdir_ & "spec.mdb", MsgBoxStyle.Critical, "Сообщение")
         sf = ""
+        b_det = False
         ' FreeFile returns 2 only while handle 1 is still open, so the handle is closed before
         ' leaving.
         If FreeFile() = 2 Then FileClose(1)
@@ -226,6 +230,7 @@ x4:
         Resume Next
 x5:
         SqlCon1.Close()
+        b_det = False
         Throw Err.GetException()
     End Sub
 

@@ -10,7 +10,7 @@ Public Class SpecSheetTests
     Public Sub SavedRowsComeBackWhenTheFileIsOpened()
         Dim spc = IO.Path.Combine(IO.Path.GetTempPath(), "spec_sheet_" & Guid.NewGuid().ToString("N") & ".spc")
         Dim rows As String() = Nothing
-        Dim recent As String = "", note As String = ""
+        Dim recent As String = "", note As String = "", warned As Integer
         Ui.Run(Sub()
                    Dim f = Spec.My.MyProject.Forms.Form1
                    f.DBGrid1.RowCount = 4
@@ -23,17 +23,25 @@ Public Class SpecSheetTests
                    GetType(Spec.Form1).GetField("sf", Hidden).SetValue(f, spc)
                    Handler(f, "ToolStripButton5_Click")
                    recent = f.f1.Text
+                   ' The current cell is a part's filled A cell: the load's cells raise no warning about
+                   ' editing a part.
                    f.DBGrid1.RowCount = 1
+                   f.DBGrid1.RowCount = 2
+                   f.DBGrid1(6, 0).Value = "500"
+                   f.DBGrid1.CurrentCell = f.DBGrid1(6, 0)
                    Dim g = f
                    GetType(Spec.Form1).GetField("s_sf", Hidden).SetValue(g, spc)
                    Ui.Answer("No")
+                   Dim n = Ui.Seen.Count
                    Handler(g, "of1_Click")
+                   warned = Ui.Seen.Skip(n).Count(Function(t) t.StartsWith("Детали"))
                    rows = Enumerable.Range(0, 3).Select(Function(r) CStr(g.DBGrid1(0, r).Value & "|" & g.DBGrid1(2, r).Value & "|" & g.DBGrid1(3, r).Value)).ToArray()
                    note = g.DBGrid1(5, 0).Value & ""
                End Sub)
         Assert.Equal({"П0|Уголок 50x5|1", "П1|Уголок 50x5|2", "П2|Уголок 50x5|3"}, rows)
         ' A double quote would split its field on reading; it comes back as an apostrophe.
         Assert.Equal("ООО 'Завод'", note)
+        Assert.Equal(0, warned)
         Assert.Equal(spc, recent)
     End Sub
     ''' <summary>A file opened through the dialog, then the dialog cancelled: the sheet keeps its
