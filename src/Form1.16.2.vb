@@ -347,14 +347,15 @@ Partial Friend Class Form1
         CD1Save.Title = "Сохранение файла"
         CD1Save.Filter = "текст (*.txt)|*.txt"
 
-        CD1Save.ShowDialog()
+        ' A cancelled dialog keeps the last file name (the open .spc), so it ends here at L4, which
+        ' skips FileClose, because nothing was opened.
+        If CD1Save.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then GoTo L4
 
         CD1Open.FileName = CD1Save.FileName
 
         mufon = CD1Open.FileName
 
-        ' A cancelled dialog leaves the name empty. Jumping to L4 then skips FileClose, because
-        ' nothing was opened.
+        ' An empty name also ends at L4.
         If mufon = "" Then GoTo L4
 
         ' From here an open failure is reported and leaves through L4 without a close.
