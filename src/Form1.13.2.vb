@@ -277,6 +277,8 @@ L1:             ' резервное копирование файла с ном
             ' rezrv holds the number of numbered backups; 0 turns them off.
             If Val(rezrv.Text) = 0 Then GoTo L2
             On Error GoTo L5
+            ' Slots start at 1: slot 0 would overwrite the day's .sp0 copy made above.
+            If irezerv < 1 Then irezerv = 1
             ' The slot digit is the last character of Str(irezerv): 3 gives ".sp3", 12 gives
             ' ".sp2". A backup with the same write time as the file is not copied again.
             If t = System.IO.File.GetLastWriteTime(Strings.Left(sf, Len(sf) - 4) & ".sp" & Strings.Right(Str(irezerv), 1)) Then GoTo L2

@@ -264,6 +264,8 @@ m1:
         ' rezrv.Text sets how many rotating backups are kept; 0 or non-numeric text disables them.
         If Val(rezrv.Text) <> 0 Then
             On Error GoTo x1
+            ' Rotating slots start at 1: slot 0 would overwrite the day's .sp0 copy made above.
+            If irezerv < 1 Then irezerv = 1
             ' The suffix is the last digit of Str(irezerv): 3 gives ".sp3", 12 gives ".sp2". A
             ' backup whose timestamp already equals the file's is left alone and not advanced.
             If sd1 = File.GetLastWriteTime(VB.Left(sf, Len(sf) - 4) + ".sp" + VB.Right(Str(irezerv), 1)) Then GoTo m2

@@ -178,6 +178,9 @@ Public Class SpecSheetTests
                    Handler(f, "ToolStripButton5_Click")
                    f.DBGrid1(0, 0).Value = "П2"
                    Handler(f, "ToolStripButton5_Click")
+                   ' A third save the same day goes to a rotating copy and leaves .sp0 as it was.
+                   f.DBGrid1(0, 0).Value = "П3"
+                   Handler(f, "ToolStripButton5_Click")
                    Handler(f, "m_save_rezerv_DropDownOpening")
                    Ui.Answer("Yes", "No")
                    Handler(f, "m_save_r0_Click")
