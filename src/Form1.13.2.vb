@@ -56,6 +56,8 @@ Partial Friend Class Form1
         If s_sf <> "" Then sf = s_sf
 
         On Error GoTo L5
+        ' The cells the load fills are no user edits, so DBGrid1_CellValueChanged warns of none.
+        b_det = True
         ' All reading works on a copy in the temp folder, so the chosen file stays untouched
         ' while it is parsed.
         FileSystem.FileCopy(sf, stempdir_ & "spec.mdb")
@@ -217,6 +219,7 @@ L1:         FileSystem.FileOpen(1, stempdir_ & "spec.mdb", OpenMode.Input)
         FileSystem.FileClose(1)
 
 L3:         On Error GoTo 0
+        b_det = False
         ' Runs after a text load, a database load, or an error in the open dialog.
         Command11_Click(Command11, New System.EventArgs())
         Exit Sub
@@ -229,6 +232,7 @@ L5:
         MsgBox(Err.Description & " Ошибка открытия файла " & stempdir_ & "spec.mdb", MsgBoxStyle.Critical, "Сообщение")
         ' Clearing sf makes the next save ask for a file name.
         sf = ""
+        b_det = False
         ' FreeFile returns 2 only while file number 1 is still open.
         If FileSystem.FreeFile() = 2 Then FileSystem.FileClose(1) ' Close the file.
         On Error GoTo 0
@@ -242,6 +246,7 @@ L7:
 
 L8:
         conn.Close()
+        b_det = False
         Throw Err.GetException()
     End Sub
 
@@ -305,6 +310,10 @@ L2:         On Error GoTo L6
             For k = 0 To 9
                 If DBGrid1.Item(k, i).Value Is System.DBNull.Value Then
                     FileSystem.WriteLine(1, "")
+                ElseIf TypeOf DBGrid1.Item(k, i).Value Is String Then
+                    ' WriteLine does not double a quote inside the text, so Input would split the
+                    ' field there; a double quote is saved as an apostrophe.
+                    FileSystem.WriteLine(1, Replace(DBGrid1.Item(k, i).Value, Chr(34), Chr(39)))
                 Else
                     FileSystem.WriteLine(1, DBGrid1.Item(k, i).Value)
                 End If
@@ -344,8 +353,8 @@ L2:         On Error GoTo L6
         For i = 0 To dgv_upg.RowCount - 1
             FileSystem.WriteLine(1, ColorTranslator.ToWin32(Me.dgv_upg.Item(0, i).Style.BackColor))
             For k = 0 To dgv_upg.ColumnCount - 1
-                If dgv_upg.Item(k, i).Value <> Nothing Then
-                    FileSystem.WriteLine(1, dgv_upg(k, i).Value.ToString())
+                If Not IsDBNull(dgv_upg.Item(k, i).Value) AndAlso dgv_upg.Item(k, i).Value <> Nothing Then
+                    FileSystem.WriteLine(1, Replace(dgv_upg(k, i).Value.ToString(), Chr(34), Chr(39)))
                 Else
                     FileSystem.WriteLine(1, "")
                 End If
