@@ -74,37 +74,34 @@ Public Class SheetToolsTests
         Assert.Equal({"П1|ГОСТ 32603-2021|Профнастил|1||", "П2||Лист 10|1||"}, IO.File.ReadAllLines(txt))
     End Sub
 
+    ''' <summary>Fills the rows, range 1–3 with row 1 current, shows a catalogue whose current row is
+    ''' diameter d (section a, mass m per metre), presses Button1 and answers Yes; gives each row's
+    ''' name|unit mass|total.</summary>
+    Private Shared Function Swap(ByVal d As String, ByVal a As String, ByVal m As Double, ByVal ParamArray rows As String()) As String
+        Dim result As String = ""
+        Ui.Run(Sub()
+                   Dim f = Sheet(1, 3, 1, rows)
+                   Dim dt As New DataTable
+                   dt.Columns.Add("d") : dt.Columns.Add("s") : dt.Columns.Add("m", GetType(Double))
+                   dt.Rows.Add(d, a, m)
+                   f.DBGrid2.DataSource = dt
+                   f.DBGrid2.CurrentCell = f.DBGrid2(0, 0)
+                   f.Frame2.Text = "Арматура ГОСТ 5781-82"
+                   Ui.Answer("Yes")
+                   Handler(f, "Button1_Click")
+                   result = String.Join(";", Enumerable.Range(0, rows.Length).Select(Function(r) f.DBGrid1(2, r).Value & "|" & f.DBGrid1(4, r).Value & "|" & f.DBGrid1(5, r).Value))
+               End Sub)
+        Return result
+    End Function
+
     ''' <summary>Button1 puts the catalogue's current diameter into the range's rows of the current row's diameter, with new masses.</summary>
     <Fact>
     Public Sub DiameterIsReplacedOverTheRange()
-        Dim rows As String = ""
-        Ui.Run(Sub()
-                   Dim f = Sheet(1, 3, 1, "1|ГОСТ 5781-82|12-A-III   l=2350|2|2,09|4,2", "2|ГОСТ 5781-82|14-A-III   l=500|1|0,6|0,6", "3|ГОСТ 5781-82|12-A-III , м|1|0,89|0,9", "4|ГОСТ 5781-82|12-A-III   l=900|1|0,8|0,8")
-                   Dim dt As New DataTable
-                   dt.Columns.Add("d") : dt.Columns.Add("s") : dt.Columns.Add("m", GetType(Double))
-                   dt.Rows.Add("16", "2,01", 1.58)
-                   f.DBGrid2.DataSource = dt
-                   f.DBGrid2.CurrentCell = f.DBGrid2(0, 0)
-                   f.Frame2.Text = "Арматура ГОСТ 5781-82"
-                   Ui.Answer("Yes")
-                   Handler(f, "Button1_Click")
-                   rows = String.Join(";", Enumerable.Range(0, 4).Select(Function(r) f.DBGrid1(2, r).Value & "|" & f.DBGrid1(4, r).Value & "|" & f.DBGrid1(5, r).Value))
-               End Sub)
-        Assert.Equal("16-A-III   l=2350|3.71|7.4;14-A-III   l=500|0,6|0,6;16-A-III , м|1.58|1.6;12-A-III   l=900|0,8|0,8", rows)
+        Assert.Equal("16-A-III   l=2350|3.71|7.4;14-A-III   l=500|0,6|0,6;16-A-III , м|1.58|1.6;12-A-III   l=900|0,8|0,8",
+                     Swap("16", "2,01", 1.58, "1|ГОСТ 5781-82|12-A-III   l=2350|2|2,09|4,2", "2|ГОСТ 5781-82|14-A-III   l=500|1|0,6|0,6", "3|ГОСТ 5781-82|12-A-III , м|1|0,89|0,9", "4|ГОСТ 5781-82|12-A-III   l=900|1|0,8|0,8"))
         ' 6 mm to 8 mm leaves a 16 mm row alone, and a range's mass is taken at its mean length.
-        Ui.Run(Sub()
-                   Dim f = Sheet(1, 3, 1, "1|ГОСТ 5781-82|6-A-III   l=2350|1|0,52|0,5", "2|ГОСТ 5781-82|16-A-III   l=3000|1|4,74|4,7", "3|ГОСТ 5781-82|6-A-III   l=3000...4000  lср=3500|2|0,78|1,6")
-                   Dim dt As New DataTable
-                   dt.Columns.Add("d") : dt.Columns.Add("s") : dt.Columns.Add("m", GetType(Double))
-                   dt.Rows.Add("8", "0,503", 0.395)
-                   f.DBGrid2.DataSource = dt
-                   f.DBGrid2.CurrentCell = f.DBGrid2(0, 0)
-                   f.Frame2.Text = "Арматура ГОСТ 5781-82"
-                   Ui.Answer("Yes")
-                   Handler(f, "Button1_Click")
-                   rows = String.Join(";", Enumerable.Range(0, 3).Select(Function(r) f.DBGrid1(2, r).Value & "|" & f.DBGrid1(4, r).Value & "|" & f.DBGrid1(5, r).Value))
-               End Sub)
-        Assert.Equal("8-A-III   l=2350|0.93|0.9;16-A-III   l=3000|4,74|4,7;8-A-III   l=3000...4000  lср=3500|1.38|2.8", rows)
+        Assert.Equal("8-A-III   l=2350|0.93|0.9;16-A-III   l=3000|4,74|4,7;8-A-III   l=3000...4000  lср=3500|1.38|2.8",
+                     Swap("8", "0,503", 0.395, "1|ГОСТ 5781-82|6-A-III   l=2350|1|0,52|0,5", "2|ГОСТ 5781-82|16-A-III   l=3000|1|4,74|4,7", "3|ГОСТ 5781-82|6-A-III   l=3000...4000  lср=3500|2|0,78|1,6"))
     End Sub
 
     ''' <summary>Command15 lists the offcuts per diameter for stock bars of 11700 mm; 13000 is refused and asked again.</summary>
