@@ -33,7 +33,7 @@ Public Class StartTests
         Dim srv = If(refusing, New KeyServer(port), Nothing)
         IO.Directory.CreateDirectory(Ui.WorkDir)
         IO.File.WriteAllText(IO.Path.Combine(Ui.WorkDir, "key.key"), String.Concat(("http://127.0.0.1:" & port & "/").Select(Function(c) Format(AscW(c), "000"))) & vbCrLf)
-        Dim wm = Start("evilwm", "-fn fixed")
+        Dim wm = WindowManager()
         Dim p = Start("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Spec.exe") & """")
         Try
             Assert.True(Shows("""Проверка ключа"""), "no key check message")
@@ -52,6 +52,15 @@ Public Class StartTests
             If srv IsNot Nothing Then srv.Dispose()
         End Try
     End Sub
+
+    ''' <summary>evilwm, started again while it quits at once: the X server may still hold the last
+    ''' test's killed one, and a second window manager finds the root window taken.</summary>
+    Private Shared Function WindowManager() As Process
+        For i = 1 To 10
+            WindowManager = Start("evilwm", "-fn fixed")
+            If Not WindowManager.WaitForExit(1000) Then Exit For
+        Next
+    End Function
 
     Friend Shared Function Start(ByVal file As String, ByVal args As String, Optional ByVal output As Boolean = False) As Process
         Return Process.Start(New ProcessStartInfo(file, args) With {.UseShellExecute = False, .RedirectStandardOutput = output})
